@@ -1,0 +1,4 @@
+Partial Public Class FormDialog
+    Inherits DI.FormAbstract
+
+End Class
