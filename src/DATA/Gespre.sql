@@ -1,0 +1,1 @@
+-- Gespre database, release 0 (schema written in the datasets work)
