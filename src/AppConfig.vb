@@ -48,12 +48,13 @@ Public Class AppConfig
     End Function
 
     ''' <summary>
-    ''' Only the in-memory table changes. Nothing in this class writes the file.
+    ''' The value is written to the configuration file at once.
     ''' </summary>
     Public Sub SetConfigValue(ByVal Key As String, ByVal AValue As Object)
 
         Try
             CfgApp(Key) = AValue
+            CfgApp.Save()
         Catch ex As Exception
             StandardMsg("Si è verificata un'anomalia impostando la chiave " & Key & " nel file di configurazione applicazione.")
         End Try
@@ -64,6 +65,7 @@ Public Class AppConfig
 
         Try
             CfgApp(Key) = AValue
+            CfgApp.Save()
         Catch ex As Exception
             StandardMsg("Si è verificata un'anomalia impostando la chiave " & Key & " nel file di configurazione applicazione.")
         End Try

@@ -89,7 +89,7 @@ Public Class frmMain
     ''' MdiChildren. A child that cancels its close must set CloseAbort, or the loop retries the
     ''' same form.
     ''' </summary>
-    Private Sub CloseAll()
+    Private Sub CloseAll(Optional ByVal ReleaseConnections As Boolean = True)
         CloseAbort = False
         While Me.MdiChildren.Length > 0
             Me.MdiChildren(0).Close()
@@ -98,8 +98,10 @@ Public Class frmMain
             If CloseAbort Then Exit Sub
         End While
 
-        ' Connections are released only after every child has closed. They are set to Nothing, so
-        ' a second call, such as from FormClosed after the menu exit, skips them.
+        ' Connections are released only after every child has closed, and only when the program
+        ' ends. They are set to Nothing, so a second call, such as from FormClosed after the menu
+        ' exit, skips them.
+        If Not ReleaseConnections Then Exit Sub
         If cnnGespre IsNot Nothing Then
             If cnnGespre.State <> ConnectionState.Closed Then cnnGespre.Close()
             cnnGespre.Dispose()
@@ -132,6 +134,7 @@ Public Class frmMain
         ' frmClienti is kept to a single tab. Its ClienteChanged makes the other open documents
         ' rebind their customer.
         Dim F As frmClienti = CType(ShowChildOneInstance(GetType(frmClienti)), frmClienti)
+        RemoveHandler F.ClienteChanged, AddressOf ChangeClienti
         AddHandler F.ClienteChanged, AddressOf ChangeClienti
     End Sub
 
@@ -268,6 +271,7 @@ Public Class frmMain
     Private Sub ListaPreventiviToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListaPreventiviToolStripMenuItem.Click
         Dim frmChild As Form = ShowChildOneInstance(GetType(frmPreventiviList))
         Dim frmL As FormDocList = CType(frmChild, FormDocList)
+        RemoveHandler frmL.OpenDocument, AddressOf OpenDocument
         AddHandler frmL.OpenDocument, AddressOf OpenDocument
     End Sub
 
@@ -588,6 +592,7 @@ Public Class frmMain
     Private Sub ListaDichiarazioniToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListaDichiarazioniToolStripMenuItem.Click
         Dim frmChild As Form = ShowChildOneInstance(GetType(frmDichList))
         Dim frmL As FormDocList = CType(frmChild, FormDocList)
+        RemoveHandler frmL.OpenDocument, AddressOf OpenDocument
         AddHandler frmL.OpenDocument, AddressOf OpenDocument
     End Sub
 
@@ -596,7 +601,7 @@ Public Class frmMain
     End Sub
 
     Private Sub ChiudiTuttoToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChiudiTuttoToolStripMenuItem.Click
-        Me.CloseAll()
+        Me.CloseAll(False)
     End Sub
 
     Private Sub EsciToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EsciToolStripMenuItem.Click
@@ -607,6 +612,7 @@ Public Class frmMain
     Private Sub ListaFattureToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListaFattureToolStripMenuItem.Click
         Dim frmChild As Form = ShowChildOneInstance(GetType(frmFattureList))
         Dim frmL As FormDocList = CType(frmChild, FormDocList)
+        RemoveHandler frmL.OpenDocument, AddressOf OpenDocument
         AddHandler frmL.OpenDocument, AddressOf OpenDocument
     End Sub
 

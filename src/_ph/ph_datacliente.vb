@@ -1,0 +1,3 @@
+' TEMPORARY placeholder so the compiler reaches method bodies; removed when DataCliente is merged.
+Public Class DataCliente
+End Class
