@@ -52,7 +52,7 @@ End Class
 ''' TNumEditDataGridViewEditingControl, take account of Number only
 ''' </summary>
 Public Class TNumEditDataGridViewEditingControl
-    Inherits DI.TNumEditBox
+    Inherits DI.DigitBox
     Implements IDataGridViewEditingControl
     ' Implements the IDataGridViewEditingControl interface.
 
