@@ -85,7 +85,11 @@ Public Class TNumEditDataGridViewCell
     End Property
 
     Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As DataGridViewCellStyle)
-        MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        ' Under Mono the text box cell's own InitializeEditingControl swaps in its plain text box for the
+        ' editor EditType asks for; Mono's grid has already placed that editor, so the base is skipped there.
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        End If
         Dim ctl As TNumEditDataGridViewEditingControl = TryCast(Me.DataGridView.EditingControl, TNumEditDataGridViewEditingControl)
         If ctl IsNot Nothing Then
             ctl.MaxDecimalLength = m_decimalLength
