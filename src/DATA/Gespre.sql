@@ -1,1 +1,267 @@
--- Gespre database, release 0 (schema written in the datasets work)
+-- Gespre database, release 0. There is no Release table: UpdateRelease.CheckDB creates it at the
+-- first start and then runs the release-1 upgrade (AddCascade_Prev_Fatt.sql).
+-- Declared types read back as the typed DataSets' column types through System.Data.SQLite:
+-- INTEGER/INT -> Int64/Int32, DECIMAL -> Decimal, BIT -> Boolean, DATETIME -> DateTime,
+-- NVARCHAR(n)/TEXT -> String. NVARCHAR lengths follow the DataSets' MaxLength.
+-- IDs are AUTOINCREMENT so the command builder leaves them out of INSERTs and the new row reads
+-- its ID back through last_insert_rowid().
+
+-- The company: one row, written by KeyAtt and AziendaForm. The ID is the key the command builder
+-- needs for AziendaForm's UPDATE.
+CREATE TABLE Azienda (
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
+    Denominazione NVARCHAR(100) NOT NULL,
+    Indirizzo NVARCHAR(100) NOT NULL,
+    Citta NVARCHAR(100) NOT NULL,
+    Provincia NVARCHAR(20) NOT NULL,
+    CAP NVARCHAR(5) NOT NULL,
+    CodiceFiscale NVARCHAR(16) NOT NULL,
+    IVA NVARCHAR(11) NOT NULL,
+    Telefono NVARCHAR(50),
+    Cellulare NVARCHAR(50),
+    email NVARCHAR(50),
+    fax NVARCHAR(50),
+    Comune NVARCHAR(50),
+    Titolare NVARCHAR(50),
+    Settore NVARCHAR(50),
+    CittaRegistro NVARCHAR(50),
+    CittaAlbo NVARCHAR(50),
+    NumeroRegistro NVARCHAR(50),
+    NumeroAlbo NVARCHAR(50),
+    IndirizzoDest NVARCHAR(100),
+    CittaDest NVARCHAR(100),
+    ProvinciaDest NVARCHAR(20),
+    CAPDest NVARCHAR(5),
+    Spedizione NVARCHAR(50),
+    Trasporto NVARCHAR(50),
+    Imballo NVARCHAR(50),
+    Pagamento NVARCHAR(50),
+    Note1 NVARCHAR(50),
+    Note2 NVARCHAR(50),
+    Note3 NVARCHAR(50),
+    Note4 NVARCHAR(50),
+    Note5 NVARCHAR(50),
+    -- KeyAtt.CheckAttivation inserts the row without it.
+    RichiesteAttivazione INT NOT NULL DEFAULT 0,
+    KeyAtt NVARCHAR(50)
+);
+
+CREATE TABLE Clienti (
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
+    Denominazione NVARCHAR(100) NOT NULL,
+    Indirizzo NVARCHAR(50),
+    Citta NVARCHAR(50),
+    Provincia NVARCHAR(20),
+    CAP NVARCHAR(5),
+    Comune NVARCHAR(50),
+    CodiceFiscale NVARCHAR(16),
+    IVA NVARCHAR(11),
+    Telefono NVARCHAR(50),
+    Cellulare NVARCHAR(50),
+    Email NVARCHAR(50),
+    Fax NVARCHAR(50),
+    Pagamento NVARCHAR(50),
+    Nota NVARCHAR(500)
+);
+
+CREATE TABLE Preventivi (
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
+    Anno INT NOT NULL,
+    Numero INT NOT NULL,
+    Data DATETIME NOT NULL,
+    Scadenza DATETIME NOT NULL,
+    Titolo NVARCHAR(150) NOT NULL,
+    Descrizione TEXT NOT NULL,
+    NoteFinali TEXT NOT NULL,
+    NoteInterne TEXT NOT NULL,
+    ScontoTotale1 DECIMAL(18,4) NOT NULL,
+    ScontoTotale2 DECIMAL(18,4) NOT NULL,
+    RicaricoTotale1 DECIMAL(18,4) NOT NULL,
+    RicaricoTotale2 DECIMAL(18,4) NOT NULL,
+    ScontoRiga1 DECIMAL(18,4) NOT NULL,
+    ScontoRiga2 DECIMAL(18,4) NOT NULL,
+    RicaricoRiga1 DECIMAL(18,4) NOT NULL,
+    RicaricoRiga2 DECIMAL(18,4) NOT NULL,
+    PercIVARiga DECIMAL(18,4) NOT NULL,
+    Denominazione NVARCHAR(100) NOT NULL,
+    Indirizzo NVARCHAR(50),
+    Citta NVARCHAR(50),
+    Provincia NVARCHAR(20),
+    CAP NVARCHAR(5),
+    Comune NVARCHAR(50),
+    CodiceFiscale NVARCHAR(16),
+    IVA NVARCHAR(11),
+    Telefono NVARCHAR(50),
+    Cellulare NVARCHAR(50),
+    email NVARCHAR(50),
+    fax NVARCHAR(50),
+    Pagamento NVARCHAR(50),
+    Nota TEXT,
+    RifFatture NVARCHAR(50),
+    RifDichiarazioni NVARCHAR(50),
+    TotaleNetto DECIMAL(18,4),
+    TotaleIvato DECIMAL(18,4),
+    StampaIVA BIT NOT NULL,
+    StampaCodice BIT NOT NULL,
+    StampaPrezzi BIT NOT NULL
+);
+CREATE UNIQUE INDEX IX_Preventivi ON Preventivi (Anno, Numero);
+
+-- Seleziona is kept in the DataSets only. No cascade at release 0 (added by release 1).
+CREATE TABLE RighePreventivi (
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
+    idRiga INT NOT NULL,
+    idPreventivo INT NOT NULL REFERENCES Preventivi (ID),
+    Codice NVARCHAR(20) NOT NULL,
+    Descrizione NVARCHAR(100) NOT NULL,
+    Testo NVARCHAR(500) NOT NULL,
+    UM NVARCHAR(5) NOT NULL,
+    Qta DECIMAL(18,4) NOT NULL,
+    Sconto1 DECIMAL(18,4) NOT NULL,
+    Sconto2 DECIMAL(18,4) NOT NULL,
+    Ricarico1 DECIMAL(18,4) NOT NULL,
+    Ricarico2 DECIMAL(18,4) NOT NULL,
+    Totale DECIMAL(18,4) NOT NULL,
+    PercIVA DECIMAL(18,4) NOT NULL,
+    TotaleIvato DECIMAL(18,4) NOT NULL,
+    Prezzo DECIMAL(18,4) NOT NULL,
+    Immagine NVARCHAR(30)
+);
+CREATE INDEX IX_RighePreventivi ON RighePreventivi (idPreventivo);
+
+CREATE TABLE Fatture (
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
+    Anno INT NOT NULL,
+    Numero INT NOT NULL,
+    Data DATETIME NOT NULL,
+    Tipo NVARCHAR(1) NOT NULL,
+    NotaFatt NVARCHAR(500) NOT NULL,
+    DataSaldo DATETIME,
+    NoteInterne NVARCHAR(500) NOT NULL,
+    ScontoTotale1 DECIMAL(18,4) NOT NULL,
+    ScontoTotale2 DECIMAL(18,4) NOT NULL,
+    RicaricoTotale1 DECIMAL(18,4) NOT NULL,
+    RicaricoTotale2 DECIMAL(18,4) NOT NULL,
+    ScontoRiga1 DECIMAL(18,4) NOT NULL,
+    ScontoRiga2 DECIMAL(18,4) NOT NULL,
+    RicaricoRiga1 DECIMAL(18,4) NOT NULL,
+    RicaricoRiga2 DECIMAL(18,4) NOT NULL,
+    PercIVARiga DECIMAL(18,4) NOT NULL,
+    Saldata BIT NOT NULL,
+    Denominazione NVARCHAR(100) NOT NULL,
+    Indirizzo NVARCHAR(50),
+    Citta NVARCHAR(50),
+    Provincia NVARCHAR(20),
+    CAP NVARCHAR(5),
+    Comune NVARCHAR(50),
+    CodiceFiscale NVARCHAR(16),
+    IVA NVARCHAR(11),
+    Telefono NVARCHAR(50),
+    Cellulare NVARCHAR(50),
+    email NVARCHAR(50),
+    fax NVARCHAR(50),
+    Pagamento NVARCHAR(50),
+    Nota NVARCHAR(500),
+    RifPreventivi NVARCHAR(50),
+    RifDichiarazioni NVARCHAR(50),
+    TotaleNetto DECIMAL(18,4),
+    TotaleIvato DECIMAL(18,4)
+);
+CREATE UNIQUE INDEX IX_Fatture ON Fatture (Anno, Numero);
+
+CREATE TABLE FattureRig (
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
+    idRiga INT NOT NULL,
+    idFattura INT NOT NULL REFERENCES Fatture (ID),
+    Codice NVARCHAR(20) NOT NULL,
+    Descrizione NVARCHAR(100) NOT NULL,
+    Testo NVARCHAR(500) NOT NULL,
+    UM NVARCHAR(5) NOT NULL,
+    Qta DECIMAL(18,4) NOT NULL,
+    Prezzo DECIMAL(18,4) NOT NULL,
+    Sconto1 DECIMAL(18,4) NOT NULL,
+    Sconto2 DECIMAL(18,4) NOT NULL,
+    Ricarico1 DECIMAL(18,4) NOT NULL,
+    Ricarico2 DECIMAL(18,4) NOT NULL,
+    Totale DECIMAL(18,4) NOT NULL,
+    PercIVA DECIMAL(18,4) NOT NULL,
+    TotaleIvato DECIMAL(18,4) NOT NULL
+);
+CREATE INDEX IX_FattureRig ON FattureRig (idFattura);
+
+-- Column order after ID is the argument order of DSDich's AddDichiarazioniRow (see DichData).
+-- Libero1..4 and LiberoTesto1..2 fill argument places the code never names.
+CREATE TABLE Dichiarazioni (
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
+    Anno INT NOT NULL,
+    Numero INT NOT NULL,
+    Data DATETIME NOT NULL,
+    Committente NVARCHAR(100) NOT NULL,
+    TipoImpianto NVARCHAR(50),
+    UsoEdificio NVARCHAR(50),
+    DescImpianto NVARCHAR(500),
+    ComuneInst NVARCHAR(50),
+    ProvInst NVARCHAR(20),
+    IndirizzoInst NVARCHAR(100),
+    NumeroCivicoInst NVARCHAR(10),
+    ScalaInst NVARCHAR(10),
+    PianoInst NVARCHAR(10),
+    InternoInst NVARCHAR(10),
+    Dichiarazione1 BIT NOT NULL,
+    Dichiarazione2 BIT NOT NULL,
+    Dichiarazione3 BIT NOT NULL,
+    Dichiarazione4 BIT NOT NULL,
+    Rispettato NVARCHAR(100),
+    Impiego NVARCHAR(100),
+    Allegati1 BIT NOT NULL,
+    Allegati2 BIT NOT NULL,
+    Allegati3 BIT NOT NULL,
+    Allegati4 BIT NOT NULL,
+    Allegati5 BIT NOT NULL,
+    Allegati6 BIT NOT NULL,
+    RiferimentiPrecedenti NVARCHAR(255),
+    AllegatiFacoltativi NVARCHAR(500),
+    Libero1 BIT NOT NULL,
+    Libero2 BIT NOT NULL,
+    LiberoTesto1 NVARCHAR(255),
+    LiberoTesto2 NVARCHAR(255),
+    Libero3 BIT NOT NULL,
+    Libero4 BIT NOT NULL,
+    StampaCopertina BIT NOT NULL,
+    StampaModulo BIT NOT NULL,
+    StampaLegenda BIT NOT NULL,
+    StampaProdotti BIT NOT NULL,
+    FileAllegato NVARCHAR(255),
+    NotaDich NVARCHAR(500),
+    NumCopie INT NOT NULL,
+    Denominazione NVARCHAR(100),
+    Indirizzo NVARCHAR(50),
+    Citta NVARCHAR(50),
+    Provincia NVARCHAR(20),
+    CAP NVARCHAR(5),
+    Comune NVARCHAR(50),
+    CodiceFiscale NVARCHAR(16),
+    IVA NVARCHAR(11),
+    Telefono NVARCHAR(50),
+    Cellulare NVARCHAR(50),
+    Email NVARCHAR(50),
+    Fax NVARCHAR(50),
+    Pagamento NVARCHAR(50),
+    Nota NVARCHAR(500),
+    RifFatture NVARCHAR(50),
+    RifPreventivi NVARCHAR(50)
+);
+CREATE UNIQUE INDEX IX_Dichiarazioni ON Dichiarazioni (Anno, Numero);
+
+-- Seleziona is kept in the DataSet only. Deleting a declaration deletes its products.
+CREATE TABLE DichProdotti (
+    ID INTEGER PRIMARY KEY AUTOINCREMENT,
+    idRiga INT NOT NULL,
+    idDichiarazione INT NOT NULL REFERENCES Dichiarazioni (ID) ON DELETE CASCADE,
+    Codice NVARCHAR(20) NOT NULL,
+    Descrizione NVARCHAR(100) NOT NULL,
+    Testo NVARCHAR(500) NOT NULL,
+    UM NVARCHAR(5) NOT NULL,
+    Qta DECIMAL(18,4) NOT NULL
+);
+CREATE INDEX IX_DichProdotti ON DichProdotti (idDichiarazione);
