@@ -29,6 +29,19 @@ Module MainMod
         Export = 1
     End Enum
 
+    ''' <summary>
+    ''' Handles cnnGespre.StateChange: foreign keys on at every open. System.Data.SQLite 2.0.4 takes
+    ''' them for SQLite's default and so ignores "foreign keys=true", while the library it runs on
+    ''' starts with them off; cnnGespre is reopened for each use.
+    ''' </summary>
+    Friend Sub SQLiteForeignKeysOn(ByVal sender As Object, ByVal e As StateChangeEventArgs)
+        If e.CurrentState = ConnectionState.Open Then
+            Using cmd As New SQLiteCommand("PRAGMA foreign_keys=ON", CType(sender, SQLiteConnection))
+                cmd.ExecuteNonQuery()
+            End Using
+        End If
+    End Sub
+
     ''' <summary>Opens the product's site, followed by APath, in the user's browser.</summary>
     Friend Sub OpenSitoGespre(ByVal APath As String)
         Try

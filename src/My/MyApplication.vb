@@ -136,6 +136,7 @@ Namespace My
 				cnnGespre = New SQLite.SQLiteConnection
 				' SQLite enforces foreign keys only when enabled on each connection.
 				cnnGespre.ConnectionString = GespreConnectionString & ";foreign keys=true;"
+				AddHandler cnnGespre.StateChange, AddressOf SQLiteForeignKeysOn
 				cnnGespre.Open()
 				ret = True
 			Catch ex As Exception

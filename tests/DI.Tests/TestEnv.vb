@@ -17,6 +17,7 @@ Friend Module TestEnv
         MainMod.Tema = New Theme With {.BackColor1 = Color.WhiteSmoke, .BackColor2 = Color.LightSkyBlue,
                                        .BackColorMDI1 = Color.WhiteSmoke, .BackColorMDI2 = Color.LightSteelBlue}
         MainMod.cnnGespre = New SQLiteConnection(MainMod.CfgValues.GetValueString("GespreConnection", "") & ";foreign keys=true;")
+        AddHandler MainMod.cnnGespre.StateChange, AddressOf MainMod.SQLiteForeignKeysOn
         ' The project's own OleDb stand-in: named through DI, since System.Data holds a type of the same name.
         Dim oledb As Type = GetType(MainMod).Assembly.GetType("System.Data.OleDb.OleDbConnection")
         MainMod.cnnListino = Activator.CreateInstance(oledb)
