@@ -1,3 +1,5 @@
+Imports System.Data.SQLite
+
 ''' <summary>
 ''' Every form whose designer reads its .resx can be created: its images, icons, image lists and
 ''' texts load from the program's own resources.
@@ -21,12 +23,26 @@ Public Class ResourcesTests
         End Using
     End Sub
 
+    Private Shared ReadOnly Company() As String = {"Denominazione", "Indirizzo", "Citta", "Provincia", "CAP", "CodiceFiscale", "IVA"}
+
     Private Shared Function NewForm(name As String) As Form
         Select Case name
             Case "ConfermaDati"
                 Dim dt As New DSAzienda.AziendaDataTable
-                dt.Rows.Add(dt.NewRow)
+                Dim r As DataRow = dt.NewRow
+                For Each c As String In Company : r(c) = c.Substring(0, 3) : Next
+                r("RichiesteAttivazione") = 0
+                dt.Rows.Add(r)
                 Return New ConfermaDati(dt)
+            Case "AziendaForm"
+                ' The company row that activation writes, which the form edits.
+                Using cmd As New SQLiteCommand("INSERT INTO Azienda (" & String.Join(",", Company) & ") VALUES (@" & String.Join(",@", Company) & ")", MainMod.cnnGespre)
+                    For Each c As String In Company : cmd.Parameters.AddWithValue("@" & c, c.Substring(0, 3)) : Next
+                    MainMod.cnnGespre.Open()
+                    cmd.ExecuteNonQuery()
+                    MainMod.cnnGespre.Close()
+                End Using
+                Return New AziendaForm
             Case "FPrintPreview"
                 Return New FPrintPreview(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "src", "Reports", "Clienti.rdlc"))
             Case "frmClientiMod"
@@ -34,13 +50,19 @@ Public Class ResourcesTests
                 Return New frmClientiMod(dt, dt.NewRow)
             Case "frmPreventivoRiga"
                 Dim ds As New DSPreventivo
-                Return New frmPreventivoRiga(ds.RighePreventivi, ds.RighePreventivi.NewRow)
+                Dim r As DSPreventivo.RighePreventiviRow = ds.RighePreventivi.NewRighePreventiviRow
+                r.idRiga = 1 : r.UM = "N" : r.idPreventivo = -1
+                Return New frmPreventivoRiga(ds.RighePreventivi, r)
             Case "frmFatturaRiga"
                 Dim ds As New DSFattura
-                Return New frmFatturaRiga(ds.FattureRig, ds.FattureRig.NewRow)
+                Dim r As DSFattura.FattureRigRow = ds.FattureRig.NewFattureRigRow
+                r.idRiga = 1 : r.UM = "N" : r.idFattura = -1
+                Return New frmFatturaRiga(ds.FattureRig, r)
             Case "frmDichProdotto"
                 Dim ds As New DSDich
-                Return New frmDichProdotto(ds.DichProdotti, ds.DichProdotti.NewRow)
+                Dim r As DSDich.DichProdottiRow = ds.DichProdotti.NewDichProdottiRow
+                r.idRiga = 1 : r.idDichiarazione = -1
+                Return New frmDichProdotto(ds.DichProdotti, r)
             Case "frmPreventivo"
                 Return New frmPreventivo(-1)
             Case "frmFattura"
