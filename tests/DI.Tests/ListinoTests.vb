@@ -1,0 +1,115 @@
+Imports System.Data.SQLite
+Imports System.Reflection
+
+''' <summary>
+''' The price list: lz32's expansion (Compress), the list tab's query and the code lookup over a small list,
+''' and the update that replaces the list (UpdValnono), refused for a file that is not a price list.
+''' </summary>
+Public Class ListinoTests
+
+    Shared Sub New()
+        TestEnv.Start()
+    End Sub
+
+    ''' <summary>stubs/ValnonoServer/sample.sql (two sectors, three categories, five articles) made into a SQLite file.</summary>
+    Private Shared Sub MakeSample(ByVal file As String)
+        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not IO.File.Exists(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql"))
+            d = d.Parent
+        End While
+        Using c As New SQLiteConnection("Data Source=" & file)
+            c.Open()
+            Using cmd As New SQLiteCommand(IO.File.ReadAllText(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql")), c)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function ListinoFile() As String
+        Return Path.Combine(CStr(AppDomain.CurrentDomain.GetData("DataDirectory")), "Listino.MDB")
+    End Function
+
+    Private Shared Sub UseSample()
+        If MainMod.cnnListino.State <> ConnectionState.Closed Then MainMod.cnnListino.Close()
+        File.Delete(ListinoFile())
+        MakeSample(ListinoFile())
+    End Sub
+
+    ''' <summary>UpdValnono's update of the list from a file, answering the message box it may show.</summary>
+    Private Shared Function Aggiorna(ByVal file As String) As Boolean
+        Using f As New UpdValnono, t As New Timer With {.Interval = 300}
+            AddHandler t.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot f).ToList()
+                                       box.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            Return CBool(GetType(UpdValnono).GetMethod("Aggiorna", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {file}))
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Compress_ExpandsSZDD_CopiesAPlainFile_FlagsAMissingOne()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dir)
+        ' "ABC" as literals, then pairs: 6 bytes from 4080 (ABCABC), 3 from 0 (window spaces), "Z".
+        Dim packed As Byte() = {&H53, &H5A, &H44, &H44, &H88, &HF0, &H27, &H33, &H41, 0, 13, 0, 0, 0,
+                                &H27, &H41, &H42, &H43, &HF0, &HF3, 0, 0, &H5A}
+        File.WriteAllBytes(Path.Combine(dir, "a.MD_"), packed)
+        File.WriteAllText(Path.Combine(dir, "b.txt"), "plain")
+        Dim p As New Compress.OFSTRUCT, q As New Compress.OFSTRUCT
+        For Each pair As String() In {New String() {"a.MD_", "ABCABCABC   Z"}, New String() {"b.txt", "plain"}}
+            Dim src As Integer = Compress.LZOpenFile(Path.Combine(dir, pair(0)), p, 0)
+            Dim dst As Integer = Compress.LZOpenFile(Path.Combine(dir, "out"), q, &H1000)
+            Assert.Equal(pair(1).Length, Compress.LZCopy(src, dst))
+            Compress.LZClose(src)
+            Compress.LZClose(dst)
+            Assert.Equal(pair(1), File.ReadAllText(Path.Combine(dir, "out")))
+        Next
+        Compress.LZOpenFile(Path.Combine(dir, "none"), p, 0)
+        Assert.NotEqual(0, CInt(p.nErrCode))
+    End Sub
+
+    <Fact>
+    Public Sub ListinoData_FiltersBySectorCategoryAndWords_RecalculatesPrice()
+        UseSample()
+        Dim data As New ListinoData
+        Dim byCategory As DSListino = data.Refill(0.1D, 0D, 0, 10, "")
+        Assert.Equal({"RAC001", "RAC002"}, byCategory.Listino.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Codice"))).OrderBy(Function(c) c))
+        Assert.Equal(2.25D, byCategory.Listino.Select("Codice='RAC001'")(0)("Ricalcolato"))
+        Assert.Equal(1D, byCategory.Listino.Rows(0)("Qta"))
+        Dim bySector As DSListino = data.Refill(0D, 0D, 1, 0, "tubo")
+        Assert.Equal({"TUB010", "TUB020"}, bySector.Listino.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Codice"))).OrderBy(Function(c) c))
+        Assert.Equal("Listino 1 del: 15/03/2024", data.GetNumListino())
+    End Sub
+
+    <Fact>
+    Public Sub CercaCodice_FindsTheArticle_NothingForAnUnknownCode()
+        UseSample()
+        Dim dr As DataRow = New CercaCodice("tub010").GetArticolo()
+        Assert.Equal("Tubo multistrato 16 mm", dr("Descrizione"))
+        Assert.Equal("MT", dr("UM"))
+        Assert.Equal(1.95D, CDec(dr("Prezzo")))
+        Assert.Equal(22D, CDec(dr("IVA")))
+        Assert.Null(New CercaCodice("NOPE").GetArticolo())
+    End Sub
+
+    <Fact>
+    Public Sub Update_ReplacesTheList_RefusesAFileThatIsNotAPriceList()
+        ' From the shipped list, empty of articles, to the sample.
+        If MainMod.cnnListino.State <> ConnectionState.Closed Then MainMod.cnnListino.Close()
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DATA", "Listino.MDB"), ListinoFile(), True)
+        Dim dir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dir)
+        MakeSample(Path.Combine(dir, "IR010001.MD_"))
+        Assert.Null(New CercaCodice("RAC001").GetArticolo())
+        Assert.True(Aggiorna(Path.Combine(dir, "IR010001.MD_")))
+        Assert.NotNull(New CercaCodice("RAC001").GetArticolo())
+
+        File.WriteAllText(Path.Combine(dir, "IR010002.MD_"), "Questo non e' un listino.")
+        Assert.False(Aggiorna(Path.Combine(dir, "IR010002.MD_")))
+        Assert.NotNull(New CercaCodice("RAC001").GetArticolo())
+        Assert.False(File.Exists(Path.ChangeExtension(ListinoFile(), ".OLD")))
+    End Sub
+
+End Class
