@@ -69,12 +69,120 @@ Partial Public Class DSClienti
 
         Public Property Denominazione As String
             Get
-                Return If(IsNull("Denominazione"), "", CStr(Item("Denominazione")))
+                Return Text("Denominazione")
             End Get
             Set(ByVal value As String)
                 Item("Denominazione") = value
             End Set
         End Property
+        Public Property Indirizzo As String
+            Get
+                Return Text("Indirizzo")
+            End Get
+            Set(ByVal value As String)
+                Item("Indirizzo") = value
+            End Set
+        End Property
+        Public Property Citta As String
+            Get
+                Return Text("Citta")
+            End Get
+            Set(ByVal value As String)
+                Item("Citta") = value
+            End Set
+        End Property
+        Public Property Provincia As String
+            Get
+                Return Text("Provincia")
+            End Get
+            Set(ByVal value As String)
+                Item("Provincia") = value
+            End Set
+        End Property
+        Public Property CAP As String
+            Get
+                Return Text("CAP")
+            End Get
+            Set(ByVal value As String)
+                Item("CAP") = value
+            End Set
+        End Property
+        Public Property Comune As String
+            Get
+                Return Text("Comune")
+            End Get
+            Set(ByVal value As String)
+                Item("Comune") = value
+            End Set
+        End Property
+        Public Property CodiceFiscale As String
+            Get
+                Return Text("CodiceFiscale")
+            End Get
+            Set(ByVal value As String)
+                Item("CodiceFiscale") = value
+            End Set
+        End Property
+        Public Property IVA As String
+            Get
+                Return Text("IVA")
+            End Get
+            Set(ByVal value As String)
+                Item("IVA") = value
+            End Set
+        End Property
+        Public Property Telefono As String
+            Get
+                Return Text("Telefono")
+            End Get
+            Set(ByVal value As String)
+                Item("Telefono") = value
+            End Set
+        End Property
+        Public Property Cellulare As String
+            Get
+                Return Text("Cellulare")
+            End Get
+            Set(ByVal value As String)
+                Item("Cellulare") = value
+            End Set
+        End Property
+        Public Property Email As String
+            Get
+                Return Text("Email")
+            End Get
+            Set(ByVal value As String)
+                Item("Email") = value
+            End Set
+        End Property
+        Public Property Fax As String
+            Get
+                Return Text("Fax")
+            End Get
+            Set(ByVal value As String)
+                Item("Fax") = value
+            End Set
+        End Property
+        Public Property Pagamento As String
+            Get
+                Return Text("Pagamento")
+            End Get
+            Set(ByVal value As String)
+                Item("Pagamento") = value
+            End Set
+        End Property
+        Public Property Nota As String
+            Get
+                Return Text("Nota")
+            End Get
+            Set(ByVal value As String)
+                Item("Nota") = value
+            End Set
+        End Property
+
+        Private Function Text(ByVal column As String) As String
+            Return If(IsNull(column), "", CStr(Item(column)))
+        End Function
     End Class
 
 End Class
