@@ -1,0 +1,149 @@
+''' <summary>
+''' Declarations (Dichiarazioni) as a user reaches them from frmMain's menu, behind the activation check.
+''' </summary>
+Public Class DeclarationsTests
+    Implements IDisposable
+
+    Private ReadOnly Main As frmMain
+
+    Public Sub New()
+        MainMod.DBRelease = 0
+        TestEnv.Start()
+        ' The company row that activation writes for a user past the check (no key is made).
+        DeltaLib.ExecuteScalarSQL("INSERT INTO Azienda(Denominazione, Indirizzo, Citta, Provincia, CAP, CodiceFiscale, IVA) " &
+                                  "VALUES('Impianti Rossi', 'Via Po 1', 'Torino', 'TO', '10100', 'RSSMRA70A01L219X', '01234567890')", MainMod.cnnGespre, Nothing)
+        MainMod.Azienda = New AziendaAnag
+        ' TestEnv's UpdateRelease leaves its log open until collected; frmMain's Shown opens it again.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Main = New frmMain
+        Main.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Reply = "No"
+        Main.Dispose()
+        Answerer.Dispose()
+        ' Mono's Form finalizer fails at unload on a dialog never disposed (the program leaves them to the GC).
+        For Each box As Form In Seen
+            box.Dispose()
+        Next
+    End Sub
+
+    ' Every modal form (dialog or message box) is answered from a timer, later on the UI loop.
+    Private WithEvents Answerer As New Timer With {.Interval = 150, .Enabled = True}
+    Private ReadOnly Seen As New List(Of Form)
+    Private ReadOnly Msgs As New List(Of String)
+    Private Reply As String = "Yes"
+    Private ReadOnly Products As New Queue(Of Object())
+    Private Printed As String
+
+    Private Sub Answerer_Tick() Handles Answerer.Tick
+        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso Not Seen.Contains(x)).ToList()
+            Seen.Add(box)
+            box.BeginInvoke(New Action(Sub() Answer(box)))
+        Next
+    End Sub
+
+    Private Sub Answer(ByVal box As Form)
+        If TypeOf box Is frmDichProdotto Then
+            Dim p As frmDichProdotto = CType(box, frmDichProdotto), v As Object() = Products.Dequeue()
+            p.CodiceTextBox.Text = CStr(v(0))
+            p.DescrizioneTextBox.Text = CStr(v(1))
+            p.dgbQta.AsDecimal = CDec(v(2))
+            p.btnOK.PerformClick()
+        ElseIf TypeOf box Is FPrintPreview Then
+            Printed = BoxText(box)
+            box.Close()
+        Else
+            Dim text As String = BoxText(box)
+            Msgs.Add(text)
+            ' Under Mono a dialog closed by its OK button asks FormMod's save question too.
+            Dim b As Button = AllControls(box).OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = If(text.Contains("di questo prodotto"), "Yes", Reply))
+            If b Is Nothing Then b = AllControls(box).OfType(Of Button)().FirstOrDefault(Function(x) x.Text = "OK")
+            If b Is Nothing Then box.Close() Else b.PerformClick()
+        End If
+    End Sub
+
+    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    ''' <summary>The texts of a form's controls; for Mono's message box, the message it draws.</summary>
+    Private Shared Function BoxText(ByVal box As Form) As String
+        Dim msg As Reflection.FieldInfo = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If msg IsNot Nothing Then Return CStr(msg.GetValue(box))
+        Return String.Join(" ", AllControls(box).Select(Function(x) x.Text))
+    End Function
+
+    Private Function Dich() As frmDichiarazione
+        Return CType(Main.ActiveMdiChild, frmDichiarazione)
+    End Function
+
+    Private Shared Sub Enter(ByVal c As Control, ByVal value As Object)
+        If TypeOf c Is CheckBox Then CType(c, CheckBox).Checked = CBool(value) Else c.Text = CStr(value)
+        ' What the field's validation does when the user leaves it (Mono lacks ContainerControl.Validate).
+        For Each b As Binding In c.DataBindings
+            b.WriteValue()
+        Next
+    End Sub
+
+    Private Sub AddProduct(ByVal f As frmDichiarazione, ByVal codice As String, ByVal descr As String, ByVal qta As Decimal)
+        Products.Enqueue({codice, descr, qta})
+        f.tsbAddRiga.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub NewDeclaration_SavedListedReopenedAndPrinted()
+        Main.NuovaDichiarazioneToolStripMenuItem.PerformClick()
+        Dim f As frmDichiarazione = Dich()
+        Enter(f.CommittenteTextBox, "Bianchi Mario")
+        Enter(f.cmbTipoImpianto, "Nuovo impianto")
+        Enter(f.cmbUso, "Civile")
+        Enter(f.DescImpiantoTextBox, "Impianto elettrico")
+        Enter(f.ComuneInstTextBox, "Roma")
+        Enter(f.IndirizzoInstTextBox, "Via Roma")
+        f.tsbProprietario.PerformClick()
+        Enter(f.ctrlCliente.cmbCliente, "Verdi Srl")
+        f.tsbDichiarazioni.PerformClick()
+        Enter(f.Dichiarazione1CheckBox, True)
+        Enter(f.RispettatoTextBox, "CEI 64-8")
+        Enter(f.Dichiarazione3CheckBox, True)
+        AddProduct(f, "A1", "Interruttore", 2D)
+        AddProduct(f, "B2", "Presa", 5D)
+        AddProduct(f, "C3", "Cavo", 100D)
+        f.tsbSave.PerformClick()
+        Dim id As Integer = f.IDDoc
+        Assert.True(id > 0)
+        f.tsbClose.PerformClick()
+        Assert.Empty(Msgs.Where(Function(m) Not m.Contains("di questo prodotto")))
+        Assert.Empty(Main.MdiChildren)
+
+        Main.ListaDichiarazioniToolStripMenuItem.PerformClick()
+        Dim list As frmDichList = CType(Main.ActiveMdiChild, frmDichList)
+        Application.DoEvents()
+        Assert.Equal(1, list.dgv.Rows.Count)
+        Assert.Equal("Bianchi Mario", list.dgv.Rows(0).Cells("Committente").Value)
+        list.tsbOpen.PerformClick()
+        f = Dich()
+        Assert.Equal(id, f.IDDoc)
+        Assert.Equal({"Interruttore", "Presa", "Cavo"}, f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Descrizione").Value)))
+        Assert.Equal("1 0 1", DeltaLib.ExecuteScalarSQL("SELECT Dichiarazione1 || ' ' || Dichiarazione2 || ' ' || Dichiarazione3 FROM Dichiarazioni", MainMod.cnnGespre, Nothing))
+        f.tsbDichiarazioni.PerformClick()
+        Assert.Equal({True, False, True}, {f.Dichiarazione1CheckBox.Checked, f.Dichiarazione2CheckBox.Checked, f.Dichiarazione3CheckBox.Checked})
+        Assert.Equal("CEI 64-8", f.RispettatoTextBox.Text)
+        Assert.Equal("Verdi Srl", f.ctrlCliente.cmbCliente.Text)
+        Assert.Equal("Civile", f.cmbUso.Text)
+        Assert.True(f.StampaProdottiCheckBox.Checked)
+
+        f.tsbPrint.PerformClick()
+        Enter(f.StampaModuloCheckBox, True)
+        f.btnStampa.PerformClick()
+        Assert.True(Printed IsNot Nothing, String.Join("|", Msgs))
+        Assert.Contains("DichMaster.rdlc", Printed)
+        For Each word As String In {"Bianchi Mario", "Verdi Srl", "Impianto elettrico", "Interruttore", "Presa", "Cavo"}
+            Assert.Contains(word, Printed)
+        Next
+    End Sub
+
+End Class
