@@ -37,6 +37,7 @@ Public Class DeclarationsTests
     Private Reply As String = "Yes"
     Private ReadOnly Products As New Queue(Of Object())
     Private Printed As String
+    Private ReadOnly XmlFile As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".xml")
 
     Private Sub Answerer_Tick() Handles Answerer.Tick
         For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso Not Seen.Contains(x)).ToList()
@@ -52,6 +53,10 @@ Public Class DeclarationsTests
             p.DescrizioneTextBox.Text = CStr(v(1))
             p.dgbQta.AsDecimal = CDec(v(2))
             p.btnOK.PerformClick()
+        ElseIf AllControls(box).Any(Function(x) x.Text = "File name:") Then
+            ' Mono's file dialog: the file name typed (its one editable combo), then Save / Open.
+            AllControls(box).OfType(Of ComboBox)().First(Function(x) x.DropDownStyle = ComboBoxStyle.DropDown).Text = XmlFile
+            AllControls(box).OfType(Of Button)().First(Function(x) {"Save", "Open"}.Contains(x.Text.Replace("&", ""))).PerformClick()
         ElseIf TypeOf box Is FPrintPreview Then
             Printed = BoxText(box)
             box.Close()
@@ -87,6 +92,20 @@ Public Class DeclarationsTests
             b.WriteValue()
         Next
     End Sub
+
+    ''' <summary>A new declaration through the menu with the committente, the plant's data and three products.</summary>
+    Private Function NewDich() As frmDichiarazione
+        Main.NuovaDichiarazioneToolStripMenuItem.PerformClick()
+        Dim f As frmDichiarazione = Dich()
+        Enter(f.CommittenteTextBox, "Bianchi Mario")
+        Enter(f.cmbTipoImpianto, "Nuovo impianto")
+        Enter(f.cmbUso, "Civile")
+        Enter(f.DescImpiantoTextBox, "Impianto elettrico")
+        AddProduct(f, "A1", "Interruttore", 2D)
+        AddProduct(f, "B2", "Presa", 5D)
+        AddProduct(f, "C3", "Cavo", 100D)
+        Return f
+    End Function
 
     Private Sub AddProduct(ByVal f As frmDichiarazione, ByVal codice As String, ByVal descr As String, ByVal qta As Decimal)
         Products.Enqueue({codice, descr, qta})
@@ -144,6 +163,64 @@ Public Class DeclarationsTests
         For Each word As String In {"Bianchi Mario", "Verdi Srl", "Impianto elettrico", "Interruttore", "Presa", "Cavo"}
             Assert.Contains(word, Printed)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub FromAQuote_CarriesCustomerAndRows_AndWithoutCommittenteIsRefused()
+        Dim pd As New PreventivoData
+        Dim dsP As DSPreventivo = CType(pd.Refill(-1), DSPreventivo)
+        dsP.Preventivi(0)("Denominazione") = "Verdi Srl"
+        dsP.Preventivi(0)("Citta") = "Roma"
+        For i As Integer = 1 To 2
+            Dim r As DSPreventivo.RighePreventiviRow = dsP.RighePreventivi.NewRighePreventiviRow
+            r.idRiga = i
+            r.idPreventivo = -1
+            r.Codice = "P" & i
+            r.Descrizione = "Riga " & i
+            r.UM = "nr"
+            r.Qta = i
+            dsP.RighePreventivi.AddRighePreventiviRow(r)
+        Next
+        ' What frmMain does on the quote's Duplica > come dichiarazione.
+        GetType(frmMain).GetMethod("DuplicateDocument", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main, {dsP, ChildTypes.Preventivo, ChildTypes.Dichiarazione})
+        Dim f As frmDichiarazione = Dich()
+        Assert.Equal("Verdi Srl", f.ctrlCliente.cmbCliente.Text)
+        Assert.Equal("Roma", f.ctrlCliente.CittaTextBox.Text)
+        Assert.Equal({"Riga 1", "Riga 2"}, f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Descrizione").Value)))
+        Assert.Equal(Now.Year & "-1", f.txtRifPreventivi.Text)
+
+        f.tsbSave.PerformClick()
+        Assert.Equal("Inserire un nome di committente valido.", Msgs.Last())
+        Assert.Equal(-1, f.IDDoc)
+        Assert.Equal(0L, DeltaLib.ExecuteScalarSQL("SELECT COUNT(*) FROM Dichiarazioni", MainMod.cnnGespre, Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub ExcelExportAndXmlRoundTrip_KeepTheProducts()
+        Dim f As frmDichiarazione = NewDich()
+        Dim console As New StringWriter, was As TextWriter = System.Console.Out
+        System.Console.SetOut(console)
+        Try
+            f.tbsExportExcel.PerformClick()
+        Finally
+            System.Console.SetOut(was)
+        End Try
+        Dim sheet As String = File.ReadAllText(console.ToString.Trim)
+        Assert.StartsWith("Codice" & vbTab & "Descrizione" & vbTab & "Testo" & vbTab & "UM" & vbTab & "Qta", sheet)
+        Assert.Contains("B2" & vbTab & "Presa", sheet)
+        Assert.Contains("C3" & vbTab & "Cavo", sheet)
+
+        f.tsbEsporta.PerformClick()
+        Assert.Equal("Esportazione terminata con successo.", Msgs.Last())
+        Assert.True(f.IDDoc > 0)
+        f.tsbClose.PerformClick()
+
+        Main.NuovaDichiarazioneToolStripMenuItem.PerformClick()
+        f = Dich()
+        f.tsbImporta.PerformClick()
+        Assert.Equal("Importazione terminata con successo.", Msgs.Last())
+        Assert.Equal({"Interruttore", "Presa", "Cavo"}, f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Descrizione").Value)))
+        Assert.Equal("Bianchi Mario", f.CommittenteTextBox.Text)
     End Sub
 
 End Class
