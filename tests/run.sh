@@ -14,9 +14,7 @@ if [ -z "${DISPLAY:-}" ]; then
 fi
 export MONO_IOMAP=all
 out=$(mktemp)
-# The runner beside the tests: the program's Application.StartupPath (Reports, UpdateDB.log) is then the test output.
-cp -u ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/*.{exe,dll,config} tests/DI.Tests/bin/Debug/
-mono tests/DI.Tests/bin/Debug/xunit.console.exe \
+mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
   tests/DI.Tests/bin/Debug/DI.Tests.dll -parallel none -noshadow "$@" 2>&1 | tee "$out"
 rc=${PIPESTATUS[0]}
 line=$(grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' "$out" | tail -n 1)
