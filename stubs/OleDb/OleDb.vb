@@ -207,20 +207,21 @@ Namespace Global.System.Data.OleDb
                         Next
                         rows.Add(v)
                     End While
+                    Dim names As String() = AccessSql.ColumnNames(rd)
                     For i As Integer = 0 To rd.FieldCount - 1
-                        If Not dataTable.Columns.Contains(rd.GetName(i)) Then
+                        If Not dataTable.Columns.Contains(names(i)) Then
                             Dim t As Type = AccessSql.AccessType(rd.GetFieldType(i))
                             For Each v As Object() In rows
                                 If v(i) IsNot DBNull.Value Then t = v(i).GetType() : Exit For
                             Next
-                            dataTable.Columns.Add(rd.GetName(i), t)
+                            dataTable.Columns.Add(names(i), t)
                         End If
                     Next
                     dataTable.BeginLoadData()
                     For Each v As Object() In rows
                         Dim r As DataRow = dataTable.NewRow()
                         For i As Integer = 0 To v.Length - 1
-                            r(rd.GetName(i)) = v(i)
+                            r(names(i)) = v(i)
                         Next
                         dataTable.Rows.Add(r)
                         r.AcceptChanges()
@@ -273,6 +274,7 @@ Namespace Global.System.Data.OleDb
     Friend NotInheritable Class AccessSql
 
         Private Shared ReadOnly RxTop As New Regex("^\s*SELECT\s+(TOP\s+(\d+))\s", RegexOptions.IgnoreCase)
+        Private Shared ReadOnly RxSuffix As New Regex("^(.+):\d+$")
         Private Shared ReadOnly RxFormat As New Regex("\bFORMAT\s*\(([^,()]+),\s*'(\x01*)'\s*\)", RegexOptions.IgnoreCase)
 
         Friend Shared Function ToSQLite(sql As String) As String
@@ -308,6 +310,22 @@ Namespace Global.System.Data.OleDb
                 out = out.Remove(top.Groups(1).Index, top.Groups(1).Length) & " LIMIT " & top.Groups(2).Value
             End If
             Return out
+        End Function
+
+        ''' <summary>
+        ''' The result's column names as Jet gives them: SQLite names a column of nested joins "Descrizione:1"
+        ''' when the joined tables have other columns of that name, Jet plainly "Descrizione".
+        ''' </summary>
+        Friend Shared Function ColumnNames(rd As IDataReader) As String()
+            Dim names(rd.FieldCount - 1) As String
+            For i As Integer = 0 To names.Length - 1
+                names(i) = rd.GetName(i)
+            Next
+            For i As Integer = 0 To names.Length - 1
+                Dim m As Match = RxSuffix.Match(names(i))
+                If m.Success AndAlso Not names.Contains(m.Groups(1).Value, StringComparer.OrdinalIgnoreCase) Then names(i) = m.Groups(1).Value
+            Next
+            Return names
         End Function
 
         ''' <summary>Access has no 64-bit whole numbers: its Long is an Integer.</summary>

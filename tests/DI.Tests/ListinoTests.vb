@@ -76,7 +76,9 @@ Public Class ListinoTests
         Dim data As New ListinoData
         Dim byCategory As DSListino = data.Refill(0.1D, 0D, 0, 10, "")
         Assert.Equal({"RAC001", "RAC002"}, byCategory.Listino.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Codice"))).OrderBy(Function(c) c))
-        Assert.Equal(2.25D, byCategory.Listino.Select("Codice='RAC001'")(0)("Ricalcolato"))
+        Dim rac001 As DataRow = byCategory.Listino.Select("Codice='RAC001'")(0)
+        Assert.Equal("Raccordo ottone diritto 1/2", rac001("Descrizione"))
+        Assert.Equal(2.25D, rac001("Ricalcolato"))
         Assert.Equal(1D, byCategory.Listino.Rows(0)("Qta"))
         Dim bySector As DSListino = data.Refill(0D, 0D, 1, 0, "tubo")
         Assert.Equal({"TUB010", "TUB020"}, bySector.Listino.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Codice"))).OrderBy(Function(c) c))
