@@ -14,8 +14,11 @@ if [ -z "${DISPLAY:-}" ]; then
 fi
 export MONO_IOMAP=all
 out=$(mktemp)
-mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
-  tests/DI.Tests/bin/Debug/DI.Tests.dll -parallel none -noshadow "$@" 2>&1 | tee "$out"
+# The runner is copied beside the tests, so that Application.StartupPath is the tests' folder,
+# laid out as the program's (DATA, Reports, settings), and not the runner's package folder.
+bin=tests/DI.Tests/bin/Debug
+cp -u ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$bin/"
+mono "$bin/xunit.console.exe" "$bin/DI.Tests.dll" -parallel none -noshadow "$@" 2>&1 | tee "$out"
 rc=${PIPESTATUS[0]}
 line=$(grep -E 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' "$out" | tail -n 1)
 total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line"); errors=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$line")

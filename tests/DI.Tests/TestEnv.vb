@@ -23,6 +23,9 @@ Friend Module TestEnv
         MainMod.cnnListino = Activator.CreateInstance(oledb)
         MainMod.cnnListino.ConnectionString = MainMod.CfgValues.GetValueString("ListinoConnection", "")
         MainMod.OCliente = Nothing
+        ' UpdateRelease leaves its log file open (the program makes one per run): the open one is
+        ' unlinked, so this process can make the next one without a sharing violation.
+        File.Delete(Path.Combine(Application.StartupPath, "UpdateDB.log"))
         Dim release As New UpdateRelease
         release.CheckDB()
         MainMod.Azienda = New AziendaAnag
