@@ -49,9 +49,9 @@ Public Class ControlsTests
     <Fact>
     Public Sub QuoteRow_DiscountOrMarkupChange_RecomputesTheTotal()
         Dim ds As New DSPreventivo
-        Dim dr As DataRow = ds.RighePreventivi.NewRow
-        dr("Descrizione") = "x" : dr("Prezzo") = 10D : dr("Qta") = 3D : dr("PercIVA") = 0D
-        dr("Ricarico1") = 0D : dr("Ricarico2") = 0D : dr("Sconto1") = 0D : dr("Sconto2") = 0D
+        Dim dr As DSPreventivo.RighePreventiviRow = ds.RighePreventivi.NewRighePreventiviRow
+        dr.idRiga = 1 : dr.UM = "N" : dr.Descrizione = "x" : dr.Prezzo = 10D : dr.Qta = 3D : dr.PercIVA = 0D
+        dr.Ricarico1 = 0D : dr.Ricarico2 = 0D : dr.Sconto1 = 0D : dr.Sconto2 = 0D : dr.idPreventivo = -1
         Using f As New frmPreventivoRiga(ds.RighePreventivi, dr)
             Assert.Equal(30D, f.dgbTotRigaScontata.AsDecimal)
             f.prcRicarico.Percentuale1 = 10D
