@@ -45,7 +45,12 @@ Module MainMod
     ''' <summary>Opens the product's site, followed by APath, in the user's browser.</summary>
     Friend Sub OpenSitoGespre(ByVal APath As String)
         Try
-            Process.Start(AziendaListinoGespreURL & APath)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                ' Mono's shell-execute of a URL finds the desktop's opener but does not run it.
+                Process.Start("xdg-open", AziendaListinoGespreURL & APath)
+            Else
+                Process.Start(AziendaListinoGespreURL & APath)
+            End If
         Catch ex As Exception
             GeneralMsg(ex.Message)
         End Try
