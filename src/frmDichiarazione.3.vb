@@ -318,6 +318,8 @@ Partial Public Class frmDichiarazione
                 ' application associated with its type.
                 .UseShellExecute = True
             End With
+            ' Mono's shell-execute finds the desktop's opener but does not run it: it is named.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then startInfo = New ProcessStartInfo("xdg-open", startInfo.FileName)
             Process.Start(startInfo)
 
         Catch ex
@@ -341,6 +343,8 @@ Partial Public Class frmDichiarazione
                 .FileName = FileAllegatoTextBox.Text
                 .UseShellExecute = True
             End With
+            ' Mono's shell-execute finds the desktop's opener but does not run it: it is named.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then startInfo = New ProcessStartInfo("xdg-open", startInfo.FileName)
             Process.Start(startInfo)
 
         Catch ex
