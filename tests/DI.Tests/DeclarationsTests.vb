@@ -13,9 +13,8 @@ Public Class DeclarationsTests
         DeltaLib.ExecuteScalarSQL("INSERT INTO Azienda(Denominazione, Indirizzo, Citta, Provincia, CAP, CodiceFiscale, IVA) " &
                                   "VALUES('Impianti Rossi', 'Via Po 1', 'Torino', 'TO', '10100', 'RSSMRA70A01L219X', '01234567890')", MainMod.cnnGespre, Nothing)
         MainMod.Azienda = New AziendaAnag
-        ' TestEnv's UpdateRelease leaves its log open until collected; frmMain's Shown opens it again.
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
+        ' frmMain's Shown opens UpdateRelease's log again, as TestEnv did.
+        File.Delete(Path.Combine(Application.StartupPath, "UpdateDB.log"))
         Main = New frmMain
         Main.Show()
     End Sub
@@ -221,6 +220,27 @@ Public Class DeclarationsTests
         Assert.Equal("Importazione terminata con successo.", Msgs.Last())
         Assert.Equal({"Interruttore", "Presa", "Cavo"}, f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Descrizione").Value)))
         Assert.Equal("Bianchi Mario", f.CommittenteTextBox.Text)
+        f.btnNextNumber.PerformClick()
+        f.dgbNumero.DataBindings(0).WriteValue()
+        f.tsbSave.PerformClick()
+        Assert.Equal("Importazione terminata con successo.", Msgs.Last())
+        Assert.Equal(6L, DeltaLib.ExecuteScalarSQL("SELECT COUNT(*) FROM DichProdotti", MainMod.cnnGespre, Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub AttachedFile_OpenedAndPrintedThroughTheShell()
+        Dim log As String = Path.GetTempFileName(), doc As String = Path.GetTempFileName()
+        Environment.SetEnvironmentVariable("DI_SHELL_LOG", log)
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "shell")) & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim f As frmDichiarazione = NewDich()
+        f.tsbPrint.PerformClick()
+        Enter(f.FileAllegatoTextBox, doc)
+        f.btnOpenDoc.PerformClick()
+        f.btnPrintFileAllegato.PerformClick()
+        Threading.Thread.Sleep(500)
+        Assert.True(2 = File.ReadAllLines(log).Count(Function(l) l.Contains(doc)), String.Join("|", Msgs))
+        f.tsbSave.PerformClick()
+        Assert.Equal(doc, DeltaLib.ExecuteScalarSQL("SELECT FileAllegato FROM Dichiarazioni", MainMod.cnnGespre, Nothing))
     End Sub
 
 End Class
