@@ -162,6 +162,11 @@ Public Class DeclarationsTests
         For Each word As String In {"Bianchi Mario", "Verdi Srl", "Impianto elettrico", "Interruttore", "Presa", "Cavo"}
             Assert.Contains(word, Printed)
         Next
+
+        f.tsbClose.PerformClick()
+        list.Activate()
+        list.tsbDelete.PerformClick()
+        Assert.Equal(0L, DeltaLib.ExecuteScalarSQL("SELECT COUNT(*) FROM DichProdotti", MainMod.cnnGespre, Nothing))
     End Sub
 
     <Fact>
