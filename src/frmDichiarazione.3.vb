@@ -319,7 +319,7 @@ Partial Public Class frmDichiarazione
                 .UseShellExecute = True
             End With
             ' Mono's shell-execute finds the desktop's opener but does not run it: it is named.
-            If Environment.OSVersion.Platform = PlatformID.Unix Then startInfo = New ProcessStartInfo("xdg-open", startInfo.FileName)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then startInfo = New ProcessStartInfo("xdg-open", """" & startInfo.FileName & """")
             Process.Start(startInfo)
 
         Catch ex
@@ -344,7 +344,7 @@ Partial Public Class frmDichiarazione
                 .UseShellExecute = True
             End With
             ' Mono's shell-execute finds the desktop's opener but does not run it: it is named.
-            If Environment.OSVersion.Platform = PlatformID.Unix Then startInfo = New ProcessStartInfo("xdg-open", startInfo.FileName)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then startInfo = New ProcessStartInfo("xdg-open", """" & startInfo.FileName & """")
             Process.Start(startInfo)
 
         Catch ex
