@@ -192,7 +192,11 @@ Public Class Cliente
             NoteTextBox.Text = CliRow.Item("Nota").ToString
         End If
         ' Commits the text box values into the bound header row, so the row that CurrentTesta
-        ' returns matches what the panel now shows.
+        ' returns matches what the panel now shows. Mono's EndCurrentEdit does not read the
+        ' controls back, so the panel's bindings write their values first.
+        For Each b As Binding In Me.CMTesta.Bindings
+            If Me.Contains(b.Control) Then b.WriteValue()
+        Next
         Me.CMTesta.EndCurrentEdit()
         btnLoadCliente.Enabled = False
         btnRefreshCliente.Enabled = False
