@@ -84,6 +84,13 @@ Public Class CustomersTests
         t.Text = text
     End Sub
 
+    ''' <summary>A name typed into the panel's combo: Mono raises TextChanged for typed keys only, not for Text set by code.</summary>
+    Private Shared Sub TypeName(ByVal c As Cliente, ByVal name As String)
+        c.cmbCliente.Focus()
+        c.cmbCliente.Text = name
+        Fire(c.cmbCliente, "OnTextChanged", EventArgs.Empty)
+    End Sub
+
     Private Shared Function Answer(ByVal result As DialogResult, Optional ByVal shown As List(Of String) = Nothing) As Action(Of Form)
         Return Sub(f)
                    If shown IsNot Nothing Then shown.Add(MessageText(f))
@@ -173,20 +180,27 @@ Public Class CustomersTests
 
     <Fact>
     Public Sub NewQuote_ClientePanel_LoadsAddsAndUpdatesTheCustomer()
-        Dim fc As frmClienti = OpenClienti()
-        WithDialogs(Sub() fc.tsbAdd.PerformClick(), Save("Rossi Srl", "Roma"))
         Main.PreventiviToolStripMenuItem1.PerformClick()
         Application.DoEvents()
         Dim fp As frmPreventivo = Main.MdiChildren.OfType(Of frmPreventivo)().Single()
+        ' The list opened later loads its own DataCliente; its save makes the open quote rebind to it.
+        Dim fc As frmClienti = OpenClienti()
+        WithDialogs(Sub() fc.tsbAdd.PerformClick(), Save("Rossi Srl", "Roma"))
+        Assert.Same(MainMod.OCliente.DTClienti, fp.ctrlCliente.cmbCliente.DataSource)
+        fp.Activate()
+        fp.tsbClienti.PerformClick()
+        Application.DoEvents()
         Dim c As Cliente = fp.ctrlCliente
         Dim testa As DataRow = c.CurrentTesta
 
-        c.cmbCliente.Text = "Rossi Srl"
+        TypeName(c, "Rossi Srl")
         c.btnLoadCliente.PerformClick()
         Assert.Equal("Roma", testa("Citta"))
 
-        c.cmbCliente.Text = "Verdi Snc"
-        c.CittaTextBox.Text = "Napoli"
+        TypeName(c, "Verdi Snc")
+        TypeIn(c.CittaTextBox, "Napoli")
+        c.btnRefreshCliente.Focus()
+        Assert.Equal("NEW", c.btnRefreshCliente.Tag)
         WithDialogs(Sub() c.btnRefreshCliente.PerformClick(), Answer(DialogResult.Yes))
         Assert.Equal("Napoli", Scalar("SELECT Citta FROM Clienti WHERE Denominazione='Verdi Snc'"))
         Assert.Equal("Verdi Snc", c.cmbCliente.Text)
@@ -194,7 +208,10 @@ Public Class CustomersTests
         Application.DoEvents()
         Assert.Contains("Verdi Snc", fc.dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
 
-        c.CittaTextBox.Text = "Bari"
+        fp.Activate()
+        TypeIn(c.CittaTextBox, "Bari")
+        c.btnRefreshCliente.Focus()
+        Assert.Equal("MOD", c.btnRefreshCliente.Tag)
         WithDialogs(Sub() c.btnRefreshCliente.PerformClick(), Answer(DialogResult.Yes))
         Assert.Equal("Bari", Scalar("SELECT Citta FROM Clienti WHERE Denominazione='Verdi Snc'"))
         Assert.Equal("Bari", MainMod.OCliente.DTClienti.Select("Denominazione='Verdi Snc'")(0)("Citta"))
