@@ -20,10 +20,8 @@ Public Class CustomersTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In Main.MdiChildren
-            f.Hide()
-        Next
-        Main.Hide()
+        ' Disposed, not closed: closing frmMain releases the connections and ends the application.
+        Main.Dispose()
     End Sub
 
     Private Shared Function Scalar(ByVal sql As String) As Object
