@@ -195,7 +195,11 @@ Public Class CustomersTests
         c.btnLoadCliente.PerformClick()
         Assert.Equal("Roma", testa("Citta"))
 
+        ' A name not in the list: the same button empties the panel and the header.
         TypeName(c, "Verdi Snc")
+        Assert.Equal("Svuota i dati cliente", c.btnLoadCliente.Text)
+        c.btnLoadCliente.PerformClick()
+        Assert.Equal("", testa("Citta"))
         TypeIn(c.CittaTextBox, "Napoli")
         c.btnRefreshCliente.Focus()
         Assert.Equal("NEW", c.btnRefreshCliente.Tag)
