@@ -16,12 +16,11 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' UpdateRelease leaves its log file open until collected; the program makes one per run, the tests
-    ''' one per start and one more in frmMain_Shown.
+    ''' UpdateRelease leaves its log file open; the program makes one per run, the tests one per start
+    ''' and one more in frmMain_Shown, so the open one is unlinked first.
     ''' </summary>
     Private Shared Sub FreeUpdateLog()
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
+        File.Delete(Path.Combine(Application.StartupPath, "UpdateDB.log"))
     End Sub
 
     Private Shared Sub Pump()
@@ -198,6 +197,21 @@ Public Class StartTests
         Run(Sub() list.tsbAdd.PerformClick())
         Assert.Single(f.MdiChildren.OfType(Of frmPreventivo)())
         Run(Sub() f.ChiudiTuttoToolStripMenuItem.PerformClick(), DialogResult.No)
+    End Sub
+
+    <Fact>
+    Public Sub GespreSuInternet_ReachesTheBrowserWithTheSite()
+        Dim log As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".log")
+        Dim shell As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "shell"))
+        Environment.SetEnvironmentVariable("DI_SHELL_LOG", log)
+        Environment.SetEnvironmentVariable("PATH", shell & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim f As frmMain = Main()
+        Run(Sub() f.GespreSuInternetToolStripMenuItem.PerformClick())
+        For i As Integer = 1 To 50
+            If File.Exists(log) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal(DI.My.Resources.Idem.GespreURL, File.ReadAllText(log).Trim())
     End Sub
 
 End Class

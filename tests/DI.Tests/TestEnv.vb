@@ -14,6 +14,10 @@ Friend Module TestEnv
             File.Copy(f, Path.Combine(dst, Path.GetFileName(f)))
         Next
         AppDomain.CurrentDomain.SetData("DataDirectory", dst)
+        MainMod.AziendaListinoLogoBig = DI.My.Resources.Idem.LogoBig
+        MainMod.AziendaListinoLogoSmall = DI.My.Resources.Idem.LogoSmall
+        MainMod.AziendaListinoRagSoc = DI.My.Resources.Idem.RagioneSociale
+        MainMod.AziendaListinoGespreURL = DI.My.Resources.Idem.GespreURL
         MainMod.Tema = New Theme With {.BackColor1 = Color.WhiteSmoke, .BackColor2 = Color.LightSkyBlue,
                                        .BackColorMDI1 = Color.WhiteSmoke, .BackColorMDI2 = Color.LightSteelBlue}
         MainMod.cnnGespre = New SQLiteConnection(MainMod.CfgValues.GetValueString("GespreConnection", "") & ";foreign keys=true;")
