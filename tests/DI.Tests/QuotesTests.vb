@@ -1,0 +1,194 @@
+Imports System.Data.SQLite
+Imports System.Reflection
+
+''' <summary>
+''' The quotes as a user works them through frmMain: the list, the quote tab, its rows, the price list,
+''' duplicates and conversions, prints, Excel and XML.
+''' </summary>
+Public Class QuotesTests
+
+    Private Shared Main As frmMain
+
+    Public Sub New()
+        ' The release log left open by an earlier start is let go before the next start opens it.
+        GC.Collect() : GC.WaitForPendingFinalizers()
+        MainMod.DBRelease = 0
+        TestEnv.Start()
+        GC.Collect() : GC.WaitForPendingFinalizers()
+        If Main Is Nothing Then
+            Main = DI.My.MyProject.Forms.frmMain
+            Main.Show()
+            Application.DoEvents()
+        End If
+        UseSample()
+    End Sub
+
+    ''' <summary>Answers the modal forms (message boxes, dialogs) in the order they open, keeping their texts.</summary>
+    Private Class Answers
+        Implements IDisposable
+        Private ReadOnly T As New Timer With {.Interval = 100}
+        Private ReadOnly Q As New Queue(Of Action(Of Form))
+        Private ReadOnly Seen As New HashSet(Of Form)
+        Friend ReadOnly Texts As New List(Of String)
+
+        Sub New(ParamArray replies As Action(Of Form)())
+            For Each r As Action(Of Form) In replies : Q.Enqueue(r) : Next
+            AddHandler T.Tick, AddressOf Tick
+            T.Start()
+        End Sub
+
+        Private Sub Tick(sender As Object, e As EventArgs)
+            Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not Seen.Contains(x))
+            If f Is Nothing Then Return
+            Seen.Add(f)
+            Dim fi As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Texts.Add(If(fi IsNot Nothing, CStr(fi.GetValue(f)), f.GetType.Name))
+            Dim act As Action(Of Form) = If(Q.Count = 0, Sub(x) x.Close(), Q.Dequeue())
+            ' Run after this tick returns: Mono's timer does not tick again inside its own handler,
+            ' and the answer may open the next dialog.
+            f.BeginInvoke(New MethodInvoker(Sub()
+                                                Try
+                                                    act(f)
+                                                Catch ex As Exception
+                                                    Texts.Add(ex.Message)
+                                                    f.Close()
+                                                End Try
+                                            End Sub))
+        End Sub
+
+        Friend ReadOnly Property Pending As Integer
+            Get
+                Return Q.Count
+            End Get
+        End Property
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            T.Dispose()
+        End Sub
+    End Class
+
+    ''' <summary>Runs a user's step, answering what it opens; returns the texts of the message boxes and dialogs seen.</summary>
+    Private Shared Function Run(act As Action, ParamArray replies As Action(Of Form)()) As List(Of String)
+        Using a As New Answers(replies)
+            act()
+            Application.DoEvents()
+            Assert.Equal(0, a.Pending)
+            Return a.Texts
+        End Using
+    End Function
+
+    Private Shared ReadOnly Yes As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
+    Private Shared ReadOnly No As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.No
+    Private Shared ReadOnly Ok As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.OK
+    Private Shared ReadOnly Cancel As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
+
+    ''' <summary>The row dialog filled in as a user types it, then OK.</summary>
+    Private Shared Function Riga(desc As String, qta As Decimal, prezzo As Decimal, Optional codiceF5 As String = Nothing) As Action(Of Form)
+        Return Sub(f)
+                   Dim r As frmPreventivoRiga = CType(f, frmPreventivoRiga)
+                   If codiceF5 IsNot Nothing Then
+                       r.CodiceTextBox.Text = codiceF5
+                       r.btnCercaCodice.PerformClick()
+                   Else
+                       r.DescrizioneTextBox.Text = desc
+                       r.dgbPrezzo.AsDecimal = prezzo
+                   End If
+                   r.dgbQta.AsDecimal = qta
+                   r.btnOK.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>The file dialog answered with a path typed into its name box.</summary>
+    Private Shared Function FileName(path As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim all As New List(Of Control)
+                   Dim walk As Action(Of Control) = Nothing
+                   walk = Sub(c)
+                              all.Add(c)
+                              For Each x As Control In c.Controls : walk(x) : Next
+                          End Sub
+                   walk(f)
+                   all.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   all.OfType(Of Button).First(Function(b) b.Text.Contains("Save") OrElse b.Text.Contains("Open")).PerformClick()
+               End Sub
+    End Function
+
+    Private Shared Sub UseSample()
+        Dim file As String = Path.Combine(CStr(AppDomain.CurrentDomain.GetData("DataDirectory")), "Listino.MDB")
+        If MainMod.cnnListino.State <> ConnectionState.Closed Then MainMod.cnnListino.Close()
+        IO.File.Delete(file)
+        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not IO.File.Exists(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql"))
+            d = d.Parent
+        End While
+        Using c As New SQLiteConnection("Data Source=" & file)
+            c.Open()
+            Using cmd As New SQLiteCommand(IO.File.ReadAllText(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql")), c)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Scalar(sql As String) As Object
+        Return DeltaLib.ExecuteScalarSQL(sql, MainMod.cnnGespre, Nothing)
+    End Function
+
+    Private Shared Sub Menu(name As String)
+        CType(Main.GetType.GetField("_" & name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Main), ToolStripMenuItem).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Docs(Of T As Form)() As List(Of T)
+        Return Main.MdiChildren.OfType(Of T)().ToList()
+    End Function
+
+    ''' <summary>Closes every tab, answering No to any save question.</summary>
+    Private Shared Sub CloseTabs()
+        Using a As New Answers(No, No, No, No, No, No)
+            For Each f As Form In Main.MdiChildren : f.Close() : Next
+        End Using
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A new quote from the menu, its customer typed in, and three rows: two typed, one looked up with F5.</summary>
+    Private Shared Function NewQuote(cliente As String) As frmPreventivo
+        Menu("PreventiviToolStripMenuItem1")
+        Dim q As frmPreventivo = CType(Main.ActiveMdiChild, frmPreventivo)
+        q.ctrlCliente.cmbCliente.Text = cliente
+        q.ctrlCliente.CittaTextBox.Text = "Roma"
+        ' Leaving the fields writes them to the quote.
+        q.ctrlCliente.cmbCliente.DataBindings("Text").WriteValue()
+        q.ctrlCliente.CittaTextBox.DataBindings("Text").WriteValue()
+        ' Under Mono the dialog's own OK still asks "save this row?" before closing: Yes.
+        Using a As New Answers(Riga("Posa", 2D, 10D), Yes, Riga("Quadro", 1D, 100D), Yes, Riga(Nothing, 3D, 0D, "TUB010"), Yes)
+            q.tsbAddRiga.PerformClick()
+            q.tsbAddRiga.PerformClick()
+            q.tsbAddRiga.PerformClick()
+            Assert.Equal(0, a.Pending)
+        End Using
+        Return q
+    End Function
+
+    <Fact>
+    Public Sub TwoQuotes_SavedWithTheirTotals_ListedUnderTheirYear()
+        CloseTabs()
+        Dim q1 As frmPreventivo = NewQuote("Rossi Srl")
+        ' 2 x 10 + 1 x 100 + 3 x 1.95, 22% VAT on the typed rows (the quote's default) and the list's.
+        Assert.Equal(125.85D, q1.DataDoc.DSDoc.Tables(0).Rows(0)("TotaleNetto"))
+        Assert.Empty(Run(Sub() q1.tsbSave.PerformClick()))
+        Dim q2 As frmPreventivo = NewQuote("Bianchi")
+        Assert.Empty(Run(Sub() q2.tsbSave.PerformClick()))
+        Assert.Equal(2L, Scalar("SELECT COUNT(*) FROM Preventivi WHERE Anno=" & Now.Year))
+        Assert.Equal(6L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
+        Assert.Equal(2L, Scalar("SELECT MAX(Numero) FROM Preventivi"))
+        Assert.Equal(125.85D, CDec(Scalar("SELECT TotaleNetto FROM Preventivi WHERE Numero=2")))
+
+        Menu("ListaPreventiviToolStripMenuItem")
+        Dim l As frmPreventiviList = Docs(Of frmPreventiviList)().Single
+        l.Activate() : Application.DoEvents()
+        Assert.Equal(CStr(Now.Year), l.tsbAnno.Text)
+        Assert.Equal(2, l.dgv.Rows.Count)
+        CloseTabs()
+    End Sub
+
+End Class
