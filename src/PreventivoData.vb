@@ -50,6 +50,7 @@ Partial Friend Class PreventivoData
                         ' are on.
                         DTTesta.AddPreventiviRow(Now.Year, Me.NextNumDoc(Now.Year), Now.Date, DateAdd(DateInterval.Month, 1, Now.Date), String.Empty, String.Empty, String.Empty, String.Empty, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, Decimal.Zero, Decimal.Zero, True, True, True)
                     End If
+                    RSTmp.Close()
                     DeltaLib.SQLiteConnectionClose(SelCnn)
                 Else
                     DTTesta.AddPreventiviRow(Now.Year, Me.NextNumDoc(Now.Year), Now.Date, DateAdd(DateInterval.Month, 1, Now.Date), String.Empty, String.Empty, String.Empty, String.Empty, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, Decimal.Zero, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, Decimal.Zero, Decimal.Zero, True, True, True)
