@@ -64,6 +64,11 @@ Public Class QuotesTests
 
         Public Sub Dispose() Implements IDisposable.Dispose
             T.Dispose()
+            ' The program does not dispose its dialogs; Mono's finalizer would, on a thread without GDI+.
+            Application.DoEvents()
+            For Each f As Form In Seen
+                If Not f.IsDisposed Then f.Dispose()
+            Next
         End Sub
     End Class
 
@@ -188,6 +193,71 @@ Public Class QuotesTests
         l.Activate() : Application.DoEvents()
         Assert.Equal(CStr(Now.Year), l.tsbAnno.Text)
         Assert.Equal(2, l.dgv.Rows.Count)
+        CloseTabs()
+    End Sub
+
+    Private Shared Function List() As frmPreventiviList
+        Menu("ListaPreventiviToolStripMenuItem")
+        Dim l As frmPreventiviList = Docs(Of frmPreventiviList)().Single
+        l.Activate() : Application.DoEvents()
+        Return l
+    End Function
+
+    <Fact>
+    Public Sub Reopened_ChangedAndSaved_CloseAsks_CancelKeepsTheTab_YesSaves()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Run(Sub() q.tsbSave.PerformClick())
+        Dim id As Integer = q.IDDoc
+        q.Close() : Application.DoEvents()
+
+        Dim l As frmPreventiviList = List()
+        l.tsbOpen.PerformClick() : Application.DoEvents()
+        q = Docs(Of frmPreventivo)().Single
+        Assert.Equal(id, q.IDDoc)
+        Assert.Equal(3, q.dgv.Rows.Count)
+        ' Opening it again brings the same tab forward.
+        l.Activate() : l.tsbOpen.PerformClick() : Application.DoEvents()
+        Assert.Single(Docs(Of frmPreventivo)())
+
+        q.txtTitolo.Text = "Impianto"
+        q.txtTitolo.DataBindings("Text").WriteValue()
+        Assert.Contains("Vuoi salvare il Preventivo", Run(Sub() q.Close(), Cancel).Single)
+        Assert.False(q.IsDisposed)
+        Assert.Contains("Vuoi salvare il Preventivo", Run(Sub() q.Close(), Yes).Single)
+        Assert.True(q.IsDisposed)
+        Assert.Equal("Impianto", Scalar("SELECT Titolo FROM Preventivi WHERE ID=" & id))
+        CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub ListDelete_Asks_RefusesAnOpenQuote_DeletesTheQuoteWithItsRows()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Run(Sub() q.tsbSave.PerformClick())
+        Dim l As frmPreventiviList = List()
+        Dim said As List(Of String) = Run(Sub() l.tsbDelete.PerformClick(), Yes, Ok)
+        Assert.Contains("Eliminare il Preventivo", said(0))
+        Assert.Contains("già aperto", said(1))
+        Assert.Equal(3L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
+
+        q.Close() : Application.DoEvents()
+        l.Activate() : Application.DoEvents()
+        Run(Sub() l.tsbDelete.PerformClick(), No)
+        Assert.Equal(1, l.dgv.Rows.Count)
+        Run(Sub() l.tsbDelete.PerformClick(), Yes)
+        Assert.Equal(0, l.dgv.Rows.Count)
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Preventivi"))
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
+        CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub WithoutACustomer_TheQuoteIsRefused()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("")
+        Assert.Equal("Inserire o selezionare un nome di cliente valido.", Run(Sub() q.tsbSave.PerformClick(), Ok).Single)
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Preventivi"))
         CloseTabs()
     End Sub
 
