@@ -161,7 +161,7 @@ Public Class QuotesTests
         Dim q As frmPreventivo = CType(Main.ActiveMdiChild, frmPreventivo)
         q.ctrlCliente.cmbCliente.Text = cliente
         q.ctrlCliente.CittaTextBox.Text = "Roma"
-        ' Leaving the fields writes them to the quote.
+        ' Leaving the fields writes them to the quote (Mono's save does not take them from the controls).
         q.ctrlCliente.cmbCliente.DataBindings("Text").WriteValue()
         q.ctrlCliente.CittaTextBox.DataBindings("Text").WriteValue()
         ' Under Mono the dialog's own OK still asks "save this row?" before closing: Yes.
@@ -221,7 +221,6 @@ Public Class QuotesTests
         Assert.Single(Docs(Of frmPreventivo)())
 
         q.txtTitolo.Text = "Impianto"
-        q.txtTitolo.DataBindings("Text").WriteValue()
         Assert.Contains("Vuoi salvare il Preventivo", Run(Sub() q.Close(), Cancel).Single)
         Assert.False(q.IsDisposed)
         Assert.Contains("Vuoi salvare il Preventivo", Run(Sub() q.Close(), Yes).Single)
@@ -258,6 +257,99 @@ Public Class QuotesTests
         Dim q As frmPreventivo = NewQuote("")
         Assert.Equal("Inserire o selezionare un nome di cliente valido.", Run(Sub() q.tsbSave.PerformClick(), Ok).Single)
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Preventivi"))
+        CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub Duplicated_AsQuote_AsInvoice_AsDeclaration_OpenWithItsCustomerAndRows()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Run(Sub() q.tsbSave.PerformClick())
+
+        Assert.Contains("Vuoi duplicare", Run(Sub() q.ComePreventivoToolStripMenuItem.PerformClick(), Yes).Single)
+        Dim copy As frmPreventivo = Docs(Of frmPreventivo)().Last
+        Assert.NotSame(q, copy)
+        Assert.Empty(Run(Sub() copy.tsbSave.PerformClick()))
+        Assert.Equal(2L, Scalar("SELECT Numero FROM Preventivi WHERE ID=" & copy.IDDoc))
+        Assert.Equal(6L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
+
+        Assert.Contains("nuova fattura", Run(Sub() q.ComeFatturaToolStripMenuItem.PerformClick(), Yes).Single)
+        Dim f As frmFattura = Docs(Of frmFattura)().Single
+        Dim fds As DataSet = f.DataDoc.DSDoc
+        Assert.Equal("Rossi Srl", fds.Tables(0).Rows(0)("Denominazione"))
+        Assert.Equal("Roma", fds.Tables(0).Rows(0)("Citta"))
+        Assert.Equal({"Posa", "Quadro", "Tubo multistrato 16 mm"}, fds.Tables(1).Select("", "idRiga").Select(Function(r) CStr(r("Descrizione"))))
+
+        Assert.Contains("nuova dichiarazione", Run(Sub() q.ComeDichiarazioneToolStripMenuItem.PerformClick(), Yes).Single)
+        Dim d As frmDichiarazione = Docs(Of frmDichiarazione)().Single
+        Dim dds As DataSet = d.DataDoc.DSDoc
+        Assert.Equal("Rossi Srl", dds.Tables(0).Rows(0)("Denominazione"))
+        Assert.Equal(3, dds.Tables(1).Rows.Count)
+        CloseTabs()
+    End Sub
+
+    ''' <summary>The preview's text (the stand-in viewer writes out what the report was given), then closed.</summary>
+    Private Shared Function Preview(seen As List(Of String)) As Action(Of Form)
+        Return Sub(f)
+                   seen.Add(f.Controls.Find("RV", True).Single.Controls(0).Text)
+                   f.Close()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub Printed_ExportedToExcelAndXml_TheXmlImportedIntoANewQuote()
+        CloseTabs()
+        ' The reports beside the program, as the build puts them.
+        Dim rep As String = Path.Combine(Application.StartupPath, "Reports")
+        Directory.CreateDirectory(rep)
+        For Each r As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports"))
+            File.Copy(r, Path.Combine(rep, Path.GetFileName(r)), True)
+        Next
+        ' The company row that activation writes, read for the reports' header.
+        Using cmd As New SQLiteCommand("INSERT INTO Azienda (Denominazione, Indirizzo, Citta, Provincia, CAP, CodiceFiscale, IVA) VALUES ('Elettro Sud', 'Via Po 1', 'Napoli', 'NA', '80100', 'CF', '01234567890')", MainMod.cnnGespre)
+            MainMod.cnnGespre.Open()
+            cmd.ExecuteNonQuery()
+            MainMod.cnnGespre.Close()
+        End Using
+        MainMod.Azienda = New AziendaAnag
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Run(Sub() q.tsbSave.PerformClick())
+
+        Dim pages As New List(Of String)
+        q.tsbStampa.PerformClick()
+        q.chkStampaIVA.Checked = False : q.chkStampaCodice.Checked = False
+        Run(Sub() q.btnStampa.PerformClick(), Preview(pages))
+        q.chkStampaPrezzi.Checked = False : q.chkStampaIVA.Checked = True
+        Run(Sub() q.btnStampa.PerformClick(), Preview(pages))
+        Run(Sub() q.btnStampaListaConPrezzi.PerformClick(), Preview(pages))
+        Assert.Contains("Preventivo2B.rdlc", pages(0))
+        Assert.Contains("Rossi Srl", pages(0))
+        Assert.Contains("Tubo multistrato 16 mm", pages(0))
+        Assert.Contains("Preventivo1B_N.rdlc", pages(1))
+        Assert.Contains("PrevLista1.rdlc", pages(2))
+
+        Run(Sub() q.tbsExportExcel.PerformClick())
+        Dim xls As String = Directory.GetFiles(Path.GetTempPath(), "Excel_*.tsv").Select(Function(x) New FileInfo(x)).OrderBy(Function(x) x.LastWriteTime).Last.FullName
+        Assert.Contains("Quadro", File.ReadAllText(xls))
+
+        Dim xml As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".xml")
+        Dim said As List(Of String) = Run(Sub() q.tsbEsporta.PerformClick(), Yes, FileName(xml), Ok)
+        Assert.Contains("Esportazione terminata", said(2))
+        Assert.Contains("Quadro", File.ReadAllText(xml))
+
+        Menu("PreventiviToolStripMenuItem1")
+        Dim n As frmPreventivo = CType(Main.ActiveMdiChild, frmPreventivo)
+        said = Run(Sub() n.tsbImporta.PerformClick(), Yes, FileName(xml), Ok)
+        Assert.Contains("Importazione terminata", said(2))
+        Assert.Equal("Rossi Srl", n.ctrlCliente.Denominazione)
+        Assert.Equal(3, n.dgv.Rows.Count)
+        ' Imported into the same archive, it keeps the exported number until the next free one is taken.
+        Assert.Contains("già presenti", Run(Sub() n.tsbSave.PerformClick(), Ok).Single)
+        n.tsbDati.PerformClick()
+        n.btnNextNumber.PerformClick()
+        Assert.Empty(Run(Sub() n.tsbSave.PerformClick()))
+        Assert.Equal(2L, Scalar("SELECT Numero FROM Preventivi WHERE ID=" & n.IDDoc))
+        Assert.Equal(6L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
         CloseTabs()
     End Sub
 
