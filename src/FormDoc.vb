@@ -87,6 +87,9 @@ Partial Public Class FormDoc
     ''' Commits the header edit before the row edit. Both CMTesta and CMRighe must be set.
     ''' </summary>
     Protected Friend Sub EndEdit()
+        ' Mono's EndCurrentEdit does not first take the bound controls' values as .NET's does: a
+        ' title typed and then Salva, or the next free number, would not be saved.
+        For Each b As Binding In CMTesta.Bindings : b.WriteValue() : Next
         CMTesta.EndCurrentEdit()
         CMRighe.EndCurrentEdit()
     End Sub

@@ -911,8 +911,6 @@ Public Class frmPreventivo
 
     Private Sub btnNextNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNextNumber.Click
         dgbNumero.AsInt32 = DD.NextFreeNumber(dgbAnno.AsInt32)
-        ' Mono's EndCurrentEdit does not take a value set in code from the control, as .NET's does.
-        dgbNumero.DataBindings("AsInt32").WriteValue()
     End Sub
 
     Private Sub ComePreventivoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComePreventivoToolStripMenuItem.Click
