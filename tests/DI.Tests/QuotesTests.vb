@@ -161,9 +161,8 @@ Public Class QuotesTests
         Dim q As frmPreventivo = CType(Main.ActiveMdiChild, frmPreventivo)
         q.ctrlCliente.cmbCliente.Text = cliente
         q.ctrlCliente.CittaTextBox.Text = "Roma"
-        ' Leaving the fields writes them to the quote (Mono's save does not take them from the controls).
+        ' Leaving the customer box writes it to the quote.
         q.ctrlCliente.cmbCliente.DataBindings("Text").WriteValue()
-        q.ctrlCliente.CittaTextBox.DataBindings("Text").WriteValue()
         ' Under Mono the dialog's own OK still asks "save this row?" before closing: Yes.
         Using a As New Answers(Riga("Posa", 2D, 10D), Yes, Riga("Quadro", 1D, 100D), Yes, Riga(Nothing, 3D, 0D, "TUB010"), Yes)
             q.tsbAddRiga.PerformClick()
@@ -285,6 +284,49 @@ Public Class QuotesTests
         Dim dds As DataSet = d.DataDoc.DSDoc
         Assert.Equal("Rossi Srl", dds.Tables(0).Rows(0)("Denominazione"))
         Assert.Equal(3, dds.Tables(1).Rows.Count)
+        CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub Rows_FromThePriceList_Moved_Deleted_HeaderVatApplied_ANewQuoteTakesTheNewestDefaults()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        q.txtTitolo.Text = "Impianto"
+        Run(Sub() q.tsbSave.PerformClick())
+        Assert.Equal("Impianto", Scalar("SELECT Titolo FROM Preventivi"))
+        Assert.True(MainMod.CfgValues.GetValueBoolean("OnNewDocCopy", True))
+
+        Menu("ApriListinoToolStripMenuItem")
+        Dim l As frmListino = Docs(Of frmListino)().Single
+        l.Activate() : Application.DoEvents()
+        l.txtCerca.Text = "tubo"
+        l.btnCerca.PerformClick()
+        Dim lt As DataTable = CType(l.dgv.DataSource, BindingSource).List.Cast(Of DataRowView)().First.Row.Table
+        lt.Select("Codice='TUB020'")(0)("Seleziona") = True
+        Run(Sub() l.tsbCopiaArticoli.PerformClick())
+        Dim righe As DataTable = q.DataDoc.DSDoc.Tables(1)
+        Assert.Equal(4, righe.Select().Length)
+        Assert.Contains("già presenti", Run(Sub() l.tsbCopiaArticoli.PerformClick(), Ok).Single)
+
+        ' The last row up, then deleted: the rows keep 1..3.
+        q.CMRighe.Position = 3
+        q.tsbRigaUp.PerformClick()
+        Assert.Equal("TUB020", righe.Select("idRiga=3")(0)("Codice"))
+        q.CMRighe.Position = 2
+        q.tsbDelRiga.PerformClick()
+        Assert.Equal({1, 2, 3}, righe.Select("", "idRiga").Select(Function(r) CInt(r("idRiga"))))
+
+        q.tsbVarie.PerformClick()
+        q.dgbPercIVARiga.AsDecimal = 22D
+        Assert.Equal("Preventivo ricalcolato.", Run(Sub() q.btnApplicaIVA.PerformClick(), Ok).Single)
+        Assert.Equal(CDec(q.DataDoc.DSDoc.Tables(0).Rows(0)("TotaleNetto")) * 1.22D, CDec(q.DataDoc.DSDoc.Tables(0).Rows(0)("TotaleIvato")))
+
+        ' A new quote takes the newest quote's title.
+        Menu("PreventiviToolStripMenuItem1")
+        Dim n As frmPreventivo = CType(Main.ActiveMdiChild, frmPreventivo)
+        Assert.Equal("Impianto", n.txtTitolo.Text)
+        Assert.Equal(2, n.dgbNumero.AsInt32)
+        Assert.Equal(Now.Date, n.dtpData.Value.Date)
         CloseTabs()
     End Sub
 
