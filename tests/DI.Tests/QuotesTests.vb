@@ -1,0 +1,398 @@
+Imports System.Data.SQLite
+Imports System.Reflection
+
+''' <summary>
+''' The quotes as a user works them through frmMain: the list, the quote tab, its rows, the price list,
+''' duplicates and conversions, prints, Excel and XML.
+''' </summary>
+Public Class QuotesTests
+
+    Private Shared Main As frmMain
+
+    Public Sub New()
+        ' The release log left open by an earlier start is let go before the next start opens it.
+        GC.Collect() : GC.WaitForPendingFinalizers()
+        MainMod.DBRelease = 0
+        TestEnv.Start()
+        GC.Collect() : GC.WaitForPendingFinalizers()
+        If Main Is Nothing Then
+            Main = DI.My.MyProject.Forms.frmMain
+            Main.Show()
+            Application.DoEvents()
+        End If
+        UseSample()
+    End Sub
+
+    ''' <summary>Answers the modal forms (message boxes, dialogs) in the order they open, keeping their texts.</summary>
+    Private Class Answers
+        Implements IDisposable
+        Private ReadOnly T As New Timer With {.Interval = 100}
+        Private ReadOnly Q As New Queue(Of Action(Of Form))
+        Private ReadOnly Seen As New HashSet(Of Form)
+        Friend ReadOnly Texts As New List(Of String)
+
+        Sub New(ParamArray replies As Action(Of Form)())
+            For Each r As Action(Of Form) In replies : Q.Enqueue(r) : Next
+            AddHandler T.Tick, AddressOf Tick
+            T.Start()
+        End Sub
+
+        Private Sub Tick(sender As Object, e As EventArgs)
+            Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not Seen.Contains(x))
+            If f Is Nothing Then Return
+            Seen.Add(f)
+            Dim fi As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Texts.Add(If(fi IsNot Nothing, CStr(fi.GetValue(f)), f.GetType.Name))
+            Dim act As Action(Of Form) = If(Q.Count = 0, Sub(x) x.Close(), Q.Dequeue())
+            ' Run after this tick returns: Mono's timer does not tick again inside its own handler,
+            ' and the answer may open the next dialog.
+            f.BeginInvoke(New MethodInvoker(Sub()
+                                                Try
+                                                    act(f)
+                                                Catch ex As Exception
+                                                    Texts.Add(ex.Message)
+                                                    f.Close()
+                                                End Try
+                                            End Sub))
+        End Sub
+
+        Friend ReadOnly Property Pending As Integer
+            Get
+                Return Q.Count
+            End Get
+        End Property
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            T.Dispose()
+            ' The program does not dispose its dialogs; Mono's finalizer would, on a thread without GDI+.
+            Application.DoEvents()
+            For Each f As Form In Seen
+                If Not f.IsDisposed Then f.Dispose()
+            Next
+        End Sub
+    End Class
+
+    ''' <summary>Runs a user's step, answering what it opens; returns the texts of the message boxes and dialogs seen.</summary>
+    Private Shared Function Run(act As Action, ParamArray replies As Action(Of Form)()) As List(Of String)
+        Using a As New Answers(replies)
+            act()
+            Application.DoEvents()
+            Assert.Equal(0, a.Pending)
+            Return a.Texts
+        End Using
+    End Function
+
+    Private Shared ReadOnly Yes As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
+    Private Shared ReadOnly No As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.No
+    Private Shared ReadOnly Ok As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.OK
+    Private Shared ReadOnly Cancel As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
+
+    ''' <summary>The row dialog filled in as a user types it, then OK.</summary>
+    Private Shared Function Riga(desc As String, qta As Decimal, prezzo As Decimal, Optional codiceF5 As String = Nothing) As Action(Of Form)
+        Return Sub(f)
+                   Dim r As frmPreventivoRiga = CType(f, frmPreventivoRiga)
+                   If codiceF5 IsNot Nothing Then
+                       r.CodiceTextBox.Text = codiceF5
+                       r.btnCercaCodice.PerformClick()
+                   Else
+                       r.DescrizioneTextBox.Text = desc
+                       r.dgbPrezzo.AsDecimal = prezzo
+                   End If
+                   r.dgbQta.AsDecimal = qta
+                   r.btnOK.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>The file dialog answered with a path typed into its name box.</summary>
+    Private Shared Function FileName(path As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim all As New List(Of Control)
+                   Dim walk As Action(Of Control) = Nothing
+                   walk = Sub(c)
+                              all.Add(c)
+                              For Each x As Control In c.Controls : walk(x) : Next
+                          End Sub
+                   walk(f)
+                   all.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   all.OfType(Of Button).First(Function(b) b.Text.Contains("Save") OrElse b.Text.Contains("Open")).PerformClick()
+               End Sub
+    End Function
+
+    Private Shared Sub UseSample()
+        Dim file As String = Path.Combine(CStr(AppDomain.CurrentDomain.GetData("DataDirectory")), "Listino.MDB")
+        If MainMod.cnnListino.State <> ConnectionState.Closed Then MainMod.cnnListino.Close()
+        IO.File.Delete(file)
+        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not IO.File.Exists(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql"))
+            d = d.Parent
+        End While
+        Using c As New SQLiteConnection("Data Source=" & file)
+            c.Open()
+            Using cmd As New SQLiteCommand(IO.File.ReadAllText(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql")), c)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Scalar(sql As String) As Object
+        Return DeltaLib.ExecuteScalarSQL(sql, MainMod.cnnGespre, Nothing)
+    End Function
+
+    Private Shared Sub Menu(name As String)
+        CType(Main.GetType.GetField("_" & name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Main), ToolStripMenuItem).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Docs(Of T As Form)() As List(Of T)
+        Return Main.MdiChildren.OfType(Of T)().ToList()
+    End Function
+
+    ''' <summary>Closes every tab, answering No to any save question.</summary>
+    Private Shared Sub CloseTabs()
+        Using a As New Answers(No, No, No, No, No, No)
+            For Each f As Form In Main.MdiChildren : f.Close() : Next
+        End Using
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A new quote from the menu, its customer typed in, and three rows: two typed, one looked up with F5.</summary>
+    Private Shared Function NewQuote(cliente As String) As frmPreventivo
+        Menu("PreventiviToolStripMenuItem1")
+        Dim q As frmPreventivo = CType(Main.ActiveMdiChild, frmPreventivo)
+        q.ctrlCliente.cmbCliente.Text = cliente
+        q.ctrlCliente.CittaTextBox.Text = "Roma"
+        ' Leaving the customer box writes it to the quote.
+        q.ctrlCliente.cmbCliente.DataBindings("Text").WriteValue()
+        ' Under Mono the dialog's own OK still asks "save this row?" before closing: Yes.
+        Using a As New Answers(Riga("Posa", 2D, 10D), Yes, Riga("Quadro", 1D, 100D), Yes, Riga(Nothing, 3D, 0D, "TUB010"), Yes)
+            q.tsbAddRiga.PerformClick()
+            q.tsbAddRiga.PerformClick()
+            q.tsbAddRiga.PerformClick()
+            Assert.Equal(0, a.Pending)
+        End Using
+        Return q
+    End Function
+
+    <Fact>
+    Public Sub TwoQuotes_SavedWithTheirTotals_ListedUnderTheirYear()
+        CloseTabs()
+        Dim q1 As frmPreventivo = NewQuote("Rossi Srl")
+        ' 2 x 10 + 1 x 100 + 3 x 1.95, 22% VAT on the typed rows (the quote's default) and the list's.
+        Assert.Equal(125.85D, q1.DataDoc.DSDoc.Tables(0).Rows(0)("TotaleNetto"))
+        Assert.Empty(Run(Sub() q1.tsbSave.PerformClick()))
+        Dim q2 As frmPreventivo = NewQuote("Bianchi")
+        Assert.Empty(Run(Sub() q2.tsbSave.PerformClick()))
+        Assert.Equal(2L, Scalar("SELECT COUNT(*) FROM Preventivi WHERE Anno=" & Now.Year))
+        Assert.Equal(6L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
+        Assert.Equal(2L, Scalar("SELECT MAX(Numero) FROM Preventivi"))
+        Assert.Equal(125.85D, CDec(Scalar("SELECT TotaleNetto FROM Preventivi WHERE Numero=2")))
+
+        Menu("ListaPreventiviToolStripMenuItem")
+        Dim l As frmPreventiviList = Docs(Of frmPreventiviList)().Single
+        l.Activate() : Application.DoEvents()
+        Assert.Equal(CStr(Now.Year), l.tsbAnno.Text)
+        Assert.Equal(2, l.dgv.Rows.Count)
+        CloseTabs()
+    End Sub
+
+    Private Shared Function List() As frmPreventiviList
+        Menu("ListaPreventiviToolStripMenuItem")
+        Dim l As frmPreventiviList = Docs(Of frmPreventiviList)().Single
+        l.Activate() : Application.DoEvents()
+        Return l
+    End Function
+
+    <Fact>
+    Public Sub Reopened_ChangedAndSaved_CloseAsks_CancelKeepsTheTab_YesSaves()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Run(Sub() q.tsbSave.PerformClick())
+        Dim id As Integer = q.IDDoc
+        q.Close() : Application.DoEvents()
+
+        Dim l As frmPreventiviList = List()
+        l.tsbOpen.PerformClick() : Application.DoEvents()
+        q = Docs(Of frmPreventivo)().Single
+        Assert.Equal(id, q.IDDoc)
+        Assert.Equal(3, q.dgv.Rows.Count)
+        ' Opening it again brings the same tab forward.
+        l.Activate() : l.tsbOpen.PerformClick() : Application.DoEvents()
+        Assert.Single(Docs(Of frmPreventivo)())
+
+        q.txtTitolo.Text = "Impianto"
+        Assert.Contains("Vuoi salvare il Preventivo", Run(Sub() q.Close(), Cancel).Single)
+        Assert.False(q.IsDisposed)
+        Assert.Contains("Vuoi salvare il Preventivo", Run(Sub() q.Close(), Yes).Single)
+        Assert.True(q.IsDisposed)
+        Assert.Equal("Impianto", Scalar("SELECT Titolo FROM Preventivi WHERE ID=" & id))
+        CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub ListDelete_Asks_RefusesAnOpenQuote_DeletesTheQuoteWithItsRows()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Run(Sub() q.tsbSave.PerformClick())
+        Dim l As frmPreventiviList = List()
+        Dim said As List(Of String) = Run(Sub() l.tsbDelete.PerformClick(), Yes, Ok)
+        Assert.Contains("Eliminare il Preventivo", said(0))
+        Assert.Contains("già aperto", said(1))
+        Assert.Equal(3L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
+
+        q.Close() : Application.DoEvents()
+        l.Activate() : Application.DoEvents()
+        Run(Sub() l.tsbDelete.PerformClick(), No)
+        Assert.Equal(1, l.dgv.Rows.Count)
+        Run(Sub() l.tsbDelete.PerformClick(), Yes)
+        Assert.Equal(0, l.dgv.Rows.Count)
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Preventivi"))
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
+        CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub WithoutACustomer_TheQuoteIsRefused()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("")
+        Assert.Equal("Inserire o selezionare un nome di cliente valido.", Run(Sub() q.tsbSave.PerformClick(), Ok).Single)
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Preventivi"))
+        CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub Duplicated_AsQuote_AsInvoice_AsDeclaration_OpenWithItsCustomerAndRows()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Run(Sub() q.tsbSave.PerformClick())
+
+        Assert.Contains("Vuoi duplicare", Run(Sub() q.ComePreventivoToolStripMenuItem.PerformClick(), Yes).Single)
+        Dim copy As frmPreventivo = Docs(Of frmPreventivo)().Last
+        Assert.NotSame(q, copy)
+        Assert.Empty(Run(Sub() copy.tsbSave.PerformClick()))
+        Assert.Equal(2L, Scalar("SELECT Numero FROM Preventivi WHERE ID=" & copy.IDDoc))
+        Assert.Equal(6L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
+
+        Assert.Contains("nuova fattura", Run(Sub() q.ComeFatturaToolStripMenuItem.PerformClick(), Yes).Single)
+        Dim f As frmFattura = Docs(Of frmFattura)().Single
+        Dim fds As DataSet = f.DataDoc.DSDoc
+        Assert.Equal("Rossi Srl", fds.Tables(0).Rows(0)("Denominazione"))
+        Assert.Equal("Roma", fds.Tables(0).Rows(0)("Citta"))
+        Assert.Equal({"Posa", "Quadro", "Tubo multistrato 16 mm"}, fds.Tables(1).Select("", "idRiga").Select(Function(r) CStr(r("Descrizione"))))
+
+        Assert.Contains("nuova dichiarazione", Run(Sub() q.ComeDichiarazioneToolStripMenuItem.PerformClick(), Yes).Single)
+        Dim d As frmDichiarazione = Docs(Of frmDichiarazione)().Single
+        Dim dds As DataSet = d.DataDoc.DSDoc
+        Assert.Equal("Rossi Srl", dds.Tables(0).Rows(0)("Denominazione"))
+        Assert.Equal(3, dds.Tables(1).Rows.Count)
+        CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub Rows_FromThePriceList_Moved_Deleted_HeaderVatApplied_ANewQuoteTakesTheNewestDefaults()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        q.txtTitolo.Text = "Impianto"
+        Run(Sub() q.tsbSave.PerformClick())
+        Assert.Equal("Impianto", Scalar("SELECT Titolo FROM Preventivi"))
+        Assert.True(MainMod.CfgValues.GetValueBoolean("OnNewDocCopy", True))
+
+        Menu("ApriListinoToolStripMenuItem")
+        Dim l As frmListino = Docs(Of frmListino)().Single
+        l.Activate() : Application.DoEvents()
+        l.txtCerca.Text = "tubo"
+        l.btnCerca.PerformClick()
+        Dim lt As DataTable = CType(l.dgv.DataSource, BindingSource).List.Cast(Of DataRowView)().First.Row.Table
+        lt.Select("Codice='TUB020'")(0)("Seleziona") = True
+        Run(Sub() l.tsbCopiaArticoli.PerformClick())
+        Dim righe As DataTable = q.DataDoc.DSDoc.Tables(1)
+        Assert.Equal(4, righe.Select().Length)
+        Assert.Contains("già presenti", Run(Sub() l.tsbCopiaArticoli.PerformClick(), Ok).Single)
+
+        ' The last row up, then deleted: the rows keep 1..3.
+        q.CMRighe.Position = 3
+        q.tsbRigaUp.PerformClick()
+        Assert.Equal("TUB020", righe.Select("idRiga=3")(0)("Codice"))
+        q.CMRighe.Position = 2
+        q.tsbDelRiga.PerformClick()
+        Assert.Equal({1, 2, 3}, righe.Select("", "idRiga").Select(Function(r) CInt(r("idRiga"))))
+
+        q.tsbVarie.PerformClick()
+        q.dgbPercIVARiga.AsDecimal = 22D
+        Assert.Equal("Preventivo ricalcolato.", Run(Sub() q.btnApplicaIVA.PerformClick(), Ok).Single)
+        Assert.Equal(CDec(q.DataDoc.DSDoc.Tables(0).Rows(0)("TotaleNetto")) * 1.22D, CDec(q.DataDoc.DSDoc.Tables(0).Rows(0)("TotaleIvato")))
+
+        ' A new quote takes the newest quote's title.
+        Menu("PreventiviToolStripMenuItem1")
+        Dim n As frmPreventivo = CType(Main.ActiveMdiChild, frmPreventivo)
+        Assert.Equal("Impianto", n.txtTitolo.Text)
+        Assert.Equal(2, n.dgbNumero.AsInt32)
+        Assert.Equal(Now.Date, n.dtpData.Value.Date)
+        CloseTabs()
+    End Sub
+
+    ''' <summary>The preview's text (the stand-in viewer writes out what the report was given), then closed.</summary>
+    Private Shared Function Preview(seen As List(Of String)) As Action(Of Form)
+        Return Sub(f)
+                   seen.Add(f.Controls.Find("RV", True).Single.Controls(0).Text)
+                   f.Close()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub Printed_ExportedToExcelAndXml_TheXmlImportedIntoANewQuote()
+        CloseTabs()
+        ' The reports beside the program, as the build puts them.
+        Dim rep As String = Path.Combine(Application.StartupPath, "Reports")
+        Directory.CreateDirectory(rep)
+        For Each r As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports"))
+            File.Copy(r, Path.Combine(rep, Path.GetFileName(r)), True)
+        Next
+        ' The company row that activation writes, read for the reports' header.
+        Using cmd As New SQLiteCommand("INSERT INTO Azienda (Denominazione, Indirizzo, Citta, Provincia, CAP, CodiceFiscale, IVA) VALUES ('Elettro Sud', 'Via Po 1', 'Napoli', 'NA', '80100', 'CF', '01234567890')", MainMod.cnnGespre)
+            MainMod.cnnGespre.Open()
+            cmd.ExecuteNonQuery()
+            MainMod.cnnGespre.Close()
+        End Using
+        MainMod.Azienda = New AziendaAnag
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Run(Sub() q.tsbSave.PerformClick())
+
+        Dim pages As New List(Of String)
+        q.tsbStampa.PerformClick()
+        q.chkStampaIVA.Checked = False : q.chkStampaCodice.Checked = False
+        Run(Sub() q.btnStampa.PerformClick(), Preview(pages))
+        q.chkStampaPrezzi.Checked = False : q.chkStampaIVA.Checked = True
+        Run(Sub() q.btnStampa.PerformClick(), Preview(pages))
+        Run(Sub() q.btnStampaListaConPrezzi.PerformClick(), Preview(pages))
+        Assert.Contains("Preventivo2B.rdlc", pages(0))
+        Assert.Contains("Rossi Srl", pages(0))
+        Assert.Contains("Tubo multistrato 16 mm", pages(0))
+        Assert.Contains("Preventivo1B_N.rdlc", pages(1))
+        Assert.Contains("PrevLista1.rdlc", pages(2))
+
+        Run(Sub() q.tbsExportExcel.PerformClick())
+        Dim xls As String = Directory.GetFiles(Path.GetTempPath(), "Excel_*.tsv").Select(Function(x) New FileInfo(x)).OrderBy(Function(x) x.LastWriteTime).Last.FullName
+        Assert.Contains("Quadro", File.ReadAllText(xls))
+
+        Dim xml As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".xml")
+        Dim said As List(Of String) = Run(Sub() q.tsbEsporta.PerformClick(), Yes, FileName(xml), Ok)
+        Assert.Contains("Esportazione terminata", said(2))
+        Assert.Contains("Quadro", File.ReadAllText(xml))
+
+        Menu("PreventiviToolStripMenuItem1")
+        Dim n As frmPreventivo = CType(Main.ActiveMdiChild, frmPreventivo)
+        said = Run(Sub() n.tsbImporta.PerformClick(), Yes, FileName(xml), Ok)
+        Assert.Contains("Importazione terminata", said(2))
+        Assert.Equal("Rossi Srl", n.ctrlCliente.Denominazione)
+        Assert.Equal(3, n.dgv.Rows.Count)
+        ' Imported into the same archive, it keeps the exported number until the next free one is taken.
+        Assert.Contains("già presenti", Run(Sub() n.tsbSave.PerformClick(), Ok).Single)
+        n.tsbDati.PerformClick()
+        n.btnNextNumber.PerformClick()
+        Assert.Empty(Run(Sub() n.tsbSave.PerformClick()))
+        Assert.Equal(2L, Scalar("SELECT Numero FROM Preventivi WHERE ID=" & n.IDDoc))
+        Assert.Equal(6L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
+        CloseTabs()
+    End Sub
+
+End Class
