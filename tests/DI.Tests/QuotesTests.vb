@@ -341,12 +341,6 @@ Public Class QuotesTests
     <Fact>
     Public Sub Printed_ExportedToExcelAndXml_TheXmlImportedIntoANewQuote()
         CloseTabs()
-        ' The reports beside the program, as the build puts them.
-        Dim rep As String = Path.Combine(Application.StartupPath, "Reports")
-        Directory.CreateDirectory(rep)
-        For Each r As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports"))
-            File.Copy(r, Path.Combine(rep, Path.GetFileName(r)), True)
-        Next
         ' The company row that activation writes, read for the reports' header.
         Using cmd As New SQLiteCommand("INSERT INTO Azienda (Denominazione, Indirizzo, Citta, Provincia, CAP, CodiceFiscale, IVA) VALUES ('Elettro Sud', 'Via Po 1', 'Napoli', 'NA', '80100', 'CF', '01234567890')", MainMod.cnnGespre)
             MainMod.cnnGespre.Open()
