@@ -103,6 +103,8 @@ Public Class StartTests
 
     <Fact>
     Public Sub Opzioni_SalvaKeepsColourAndSearch_NonSalvareRestoresTheColour()
+        ' The stored colour is the default one (System) whatever an earlier test or run left.
+        MainMod.CfgValues.SetValueInt("AppColor", CInt(AvailableColors.System))
         Dim f As frmMain = Main()
         Run(Sub() f.PreventiviToolStripMenuItem1.PerformClick())
         Dim doc As Form = f.ActiveMdiChild
@@ -129,7 +131,7 @@ Public Class StartTests
                                                                           End Sub)
             Assert.Equal(green, doc.BackColor)
         Finally
-            Dim cfg As New ConfigValues
+            Dim cfg As ConfigValues = MainMod.CfgValues
             cfg.SetValueInt("AppColor", 1)
             cfg.SetValueBoolean("FindIniziano", False)
             cfg.SetValueBoolean("FindContengono", True)
