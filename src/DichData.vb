@@ -205,9 +205,9 @@ Friend Class DichData
                 GeneralMsg("Impossibile salvare con questi dati: alcuni dati non sono coerenti.")
                 Return False
             Catch ex As SQLiteException
-                ' A duplicate number is recognised only by the index name and the phrase in the
-                ' message text; every other SQLite error goes to the generic handler.
-                If ex.Message.Contains("IX_Dichiarazioni") And ex.Message.Contains("chiave duplicata") Then
+                ' A duplicate number is recognised only by the columns of the unique index
+                ' IX_Dichiarazioni in SQLite's message; every other SQLite error goes to the generic handler.
+                If ex.Message.Contains("Dichiarazioni.Anno, Dichiarazioni.Numero") Then
                     GeneralMsg("Impossibile salvare: Una Dichiarazione con questo numero esiste già. Cambiare numero di dichiarazione.")
                 Else
                     DataErrorSQLMsg(ex)

@@ -264,8 +264,8 @@ Partial Friend Class PreventivoData
                 DeltaLib.GeneralMsg("Impossibile salvare con questi dati: alcuni dati non sono coerenti.")
                 Return False
             Catch ADOSex As SQLite.SQLiteException
-                'Duplicazione
-                If ADOSex.Message.Contains("IX_Preventivi") And ADOSex.Message.Contains("chiave duplicata") Then
+                'Duplicazione: the unique index IX_Preventivi, named by its columns in SQLite's message
+                If ADOSex.Message.Contains("Preventivi.Anno, Preventivi.Numero") Then
                     DeltaLib.GeneralMsg("Impossibile salvare: Un preventivo con questo numero esiste già. Cambiare numero di preventivo.")
                 Else
                     DeltaLib.DataErrorSQLMsg(ADOSex)
