@@ -23,6 +23,9 @@ Friend Module TestEnv
         MainMod.cnnListino = Activator.CreateInstance(oledb)
         MainMod.cnnListino.ConnectionString = MainMod.CfgValues.GetValueString("ListinoConnection", "")
         MainMod.OCliente = Nothing
+        ' UpdateRelease keeps its log file open for the process; an earlier start's stream is
+        ' finalized first so that this one can open it again.
+        GC.Collect() : GC.WaitForPendingFinalizers()
         Dim release As New UpdateRelease
         release.CheckDB()
         MainMod.Azienda = New AziendaAnag
