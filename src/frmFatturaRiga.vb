@@ -15,7 +15,7 @@ Public Class frmFatturaRiga
         ' Marks the loaded values as the row's original values, so only later edits count as
         ' changes.
         drLocal.AcceptChanges()
-        MSGSave = "Vuoi salvare i dati di questa riga di preventivo ?"
+        MSGSave = "Vuoi salvare i dati di questa riga di fattura ?"
     End Sub
 
 
