@@ -388,9 +388,10 @@ Friend Class FatturaData
                 GeneralMsg("Impossibile salvare con questi dati: alcuni dati non sono coerenti.")
                 Return False
             Catch sqlex As SQLiteException
-                ' The unique index IX_Fatture is recognised by the text of the SQLite message. If
-                ' that wording changes, the error falls through to the generic message.
-                If sqlex.Message.Contains("IX_Fatture") And sqlex.Message.Contains("chiave duplicata") Then
+                ' The unique index IX_Fatture is recognised by its columns in the SQLite message
+                ' ("UNIQUE constraint failed: Fatture.Anno, Fatture.Numero"). If that wording
+                ' changes, the error falls through to the generic message.
+                If sqlex.Message.Contains("Fatture.Anno, Fatture.Numero") Then
                     GeneralMsg("Impossibile salvare: Una fattura o nota di credito con questo numero esiste già. Cambiare numero di documento.")
                 Else
                     DataErrorSQLMsg(sqlex)
