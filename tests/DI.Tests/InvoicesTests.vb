@@ -152,4 +152,107 @@ Public Class InvoicesTests
         Assert.Empty(Msgs)
     End Sub
 
+    <Fact>
+    Public Sub NumeroGiaPresente_RefusedWithTheInvoiceMessage_NextFreeNumberSaves()
+        Dim f As frmFattura = NewInvoice("Rossi Srl")
+        AddRow(f, "", 1D, "Posa", 10D)
+        f.tsbSave.PerformClick()
+        Dim g As frmFattura = NewInvoice("Verdi")
+        AddRow(g, "", 1D, "Posa", 10D)
+        g.dgbNumero.AsInt32 = 1
+        Typed(g.dgbNumero)
+        g.tsbSave.PerformClick()
+        Assert.Equal({"Impossibile salvare: Una fattura o nota di credito con questo numero esiste già. Cambiare numero di documento."}, Msgs)
+        g.btnNextNumber.PerformClick()
+        Assert.Equal(2, g.dgbNumero.AsInt32)
+        Typed(g.dgbNumero)
+        g.tsbSave.PerformClick()
+        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM FattureRig R JOIN Fatture F ON F.ID=R.idFattura WHERE F.Numero=2"))
+    End Sub
+
+    <Fact>
+    Public Sub DataSaldoBeforeTheDate_Refused()
+        Dim f As frmFattura = NewInvoice("Rossi Srl")
+        AddRow(f, "", 1D, "Posa", 10D)
+        f.dtpSaldo.Checked = True
+        f.dtpSaldo.Value = Now.Date.AddDays(-1)
+        Typed(f.dtpSaldo)
+        f.tsbSave.PerformClick()
+        Assert.Equal({"La data di saldo Fattura deve essere uguale o superiore alla data Fattura."}, Msgs)
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Fatture"))
+    End Sub
+
+    <Fact>
+    Public Sub FatturaFromAQuote_CarriesCustomerRowsAndReference_Saves()
+        Dim pd As New PreventivoData
+        Dim ds As DSPreventivo = CType(pd.Refill(-1), DSPreventivo)
+        ds.Preventivi(0).Denominazione = "Verdi"
+        ds.Preventivi(0).Citta = "Roma"
+        For i As Integer = 1 To 2
+            Dim r As DSPreventivo.RighePreventiviRow = ds.RighePreventivi.NewRighePreventiviRow
+            r.idRiga = i : r.idPreventivo = -1 : r.UM = "nr" : r.Descrizione = "Voce " & i
+            r.Qta = 1D : r.Prezzo = 100D : r.PercIVA = 22D : r.Totale = 100D : r.TotaleIvato = 122D
+            ds.RighePreventivi.AddRighePreventiviRow(r)
+        Next
+        Assert.True(pd.Update())
+        Dim rif As String = ds.Preventivi(0).Anno & "-" & ds.Preventivi(0).Numero
+        ' The list's Apri.
+        Main.GetType.GetMethod("OpenDocument", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {ds.Preventivi(0).ID, ChildTypes.Preventivo})
+        Dim p As frmPreventivo = CType(Main.ActiveMdiChild, frmPreventivo)
+        Answer = DialogResult.Yes
+        p.ComeFatturaToolStripMenuItem.PerformClick()
+        Answer = DialogResult.OK
+        Application.DoEvents()
+        Dim f As frmFattura = CType(Main.ActiveMdiChild, frmFattura)
+        Assert.Equal("Verdi", f.ctrlCliente.cmbCliente.Text)
+        Assert.Equal(rif, f.txtRifPreventivi.Text)
+        Assert.Equal(2, f.dgv.Rows.Count)
+        f.tsbSave.PerformClick()
+        Assert.Equal({"Roma", rif}, {Scalar("SELECT Citta FROM Fatture"), Scalar("SELECT RifPreventivi FROM Fatture")})
+        Assert.Equal(244D, CDec(Scalar("SELECT TotaleIvato FROM Fatture")))
+        Assert.Equal(2L, Scalar("SELECT COUNT(*) FROM FattureRig"))
+    End Sub
+
+    <Fact>
+    Public Sub Stampa_ConESenzaCodici_OpenWithTheType()
+        ' The company, as the activation registers it.
+        DeltaLib.ExecuteScalarSQL("INSERT INTO Azienda(Denominazione,Indirizzo,Citta,Provincia,CAP,CodiceFiscale,IVA) VALUES('Impianti Srl','Via Po 1','Torino','TO','10100','01234567890','01234567890')", MainMod.cnnGespre, Nothing)
+        MainMod.Azienda = New AziendaAnag
+        Dim f As frmFattura = NewInvoice("Rossi Srl")
+        f.cmbTipo.SelectedValue = "N"
+        AddRow(f, "tub010", 2D)
+        Dim shown As New List(Of String)
+        Act = Sub(d)
+                  shown.Add(CType(d, FPrintPreview).RV.Controls(0).Text)
+                  d.Close()
+              End Sub
+        f.mnuPrintFatturaConCodici.PerformClick()
+        f.mnuPrintFatturaSenzaCodici.PerformClick()
+        Act = Nothing
+        Assert.Empty(Msgs)
+        Assert.Equal(2, shown.Count)
+        Assert.Contains("Fattura2.rdlc", shown(0))
+        Assert.Contains("Fattura1.rdlc", shown(1))
+        Assert.All(shown, Sub(t) Assert.Contains("Tipo = Nota di credito", t))
+        Assert.All(shown, Sub(t) Assert.Contains("Tubo multistrato 16 mm", t))
+    End Sub
+
+    <Fact>
+    Public Sub ListaFatture_DeleteRefusedWhileOpen_DoneOnceClosed()
+        Dim f As frmFattura = NewInvoice("Rossi Srl")
+        AddRow(f, "", 1D, "Posa", 10D)
+        f.tsbSave.PerformClick()
+        Main.ListaFattureToolStripMenuItem.PerformClick()
+        Application.DoEvents()
+        Dim l As frmFattureList = Main.MdiChildren.OfType(Of frmFattureList).Single
+        Answer = DialogResult.Yes
+        l.tsbDelete.PerformClick()
+        Assert.StartsWith("Impossibile eliminare la Fattura perchè è già aperto.", Msgs.Last)
+        f.Close()
+        l.tsbDelete.PerformClick()
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Fatture"))
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM FattureRig"))
+        Assert.Equal(0, l.dgv.Rows.Count)
+    End Sub
+
 End Class
