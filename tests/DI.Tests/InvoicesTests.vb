@@ -255,4 +255,76 @@ Public Class InvoicesTests
         Assert.Equal(0, l.dgv.Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub RowTools_ListCopy_MarkupDiscountVat_RicalcolaPrezzi_CopiaIn()
+        Dim g As frmFattura = NewInvoice("Verdi")
+        Dim f As frmFattura = NewInvoice("Rossi Srl")
+        ' Listino's copy into the open invoice.
+        Dim tubi() As DataRow = New ListinoData().Refill(0D, 0D, 1, 0, "tubo").Listino.Select("", "Codice")
+        For Each t As DataRow In tubi
+            ' As Listino's copy leaves them without its own discounts and markups.
+            t("Sconto1") = 0 : t("Sconto2") = 0 : t("Ricarico1") = 0 : t("Ricarico2") = 0
+        Next
+        f.AddListinoRows(tubi, True)
+        f.AddListinoRows(tubi, True)
+        Assert.Equal({"Alcune righe non sono state inserite perchè già presenti in Fattura."}, Msgs)
+        Assert.Equal(2, f.dgv.Rows.Count)
+        Dim r As DSFattura.FattureRigRow = CType(f.DataDoc.DSDoc.Tables("FattureRig").Select("Codice='TUB010'")(0), DSFattura.FattureRigRow)
+        f.tsbVarie.PerformClick()
+        f.prcRicaricoRiga.Percentuale1 = 10D
+        Typed(f.prcRicaricoRiga)
+        f.btnRicaricoAllRighe.PerformClick()
+        f.prcScontoRiga.Percentuale1 = 10D
+        Typed(f.prcScontoRiga)
+        f.btnScontoAllRighe.PerformClick()
+        f.dgbPercIVARiga.AsDecimal = 10D
+        Typed(f.dgbPercIVARiga)
+        f.btnApplicaIVA.PerformClick()
+        Assert.Equal({1.9305D, 2.12355D}, {r.Totale, r.TotaleIvato})
+        r.Prezzo = 5D
+        f.btnRicalcolaPrezzi.PerformClick()
+        Assert.Equal({1.95D, 1.9305D}, {r.Prezzo, r.Totale})
+
+        ' Seleziona a row and "Copia in:" the other open invoice.
+        f.tsbComboDocs.SelectedItem = f.tsbComboDocs.Items.Cast(Of ObjectText).Single(Function(o) o.Value Is g)
+        r.Seleziona = True
+        f.tsbCopyRows.PerformClick()
+        Assert.Equal(1, g.dgv.Rows.Count)
+        Assert.Equal("TUB010", g.DataDoc.DSDoc.Tables("FattureRig").Rows(0)("Codice"))
+    End Sub
+
+    <Fact>
+    Public Sub Duplica_ComeFatturaPreventivoDichiarazione_NewInvoiceTakesTheLastOnesDefaults()
+        Dim f As frmFattura = NewInvoice("Rossi Srl")
+        f.txtNota.Text = "Pagamento a 30 giorni"
+        Typed(f.txtNota)
+        f.tsbVarie.PerformClick()
+        f.dgbPercIVARiga.AsDecimal = 10D
+        Typed(f.dgbPercIVARiga)
+        AddRow(f, "", 2D, "Posa", 10D)
+        f.tsbSave.PerformClick()
+
+        Answer = DialogResult.Yes
+        f.ComeFatturaToolStripMenuItem.PerformClick()
+        Dim c As frmFattura = CType(Main.ActiveMdiChild, frmFattura)
+        Assert.Equal(2, c.dgbNumero.AsInt32)
+        c.tsbSave.PerformClick()
+        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM FattureRig R JOIN Fatture F ON F.ID=R.idFattura WHERE F.Numero=2"))
+        f.ComePreventivoToolStripMenuItem.PerformClick()
+        Dim p As frmPreventivo = Assert.IsType(Of frmPreventivo)(Main.ActiveMdiChild)
+        Assert.Equal("Rossi Srl", p.DataDoc.DSDoc.Tables(0).Rows(0)("Denominazione"))
+        Assert.Equal(1, p.DataDoc.DSDoc.Tables(1).Rows.Count)
+        f.ComeDichiarazioneToolStripMenuItem.PerformClick()
+        Dim d As frmDichiarazione = Assert.IsType(Of frmDichiarazione)(Main.ActiveMdiChild)
+        Assert.Equal("Rossi Srl", d.DataDoc.DSDoc.Tables(0).Rows(0)("Denominazione"))
+        Assert.Equal(1, d.DataDoc.DSDoc.Tables(1).Rows.Count)
+        Answer = DialogResult.OK
+
+        Dim n As frmFattura = NewInvoice("Bianchi")
+        Assert.Equal(3, n.dgbNumero.AsInt32)
+        Assert.Equal("Pagamento a 30 giorni", n.txtNota.Text)
+        Assert.Equal(10D, n.dgbPercIVARiga.AsDecimal)
+        Assert.Empty(Msgs.Where(Function(m) Not m.StartsWith("Vuoi")))
+    End Sub
+
 End Class
