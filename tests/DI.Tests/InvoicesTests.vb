@@ -327,4 +327,36 @@ Public Class InvoicesTests
         Assert.Empty(Msgs.Where(Function(m) Not m.StartsWith("Vuoi")))
     End Sub
 
+    ''' <summary> Mono's file dialog: the file name typed in, then its Save / Open button. </summary>
+    Private Shared Sub ChooseFile(ByVal d As Form, ByVal file As String)
+        Dim all As New List(Of Control)
+        Dim walk As Action(Of Control) = Sub(c)
+                                             all.Add(c)
+                                             For Each k As Control In c.Controls : walk(k) : Next
+                                         End Sub
+        walk(d)
+        all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+        all.OfType(Of Button).First(Function(b) b.Text.Contains("Save") OrElse b.Text.Contains("Open")).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub EsportaImportaXml_TheImportedInvoiceSavesAsANewOne()
+        Dim xml As String = Path.Combine(CStr(AppDomain.CurrentDomain.GetData("DataDirectory")), "fattura.xml")
+        Dim f As frmFattura = NewInvoice("Rossi Srl")
+        AddRow(f, "", 2D, "Posa", 10D)
+        Answer = DialogResult.Yes
+        Act = Sub(d) ChooseFile(d, xml)
+        f.tsbEsporta.PerformClick()
+        Assert.True(File.Exists(xml))
+        Dim g As frmFattura = NewInvoice("")
+        g.tsbImporta.PerformClick()
+        Act = Nothing
+        Assert.Equal({"Esportazione terminata con successo.", "Importazione terminata con successo."}, Msgs.Where(Function(m) m.EndsWith("successo.")))
+        Assert.Equal("Rossi Srl", g.ctrlCliente.cmbCliente.Text)
+        g.dgbNumero.AsInt32 = 2
+        Typed(g.dgbNumero)
+        g.tsbSave.PerformClick()
+        Assert.Equal(2L, Scalar("SELECT COUNT(*) FROM FattureRig"))
+    End Sub
+
 End Class
