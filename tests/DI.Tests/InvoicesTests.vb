@@ -62,12 +62,6 @@ Public Class InvoicesTests
         While Not File.Exists(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql"))
             d = d.Parent
         End While
-        ' The prints read Reports beside the running program (here the test runner).
-        Dim rep As String = Path.Combine(Application.StartupPath, "Reports")
-        Directory.CreateDirectory(rep)
-        For Each r As String In Directory.GetFiles(Path.Combine(d.FullName, "src", "Reports"))
-            File.Copy(r, Path.Combine(rep, Path.GetFileName(r)), True)
-        Next
         If MainMod.cnnListino.State <> ConnectionState.Closed Then MainMod.cnnListino.Close()
         Dim db As String = Path.Combine(CStr(AppDomain.CurrentDomain.GetData("DataDirectory")), "Listino.MDB")
         File.Delete(db)
