@@ -380,7 +380,7 @@ Public Class QuotesTests
         Assert.Equal("Rossi Srl", n.ctrlCliente.Denominazione)
         Assert.Equal(3, n.dgv.Rows.Count)
         ' Imported into the same archive, it keeps the exported number until the next free one is taken.
-        Assert.Contains("già presenti", Run(Sub() n.tsbSave.PerformClick(), Ok).Single)
+        Assert.Contains("Un preventivo con questo numero esiste già", Run(Sub() n.tsbSave.PerformClick(), Ok).Single)
         n.tsbDati.PerformClick()
         n.btnNextNumber.PerformClick()
         Assert.Empty(Run(Sub() n.tsbSave.PerformClick()))
