@@ -129,6 +129,7 @@ Friend Class FatturaData
                                             , Decimal.Zero _
                                             )
                     End If
+                    r.Close()
                     SQLiteConnectionClose(lastCnn)
                 Else
                     ' ************* Nuovo Documento senza copia dati dall'ultimo inserito *************

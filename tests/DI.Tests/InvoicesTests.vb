@@ -347,9 +347,11 @@ Public Class InvoicesTests
         Act = Nothing
         Assert.Equal({"Esportazione terminata con successo.", "Importazione terminata con successo."}, Msgs.Where(Function(m) m.EndsWith("successo.")))
         Assert.Equal("Rossi Srl", g.ctrlCliente.cmbCliente.Text)
-        g.dgbNumero.AsInt32 = 2
-        Typed(g.dgbNumero)
+        ' Imported into the same archive, it takes the next free number before it is saved.
+        g.tsbDati.PerformClick()
+        g.btnNextNumber.PerformClick()
         g.tsbSave.PerformClick()
+        Application.DoEvents()
         Assert.Equal(2L, Scalar("SELECT COUNT(*) FROM FattureRig"))
     End Sub
 
