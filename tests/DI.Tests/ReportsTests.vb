@@ -24,19 +24,12 @@ Public Class ReportsTests
         MainMod.Azienda = New AziendaAnag
     End Sub
 
-    ''' <summary>A report name that CfgValues.RepDir resolves to the copy of src/Reports beside the tests.</summary>
-    Private Shared Function Rep(ByVal Name As String) As String
-        Dim depth As Integer = (Application.StartupPath & "/Reports").Split({"/"c}, StringSplitOptions.RemoveEmptyEntries).Length
-        Dim target As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports", Name)
-        Return String.Concat(Enumerable.Repeat("..\", depth)) & target.TrimStart("/"c)
-    End Function
-
     <Theory>
     <InlineData("Preventivo1.rdlc")> <InlineData("Preventivo1B.rdlc")> <InlineData("Preventivo2.rdlc")> <InlineData("Preventivo2B.rdlc")>
     <InlineData("Preventivo1_N.rdlc")> <InlineData("Preventivo1B_N.rdlc")> <InlineData("Preventivo2_N.rdlc")> <InlineData("Preventivo2B_N.rdlc")>
     <InlineData("Fattura1.rdlc")> <InlineData("Fattura2.rdlc")>
     Public Sub ShippedDocumentReportsMayBePrinted(ByVal Name As String)
-        Assert.True(New ReportCheck().ValidHeaderAzienda(Rep(Name)))
+        Assert.True(New ReportCheck().ValidHeaderAzienda(Name))
     End Sub
 
     ''' <summary>A header whose company name is no longer bound to its parameter, or is missing, refuses printing.</summary>
@@ -50,7 +43,7 @@ Public Class ReportsTests
         Assert.Contains(Original, rdl)
         IO.File.WriteAllText(file, rdl.Replace(Original, Altered))
         Try
-            Assert.False(New ReportCheck().ValidHeaderAzienda(Rep("Altered.rdlc")))
+            Assert.False(New ReportCheck().ValidHeaderAzienda("Altered.rdlc"))
         Finally
             IO.File.Delete(file)
         End Try
@@ -64,7 +57,7 @@ Public Class ReportsTests
         Dim righe As New DataTable("RighePreventivi")
         righe.Columns.Add("Descrizione")
         righe.Rows.Add("Quadro elettrico")
-        Using frm As New FPrintPreview({testa, righe}, MainMod.CfgValues.RepDir(Rep("Preventivo1.rdlc")), MainMod.CfgValues.AzParameters)
+        Using frm As New FPrintPreview({testa, righe}, MainMod.CfgValues.RepDir("Preventivo1.rdlc"), MainMod.CfgValues.AzParameters)
             frm.Show()
             Application.DoEvents()
             Dim shown As String = frm.RV.Controls(0).Text
