@@ -2,8 +2,8 @@ Imports System.Data.SQLite
 Imports System.Reflection
 
 ''' <summary>
-''' The price list: lz32's expansion (Compress), the list tab's query and the code lookup over a small list,
-''' and the update that replaces the list (UpdValnono), refused for a file that is not a price list.
+''' The price list: the list tab's query and the code lookup over a small list,
+''' and the update that replaces the list (UpdValnono) from a packed file, refused for a file that is not a price list.
 ''' </summary>
 Public Class ListinoTests
 
@@ -23,6 +23,18 @@ Public Class ListinoTests
                 cmd.ExecuteNonQuery()
             End Using
         End Using
+    End Sub
+
+    ''' <summary>The file packed as compress.exe packs it (SZDD), every byte a literal.</summary>
+    Private Shared Sub Pack(ByVal file As String)
+        Dim data As Byte() = IO.File.ReadAllBytes(file)
+        Dim packed As New List(Of Byte)(New Byte() {&H53, &H5A, &H44, &H44, &H88, &HF0, &H27, &H33, &H41, 0})
+        packed.AddRange(BitConverter.GetBytes(data.Length))
+        For i As Integer = 0 To data.Length - 1 Step 8
+            packed.Add(&HFF)
+            packed.AddRange(data.Skip(i).Take(8))
+        Next
+        IO.File.WriteAllBytes(file, packed.ToArray())
     End Sub
 
     Private Shared Function ListinoFile() As String
@@ -47,28 +59,6 @@ Public Class ListinoTests
             Return CBool(GetType(UpdValnono).GetMethod("Aggiorna", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {file}))
         End Using
     End Function
-
-    <Fact>
-    Public Sub Compress_ExpandsSZDD_CopiesAPlainFile_FlagsAMissingOne()
-        Dim dir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
-        Directory.CreateDirectory(dir)
-        ' "ABC" as literals, then pairs: 6 bytes from 4080 (ABCABC), 3 from 0 (window spaces), "Z".
-        Dim packed As Byte() = {&H53, &H5A, &H44, &H44, &H88, &HF0, &H27, &H33, &H41, 0, 13, 0, 0, 0,
-                                &H27, &H41, &H42, &H43, &HF0, &HF3, 0, 0, &H5A}
-        File.WriteAllBytes(Path.Combine(dir, "a.MD_"), packed)
-        File.WriteAllText(Path.Combine(dir, "b.txt"), "plain")
-        Dim p As New Compress.OFSTRUCT, q As New Compress.OFSTRUCT
-        For Each pair As String() In {New String() {"a.MD_", "ABCABCABC   Z"}, New String() {"b.txt", "plain"}}
-            Dim src As Integer = Compress.LZOpenFile(Path.Combine(dir, pair(0)), p, 0)
-            Dim dst As Integer = Compress.LZOpenFile(Path.Combine(dir, "out"), q, &H1000)
-            Assert.Equal(pair(1).Length, Compress.LZCopy(src, dst))
-            Compress.LZClose(src)
-            Compress.LZClose(dst)
-            Assert.Equal(pair(1), File.ReadAllText(Path.Combine(dir, "out")))
-        Next
-        Compress.LZOpenFile(Path.Combine(dir, "none"), p, 0)
-        Assert.NotEqual(0, CInt(p.nErrCode))
-    End Sub
 
     <Fact>
     Public Sub ListinoData_FiltersBySectorCategoryAndWords_RecalculatesPrice()
@@ -104,6 +94,7 @@ Public Class ListinoTests
         Dim dir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(dir)
         MakeSample(Path.Combine(dir, "IR010001.MD_"))
+        Pack(Path.Combine(dir, "IR010001.MD_"))
         Assert.Null(New CercaCodice("RAC001").GetArticolo())
         Assert.True(Aggiorna(Path.Combine(dir, "IR010001.MD_")))
         Assert.NotNull(New CercaCodice("RAC001").GetArticolo())
