@@ -21,7 +21,7 @@ Public Class InvoicesTests
     Public Sub New()
         MainMod.DBRelease = 0
         TestEnv.Start()
-        UseSampleListino()
+        TestEnv.UseSampleListino()
         Dim seen As New HashSet(Of Form)
         ' Answers the modal windows while the program waits in ShowDialog / MessageBox.Show.
         AddHandler Pump.Tick, Sub()
@@ -54,23 +54,6 @@ Public Class InvoicesTests
         For Each f As Form In Dialogs : f.Dispose() : Next
         Main.Dispose()
         Global.DI.My.MyProject.Forms.frmMain = Nothing
-    End Sub
-
-    ''' <summary> The supplier's sample list (stubs/ValnonoServer/sample.sql) as the price list. </summary>
-    Private Shared Sub UseSampleListino()
-        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not File.Exists(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql"))
-            d = d.Parent
-        End While
-        If MainMod.cnnListino.State <> ConnectionState.Closed Then MainMod.cnnListino.Close()
-        Dim db As String = Path.Combine(CStr(AppDomain.CurrentDomain.GetData("DataDirectory")), "Listino.MDB")
-        File.Delete(db)
-        Using c As New System.Data.SQLite.SQLiteConnection("Data Source=" & db)
-            c.Open()
-            Using cmd As New System.Data.SQLite.SQLiteCommand(File.ReadAllText(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql")), c)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
     End Sub
 
     Private Shared Function Scalar(ByVal sql As String) As Object

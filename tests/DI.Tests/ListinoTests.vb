@@ -11,20 +11,6 @@ Public Class ListinoTests
         TestEnv.Start()
     End Sub
 
-    ''' <summary>stubs/ValnonoServer/sample.sql (two sectors, three categories, five articles) made into a SQLite file.</summary>
-    Private Shared Sub MakeSample(ByVal file As String)
-        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not IO.File.Exists(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql"))
-            d = d.Parent
-        End While
-        Using c As New SQLiteConnection("Data Source=" & file)
-            c.Open()
-            Using cmd As New SQLiteCommand(IO.File.ReadAllText(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql")), c)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
     ''' <summary>The file packed as compress.exe packs it (SZDD), every byte a literal.</summary>
     Private Shared Sub Pack(ByVal file As String)
         Dim data As Byte() = IO.File.ReadAllBytes(file)
@@ -41,12 +27,6 @@ Public Class ListinoTests
         Return Path.Combine(CStr(AppDomain.CurrentDomain.GetData("DataDirectory")), "Listino.MDB")
     End Function
 
-    Private Shared Sub UseSample()
-        If MainMod.cnnListino.State <> ConnectionState.Closed Then MainMod.cnnListino.Close()
-        File.Delete(ListinoFile())
-        MakeSample(ListinoFile())
-    End Sub
-
     ''' <summary>UpdValnono's update of the list from a file, answering the message box it may show.</summary>
     Private Shared Function Aggiorna(ByVal file As String) As Boolean
         Using f As New UpdValnono, t As New Timer With {.Interval = 300}
@@ -62,7 +42,7 @@ Public Class ListinoTests
 
     <Fact>
     Public Sub ListinoData_FiltersBySectorCategoryAndWords_RecalculatesPrice()
-        UseSample()
+        TestEnv.UseSampleListino()
         Dim data As New ListinoData
         Dim byCategory As DSListino = data.Refill(0.1D, 0D, 0, 10, "")
         Assert.Equal({"RAC001", "RAC002"}, byCategory.Listino.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Codice"))).OrderBy(Function(c) c))
@@ -77,7 +57,7 @@ Public Class ListinoTests
 
     <Fact>
     Public Sub CercaCodice_FindsTheArticle_NothingForAnUnknownCode()
-        UseSample()
+        TestEnv.UseSampleListino()
         Dim dr As DataRow = New CercaCodice("tub010").GetArticolo()
         Assert.Equal("Tubo multistrato 16 mm", dr("Descrizione"))
         Assert.Equal("MT", dr("UM"))
@@ -93,7 +73,7 @@ Public Class ListinoTests
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DATA", "Listino.MDB"), ListinoFile(), True)
         Dim dir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(dir)
-        MakeSample(Path.Combine(dir, "IR010001.MD_"))
+        TestEnv.MakeSampleListino(Path.Combine(dir, "IR010001.MD_"))
         Pack(Path.Combine(dir, "IR010001.MD_"))
         Assert.Null(New CercaCodice("RAC001").GetArticolo())
         Assert.True(Aggiorna(Path.Combine(dir, "IR010001.MD_")))

@@ -20,7 +20,7 @@ Public Class QuotesTests
             Main.Show()
             Application.DoEvents()
         End If
-        UseSample()
+        TestEnv.UseSampleListino()
     End Sub
 
     ''' <summary>Answers the modal forms (message boxes, dialogs) in the order they open, keeping their texts.</summary>
@@ -117,22 +117,6 @@ Public Class QuotesTests
                    all.OfType(Of Button).First(Function(b) b.Text.Contains("Save") OrElse b.Text.Contains("Open")).PerformClick()
                End Sub
     End Function
-
-    Private Shared Sub UseSample()
-        Dim file As String = Path.Combine(CStr(AppDomain.CurrentDomain.GetData("DataDirectory")), "Listino.MDB")
-        If MainMod.cnnListino.State <> ConnectionState.Closed Then MainMod.cnnListino.Close()
-        IO.File.Delete(file)
-        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not IO.File.Exists(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql"))
-            d = d.Parent
-        End While
-        Using c As New SQLiteConnection("Data Source=" & file)
-            c.Open()
-            Using cmd As New SQLiteCommand(IO.File.ReadAllText(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql")), c)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
 
     Private Shared Function Scalar(sql As String) As Object
         Return DeltaLib.ExecuteScalarSQL(sql, MainMod.cnnGespre, Nothing)

@@ -36,4 +36,26 @@ Friend Module TestEnv
         Return dst
     End Function
 
+    ''' <summary>stubs/ValnonoServer/sample.sql (two sectors, three categories, five articles) made into a SQLite file.</summary>
+    Friend Sub MakeSampleListino(ByVal file As String)
+        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not IO.File.Exists(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql"))
+            d = d.Parent
+        End While
+        Using c As New SQLiteConnection("Data Source=" & file)
+            c.Open()
+            Using cmd As New SQLiteCommand(IO.File.ReadAllText(Path.Combine(d.FullName, "stubs", "ValnonoServer", "sample.sql")), c)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>The sample list as the program's price list, as an update leaves it.</summary>
+    Friend Sub UseSampleListino()
+        Dim file As String = Path.Combine(CStr(AppDomain.CurrentDomain.GetData("DataDirectory")), "Listino.MDB")
+        If MainMod.cnnListino.State <> ConnectionState.Closed Then MainMod.cnnListino.Close()
+        IO.File.Delete(file)
+        MakeSampleListino(file)
+    End Sub
+
 End Module
