@@ -12,8 +12,6 @@ Public Class CustomersTests
     Public Sub New()
         MainMod.DBRelease = 0
         TestEnv.Start()
-        ' frmMain.Shown makes its own UpdateRelease, whose log TestEnv's still holds open.
-        File.Delete(Path.Combine(Application.StartupPath, "UpdateDB.log"))
         Main = New frmMain
         Main.Show()
         Application.DoEvents()

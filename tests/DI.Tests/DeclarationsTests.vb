@@ -13,8 +13,6 @@ Public Class DeclarationsTests
         DeltaLib.ExecuteScalarSQL("INSERT INTO Azienda(Denominazione, Indirizzo, Citta, Provincia, CAP, CodiceFiscale, IVA) " &
                                   "VALUES('Impianti Rossi', 'Via Po 1', 'Torino', 'TO', '10100', 'RSSMRA70A01L219X', '01234567890')", MainMod.cnnGespre, Nothing)
         MainMod.Azienda = New AziendaAnag
-        ' frmMain's Shown opens UpdateRelease's log again, as TestEnv did.
-        File.Delete(Path.Combine(Application.StartupPath, "UpdateDB.log"))
         Main = New frmMain
         Main.Show()
     End Sub

@@ -39,7 +39,6 @@ Public Class InvoicesTests
                               End Sub
         Pump.Start()
         Main = Global.DI.My.MyProject.Forms.frmMain
-        GC.Collect() : GC.WaitForPendingFinalizers()
         Main.Show()
         Application.DoEvents()
     End Sub

@@ -50,8 +50,6 @@ Public Class MainModTests
     <Fact>
     Public Sub OpenDocumentIsFoundByIdAndType()
         Using main As New frmMain, doc As New frmPreventivo(-1)
-            ' frmMain's Shown makes its own UpdateRelease, whose log the set-up's one still holds.
-            File.Delete(Path.Combine(Application.StartupPath, "UpdateDB.log"))
             main.Show()
             doc.MdiParent = main
             doc.IDDoc = 7

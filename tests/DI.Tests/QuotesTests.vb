@@ -10,11 +10,8 @@ Public Class QuotesTests
     Private Shared Main As frmMain
 
     Public Sub New()
-        ' The release log left open by an earlier start is let go before the next start opens it.
-        GC.Collect() : GC.WaitForPendingFinalizers()
         MainMod.DBRelease = 0
         TestEnv.Start()
-        GC.Collect() : GC.WaitForPendingFinalizers()
         If Main Is Nothing Then
             Main = DI.My.MyProject.Forms.frmMain
             Main.Show()

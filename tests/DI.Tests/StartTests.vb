@@ -10,17 +10,8 @@ Public Class StartTests
     Private Const Key As String = "01234567890#Rossi Impianti#Via Roma 1#Milano#20100#MI#RSSMRA80A01F205X#02123456#info@rossi.it#ABCDEF"
 
     Public Sub New()
-        FreeUpdateLog()
         MainMod.DBRelease = 0
         TestEnv.Start()
-    End Sub
-
-    ''' <summary>
-    ''' UpdateRelease leaves its log file open; the program makes one per run, the tests one per start
-    ''' and one more in frmMain_Shown, so the open one is unlinked first.
-    ''' </summary>
-    Private Shared Sub FreeUpdateLog()
-        File.Delete(Path.Combine(Application.StartupPath, "UpdateDB.log"))
     End Sub
 
     Private Shared Sub Pump()
@@ -61,7 +52,6 @@ Public Class StartTests
     ''' <summary>The program's main window as Startup shows it, past frmMain_Shown.</summary>
     Private Shared Function Main() As frmMain
         Dim f As frmMain = DI.My.MyProject.Forms.frmMain
-        FreeUpdateLog()
         If Not f.Visible Then f.Show()
         Pump()
         Return f
