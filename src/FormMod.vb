@@ -70,9 +70,9 @@ Public Class FormMod
     Private Sub FormMod_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim bnd As Binding
 
-        ' Closes for any reason except None ask the user. Closes with None are decided by
-        ' DialogResult.
-        If e.CloseReason <> CloseReason.None Then
+        ' A close by the user asks. A close by the dialog's buttons (reason None on .NET, a user
+        ' close under Mono, with DialogResult OK for Salva e Chiudi) is decided by DialogResult.
+        If e.CloseReason <> CloseReason.None AndAlso DialogResult <> Windows.Forms.DialogResult.OK Then
 
             ' Ending the edit pushes the focused control's pending value into drLocal, otherwise
             ' the last change would be missed by the comparison.

@@ -67,12 +67,9 @@ Public Class CustomersTests
                End Sub
     End Function
 
-    ''' <summary>
-    ''' Under Mono a dialog closed by its DialogResult reaches FormMod's FormClosing as a user close, so
-    ''' a changed customer is asked about ("Vuoi salvare ...") before it is saved.
-    ''' </summary>
+    ''' <summary>The editor filled in and closed by Salva e Chiudi, which saves without a question.</summary>
     Private Shared Function Save(ByVal denominazione As String, ByVal citta As String) As Action(Of Form)()
-        Return {Edit(denominazione, citta), Answer(DialogResult.Yes)}
+        Return {Edit(denominazione, citta)}
     End Function
 
     Private Shared Sub TypeIn(ByVal t As TextBox, ByVal text As String)
@@ -145,9 +142,9 @@ Public Class CustomersTests
     Public Sub ListaClienti_SavedWithoutDenominazione_IsRefusedWithTheFormsMessage()
         Dim fc As frmClienti = OpenClienti()
         Dim shown As New List(Of String)
-        WithDialogs(Sub() fc.tsbAdd.PerformClick(), Edit("  ", "Roma"), Answer(DialogResult.Yes, shown),
-                    Answer(DialogResult.OK, shown), Edit(Nothing, Nothing, False), Answer(DialogResult.No, shown))
-        Assert.Equal("Inserire una Denominazione valida.", shown(1))
+        WithDialogs(Sub() fc.tsbAdd.PerformClick(), Edit("  ", "Roma"), Answer(DialogResult.OK, shown),
+                    Edit(Nothing, Nothing, False), Answer(DialogResult.No, shown))
+        Assert.Equal("Inserire una Denominazione valida.", shown(0))
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Clienti"))
         Assert.Equal(0, MainMod.OCliente.DTClienti.Rows.Count)
     End Sub

@@ -49,6 +49,10 @@ Public Class DeclarationsTests
             p.CodiceTextBox.Text = CStr(v(0))
             p.DescrizioneTextBox.Text = CStr(v(1))
             p.dgbQta.AsDecimal = CDec(v(2))
+            ' Each field written to the row, as leaving it for the next one does.
+            For Each c As Control In {p.CodiceTextBox, p.DescrizioneTextBox, p.dgbQta}
+                For Each b As Binding In c.DataBindings : b.WriteValue() : Next
+            Next
             p.btnOK.PerformClick()
         ElseIf AllControls(box).Any(Function(x) x.Text = "File name:") Then
             ' Mono's file dialog: the file name typed (its one editable combo), then Save / Open.
@@ -60,8 +64,7 @@ Public Class DeclarationsTests
         Else
             Dim text As String = BoxText(box)
             Msgs.Add(text)
-            ' Under Mono a dialog closed by its OK button asks FormMod's save question too.
-            Dim b As Button = AllControls(box).OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = If(text.Contains("di questo prodotto"), "Yes", Reply))
+            Dim b As Button = AllControls(box).OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = Reply)
             If b Is Nothing Then b = AllControls(box).OfType(Of Button)().FirstOrDefault(Function(x) x.Text = "OK")
             If b Is Nothing Then box.Close() Else b.PerformClick()
         End If

@@ -92,8 +92,6 @@ Public Class InvoicesTests
                   r.btnOK.PerformClick()
               End Sub
         f.tsbAddRiga.PerformClick()
-        ' Under Mono the dialog's OK closes as a user close, so it asks to save the row first.
-        Msgs.RemoveAll(Function(m) m.StartsWith("Vuoi salvare i dati di questa riga di fattura"))
         Act = Nothing
         Answer = DialogResult.OK
     End Sub
@@ -126,6 +124,29 @@ Public Class InvoicesTests
         Dim l As frmFattureList = Main.MdiChildren.OfType(Of frmFattureList).Single
         Assert.Equal({"Nota di credito", "Fattura"}, l.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Tipo").Value)))
         Assert.Empty(Msgs)
+    End Sub
+
+    <Fact>
+    Public Sub RowDialog_SalvaEChiudi_EmptyRowRefusedAndKeptOpen_GoodRowAddedWithoutAQuestion()
+        Dim f As frmFattura = NewInvoice("Rossi Srl")
+        Dim openAfterRefusal As Boolean
+        Answer = DialogResult.OK
+        Act = Sub(d)
+                  Dim r As frmFatturaRiga = CType(d, frmFatturaRiga)
+                  r.btnOK.PerformClick()
+                  Application.DoEvents()
+                  openAfterRefusal = r.Visible
+                  ' Typed, then the button clicked: the focus leaves the field first.
+                  r.DescrizioneTextBox.Focus()
+                  r.DescrizioneTextBox.Text = "Posa"
+                  r.btnOK.Focus()
+                  r.btnOK.PerformClick()
+              End Sub
+        f.tsbAddRiga.PerformClick()
+        Act = Nothing
+        Assert.True(openAfterRefusal)
+        Assert.Equal({"Inserire una Descrizione valida."}, Msgs)
+        Assert.Equal({"Posa"}, f.DataDoc.DSDoc.Tables("FattureRig").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Descrizione"))))
     End Sub
 
     <Fact>

@@ -96,6 +96,10 @@ Public Class QuotesTests
                        r.dgbPrezzo.AsDecimal = prezzo
                    End If
                    r.dgbQta.AsDecimal = qta
+                   ' Each field written to the row, as leaving it for the next one does.
+                   For Each c As Control In {r.CodiceTextBox, r.DescrizioneTextBox, r.dgbPrezzo, r.dgbQta}
+                       For Each b As Binding In c.DataBindings : b.WriteValue() : Next
+                   Next
                    r.btnOK.PerformClick()
                End Sub
     End Function
@@ -144,8 +148,7 @@ Public Class QuotesTests
         q.ctrlCliente.CittaTextBox.Text = "Roma"
         ' Leaving the customer box writes it to the quote.
         q.ctrlCliente.cmbCliente.DataBindings("Text").WriteValue()
-        ' Under Mono the dialog's own OK still asks "save this row?" before closing: Yes.
-        Using a As New Answers(Riga("Posa", 2D, 10D), Yes, Riga("Quadro", 1D, 100D), Yes, Riga(Nothing, 3D, 0D, "TUB010"), Yes)
+        Using a As New Answers(Riga("Posa", 2D, 10D), Riga("Quadro", 1D, 100D), Riga(Nothing, 3D, 0D, "TUB010"))
             q.tsbAddRiga.PerformClick()
             q.tsbAddRiga.PerformClick()
             q.tsbAddRiga.PerformClick()
