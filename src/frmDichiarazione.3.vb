@@ -68,12 +68,14 @@ Partial Public Class frmDichiarazione
 
     Private Sub tsbDelRiga_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbDelRiga.Click
         Dim index As Integer = 0
+        Dim idRiga As Integer = 0
 
         If CMRighe.Count = 0 OrElse CMRighe.Current Is Nothing Then
             GeneralMsg("Selezionare prima la riga da eliminare.")
         Else
             Try
                 index = CMRighe.Position
+                idRiga = CType(CurrentRiga()("idRiga"), Integer)
                 CurrentRiga().Delete()
             Catch exArgEx As ArgumentOutOfRangeException
                 GeneralMsg(exArgEx.Message)
@@ -83,17 +85,15 @@ Partial Public Class frmDichiarazione
                 GeneralMsg(exInvOp.Message)
             End Try
 
-            ' The position is unchanged only when a row slid into the deleted one's place, so
-            ' renumbering starts from that row's idRiga. For example, with rows 1 to 4 and 2
-            ' deleted, rows 3 and 4 become 2 and 3. If the last row was deleted the position moves
-            ' back and nothing is renumbered.
-            If index = CMRighe.Position Then
-                Dim myRow As DataRow = CurrentRiga()
-
+            ' A row is left at the deleted one's position only when it slid into its place, so
+            ' renumbering starts from the deleted row's idRiga. For example, with rows 1 to 4 and 2
+            ' deleted, rows 3 and 4 become 2 and 3. If the last row was deleted nothing is
+            ' renumbered.
+            If index < CMRighe.Count Then
                 ' Binding is suspended so the grid does not react to each single idRiga change
                 ' while rows are renumbered.
                 CMRighe.SuspendBinding()
-                Me.DecreaseIdRiga(CType(myRow("idRiga"), Integer))
+                Me.DecreaseIdRiga(idRiga)
                 CMRighe.ResumeBinding()
 
                 CMRighe.Position = index

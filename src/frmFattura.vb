@@ -523,20 +523,22 @@ Public Class frmFattura
     End Function
 
     ''' <summary>
-    ''' Deletes the current row and closes the gap in idRiga. If the position is unchanged after the
-    ''' delete, the row now at that position took the deleted row's place, so it and every row after
-    ''' it move down by one. Example: with ids 1,2,3,4 and 2 deleted, rows 3 and 4 become 2 and 3.
-    ''' Deleting the last row moves the position back, and then nothing needs renumbering.
+    ''' Deletes the current row and closes the gap in idRiga. If a row is left at the deleted row's
+    ''' position, it took the deleted row's place, so it and every row after it move down by one.
+    ''' Example: with ids 1,2,3,4 and 2 deleted, rows 3 and 4 become 2 and 3.
+    ''' Deleting the last row leaves no row there, and then nothing needs renumbering.
     ''' </summary>
     Private Sub tsbDelRiga_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbDelRiga.Click
         Dim CurrPosition As Integer = 0
+        Dim CurrIdRiga As Integer = 0
         'Se non ci sono righe segnalo all'utente che non può eliminare
         If Me.CMRighe.Count = 0 OrElse Me.CMRighe.Current Is Nothing Then
             DeltaLib.GeneralMsg("Selezionare prima la riga da eliminare.")
         Else
             Try
-                'Confronto la posizione prima e dopo la cancellazione
+                'Confronto la posizione con le righe rimaste dopo la cancellazione
                 CurrPosition = Me.CMRighe.Position
+                CurrIdRiga = CInt(Me.CurrentRiga.Item("idRiga"))
                 Me.CurrentRiga.Delete()
             Catch ex As ArgumentOutOfRangeException
                 DeltaLib.GeneralMsg(ex.Message)
@@ -546,14 +548,13 @@ Public Class frmFattura
                 DeltaLib.GeneralMsg(ex.Message)
             End Try
             '
-            If CurrPosition = Me.CMRighe.Position Then
-                'La posizione non è cambiata: rinumero le righe successive
-                Dim Rigaform As DataRow = Me.CurrentRiga
+            If CurrPosition < Me.CMRighe.Count Then
+                'Una riga ha preso il posto di quella cancellata: rinumero le righe successive
                 'Disabilito binding al CMRighe prima di tutte le modifiche
                 Me.CMRighe.SuspendBinding()
                 ' Binding is suspended because the view is sorted on idRiga. Each change would
                 ' otherwise re-sort the rows under the CurrencyManager while the loop runs.
-                Me.DecreaseIdRiga(CInt(Rigaform.Item("idRiga")))
+                Me.DecreaseIdRiga(CurrIdRiga)
                 Me.CMRighe.ResumeBinding()
                 'Position the curr manager to last position
                 Me.CMRighe.Position = CurrPosition

@@ -440,11 +440,13 @@ Public Class frmPreventivo
     Private Sub tsbDelRiga_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbDelRiga.Click
         'Cancella la riga selezionata
         Dim x As Integer = 0
+        Dim id As Integer = 0
         If CMRighe.Count = 0 OrElse CMRighe.Current Is Nothing Then
             GeneralMsg("Selezionare prima la riga da eliminare.")
         Else
             Try
                 x = CMRighe.Position
+                id = CurrentRiga.Item("idRiga")
                 CurrentRiga.Delete()
             Catch ex As ArgumentOutOfRangeException
                 GeneralMsg(ex.Message)
@@ -454,13 +456,12 @@ Public Class frmPreventivo
                 GeneralMsg(ex.Message)
             End Try
 
-            'Effettua il decremento dell'ID e risistema la posizione 
-            If x = CMRighe.Position Then
-                Dim dr As DataRow = CurrentRiga()
+            'Effettua il decremento dell'ID e risistema la posizione (a row took the deleted one's place)
+            If x < CMRighe.Count Then
                 ' Binding is suspended while ids change so the sorted view does not reorder under
                 ' the grid between single updates.
                 CMRighe.SuspendBinding()
-                DecreaseIdRiga(dr.Item("idRiga"))
+                DecreaseIdRiga(id)
                 CMRighe.ResumeBinding()
                 CMRighe.Position = x
             End If
@@ -939,12 +940,14 @@ Public Class frmPreventivo
 
     Private Sub tsbDuplicaRiga_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim x As Integer = 0
+        Dim id As Integer = 0
         'Cancella la riga selezionata
         If CMRighe.Count = 0 OrElse CMRighe.Current Is Nothing Then
             GeneralMsg("Selezionare prima la riga da duplicare.")
         Else
             Try
                 x = CMRighe.Position
+                id = CurrentRiga.Item("idRiga")
                 CurrentRiga.Delete()
             Catch ex As ArgumentOutOfRangeException
                 GeneralMsg(ex.Message)
@@ -954,11 +957,10 @@ Public Class frmPreventivo
                 GeneralMsg(ex.Message)
             End Try
 
-            'Effettua il decremento dell'ID e risistema la posizione 
-            If x = CMRighe.Position Then
-                Dim dr As DataRow = CurrentRiga()
+            'Effettua il decremento dell'ID e risistema la posizione (a row took the deleted one's place)
+            If x < CMRighe.Count Then
                 CMRighe.SuspendBinding()
-                DecreaseIdRiga(dr.Item("idRiga"))
+                DecreaseIdRiga(id)
                 CMRighe.ResumeBinding()
                 CMRighe.Position = x
             End If

@@ -135,7 +135,7 @@ Public Class DeclarationsTests
         Dim id As Integer = f.IDDoc
         Assert.True(id > 0)
         f.tsbClose.PerformClick()
-        Assert.Empty(Msgs.Where(Function(m) Not m.Contains("di questo prodotto")))
+        Assert.Empty(Msgs)
         Assert.Empty(Main.MdiChildren)
 
         Main.ListaDichiarazioniToolStripMenuItem.PerformClick()

@@ -272,6 +272,25 @@ Public Class QuotesTests
     End Sub
 
     <Fact>
+    Public Sub MiddleRowDeleted_RowsNumbered1ToN_GiuMovesTheRowItLandsOn()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Run(Sub() q.tsbAddRiga.PerformClick(), Riga("Cavo", 1D, 5D))
+        Dim righe As DataTable = q.DataDoc.DSDoc.Tables(1)
+        Dim order As Func(Of String()) = Function() righe.Select("", "idRiga").Select(Function(r) CStr(r("idRiga")) & CStr(r("Descrizione"))).ToArray
+        ' The second row clicked in the grid and deleted: the row below takes its place and its number.
+        q.dgv.CurrentCell = q.dgv.Rows(1).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        q.tsbDelRiga.PerformClick()
+        Dim tubo As String = CStr(righe.Select("Codice='TUB010'")(0)("Descrizione"))
+        Assert.Equal({"1Posa", "2" & tubo, "3Cavo"}, order())
+        q.tsbRigaDown.PerformClick()
+        Assert.Equal({"1Posa", "2Cavo", "3" & tubo}, order())
+        Run(Sub() q.tsbSave.PerformClick())
+        Assert.Equal("1,2,3", Scalar("SELECT group_concat(idRiga) FROM (SELECT idRiga FROM RighePreventivi ORDER BY idRiga)"))
+        CloseTabs()
+    End Sub
+
+    <Fact>
     Public Sub Rows_FromThePriceList_Moved_Deleted_HeaderVatApplied_ANewQuoteTakesTheNewestDefaults()
         CloseTabs()
         Dim q As frmPreventivo = NewQuote("Rossi Srl")
