@@ -76,7 +76,12 @@ Partial Public Class FormDoc
     End Sub
 
     Protected Friend Sub DuplicaDoc(ByVal ds As DataSet, ByVal DestinationChildType As ChildTypes)
+        Dim was As Object() = CurrentTesta().ItemArray
         RaiseEvent DuplicateDocument(ds, ChildType, DestinationChildType)
+        ' The copy writes the new document's reference into this header. .NET's CurrencyManager shows
+        ' a change to the current row at once, Mono's only during an edit: EndEdit would write the
+        ' controls' old values back over it.
+        If Not was.SequenceEqual(CurrentTesta().ItemArray) Then CMTesta.Refresh()
     End Sub
 
     Protected Friend Function CheckNumber(ByVal Number As Integer, ByVal Anno As Integer) As Integer

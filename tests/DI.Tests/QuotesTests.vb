@@ -265,6 +265,9 @@ Public Class QuotesTests
         Dim dds As DataSet = d.DataDoc.DSDoc
         Assert.Equal("Rossi Srl", dds.Tables(0).Rows(0)("Denominazione"))
         Assert.Equal(3, dds.Tables(1).Rows.Count)
+        ' The quote names the new invoice and declaration, and keeps them when saved.
+        Assert.Empty(Run(Sub() q.tsbSave.PerformClick()))
+        Assert.Equal({" " & Now.Year & "-1", " " & Now.Year & "-1"}, {Scalar("SELECT RifFatture FROM Preventivi WHERE ID=" & q.IDDoc), Scalar("SELECT RifDichiarazioni FROM Preventivi WHERE ID=" & q.IDDoc)})
         CloseTabs()
     End Sub
 
