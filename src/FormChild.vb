@@ -107,6 +107,7 @@ Partial Public Class FormChild
                 Dim s As String = grid(DbgColSelected, I).Value.ToString().Trim()
                 If s.Length >= DbgSearchString.Length Then
                     If String.Compare(DbgSearchString, s.Substring(0, DbgSearchString.Length), True) = 0 Then
+                        grid.CurrentCell = grid(DbgColSelected, I)
                         grid.Rows(I).Selected = True
 
                         ' The match is already the selected row, so scrolling is skipped to keep

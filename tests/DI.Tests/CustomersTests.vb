@@ -130,14 +130,13 @@ Public Class CustomersTests
         Fire(fc.dgv, "OnCellClick", New DataGridViewCellEventArgs(0, 0))
         Fire(fc.dgv, "OnKeyPress", New KeyPressEventArgs("b"c))
         Assert.Equal("Bianchi Spa", fc.dgv.SelectedRows(0).Cells(0).Value)
+        ' Elimina acts on the row found.
+        WithDialogs(Sub() fc.tsbDelete.PerformClick(), Answer(DialogResult.Yes))
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Clienti WHERE Denominazione='Bianchi Spa'"))
 
         SelectName(fc, "Rossi Srl")
         WithDialogs(Sub() fc.tsbOpen.PerformClick(), Save(Nothing, "Torino"))
         Assert.Equal("Torino", Scalar("SELECT Citta FROM Clienti WHERE Denominazione='Rossi Srl'"))
-
-        SelectName(fc, "Bianchi Spa")
-        WithDialogs(Sub() fc.tsbDelete.PerformClick(), Answer(DialogResult.Yes))
-        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Clienti WHERE Denominazione='Bianchi Spa'"))
         Assert.Equal(1, MainMod.OCliente.DTClienti.Select().Length)
     End Sub
 
