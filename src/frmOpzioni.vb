@@ -55,6 +55,8 @@ Public Class frmOpzioni
                 Me.rbGreen.Checked = True
             Case AvailableColors.Purple
                 Me.rbPurple.Checked = True
+            Case AvailableColors.Azure
+                Me.rbAzure.Checked = True
             Case AvailableColors.System
                 Me.rbSystem.Checked = True
         End Select

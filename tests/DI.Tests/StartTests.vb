@@ -98,28 +98,30 @@ Public Class StartTests
         Dim f As frmMain = Main()
         Run(Sub() f.PreventiviToolStripMenuItem1.PerformClick())
         Dim doc As Form = f.ActiveMdiChild
-        Dim before As Color = doc.BackColor
+        Dim before As Color = doc.BackColor, ticked As Boolean
         Try
             Run(Sub() f.OpzioniToolStripMenuItem.PerformClick(), onDialog:=Sub(d)
                                                                               Dim o As frmOpzioni = CType(d, frmOpzioni)
-                                                                              o.rbGreen.Checked = True
+                                                                              o.rbAzure.Checked = True
                                                                               o.rbIniziano.Checked = True
                                                                               o.txtImagePath.Text = Path.GetTempPath()
                                                                               o.btnOK.PerformClick()
                                                                           End Sub)
-            Dim green As Color = doc.BackColor
-            Assert.NotEqual(before, green)
+            Dim azure As Color = doc.BackColor
+            Assert.NotEqual(before, azure)
             Dim restarted As New ConfigValues
-            Assert.Equal(CInt(AvailableColors.Green), restarted.GetValueInt("AppColor"))
+            Assert.Equal(CInt(AvailableColors.Azure), restarted.GetValueInt("AppColor"))
             Assert.True(restarted.GetValueBoolean("FindIniziano"))
             Assert.Equal(Path.GetTempPath(), restarted.ImageDir)
 
             Run(Sub() f.OpzioniToolStripMenuItem.PerformClick(), onDialog:=Sub(d)
                                                                               Dim o As frmOpzioni = CType(d, frmOpzioni)
+                                                                              ticked = o.rbAzure.Checked
                                                                               o.rbPurple.Checked = True
                                                                               o.btnCancel.PerformClick()
                                                                           End Sub)
-            Assert.Equal(green, doc.BackColor)
+            Assert.True(ticked)
+            Assert.Equal(azure, doc.BackColor)
         Finally
             Dim cfg As ConfigValues = MainMod.CfgValues
             cfg.SetValueInt("AppColor", 1)
