@@ -46,8 +46,8 @@ Public Class UpdValnono
                 fInfo = .FileName
                 oFN = System.IO.Path.GetFileName(.FileName)
                 'Controllo ulteriore (non adatto al gestionale):
-                If oFN.ToUpper.Substring(0, 2) <> "IR" Or _
-                    oFN.ToUpper.Substring(8, 4) <> ".MD_" Or oFN.Length <> 12 Then
+                If oFN.Length <> 12 OrElse oFN.ToUpper.Substring(0, 2) <> "IR" OrElse _
+                    oFN.ToUpper.Substring(8, 4) <> ".MD_" Then
                     MsgBox("Il file scelto non è un nome di aggiornamento listino ValnoNo-Melmetro.", MsgBoxStyle.Information)
                     fInfo = ""
                 Else

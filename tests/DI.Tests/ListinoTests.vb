@@ -85,4 +85,26 @@ Public Class ListinoTests
         Assert.False(File.Exists(Path.ChangeExtension(ListinoFile(), ".OLD")))
     End Sub
 
+    <Fact>
+    Public Sub DaFile_AShortName_IsRefusedAsNotAnUpdateName()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dir)
+        File.WriteAllText(Path.Combine(dir, "listino.MD_"), "")
+        Dim shown As New List(Of String), seen As New HashSet(Of Form)
+        Using f As New UpdValnono, t As New Timer With {.Interval = 300}
+            AddHandler t.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso seen.Add(x)).ToList()
+                                       Dim text As FieldInfo = box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       If text Is Nothing Then box.BeginInvoke(FileName(Path.Combine(dir, "listino.MD_")), box) : Continue For
+                                       shown.Add(CStr(text.GetValue(box)))
+                                       box.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            f.Show()
+            f.btnUpdFile.PerformClick()
+        End Using
+        Assert.Equal({"Il file scelto non è un nome di aggiornamento listino ValnoNo-Melmetro."}, shown)
+    End Sub
+
 End Class

@@ -100,21 +100,6 @@ Public Class QuotesTests
                End Sub
     End Function
 
-    ''' <summary>The file dialog answered with a path typed into its name box.</summary>
-    Private Shared Function FileName(path As String) As Action(Of Form)
-        Return Sub(f)
-                   Dim all As New List(Of Control)
-                   Dim walk As Action(Of Control) = Nothing
-                   walk = Sub(c)
-                              all.Add(c)
-                              For Each x As Control In c.Controls : walk(x) : Next
-                          End Sub
-                   walk(f)
-                   all.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                   all.OfType(Of Button).First(Function(b) b.Text.Contains("Save") OrElse b.Text.Contains("Open")).PerformClick()
-               End Sub
-    End Function
-
     Private Shared Function Scalar(sql As String) As Object
         Return DeltaLib.ExecuteScalarSQL(sql, MainMod.cnnGespre, Nothing)
     End Function

@@ -60,4 +60,19 @@ Friend Module TestEnv
         MakeSampleListino(file)
     End Sub
 
+    ''' <summary>The file dialog answered with a path typed into its name box.</summary>
+    Friend Function FileName(path As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim all As New List(Of Control)
+                   Dim walk As Action(Of Control) = Nothing
+                   walk = Sub(c)
+                              all.Add(c)
+                              For Each x As Control In c.Controls : walk(x) : Next
+                          End Sub
+                   walk(f)
+                   all.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   all.OfType(Of Button).First(Function(b) b.Text.Contains("Save") OrElse b.Text.Contains("Open")).PerformClick()
+               End Sub
+    End Function
+
 End Module
