@@ -104,21 +104,6 @@ Public Class QuotesTests
                End Sub
     End Function
 
-    ''' <summary>The file dialog answered with a path typed into its name box.</summary>
-    Private Shared Function FileName(path As String) As Action(Of Form)
-        Return Sub(f)
-                   Dim all As New List(Of Control)
-                   Dim walk As Action(Of Control) = Nothing
-                   walk = Sub(c)
-                              all.Add(c)
-                              For Each x As Control In c.Controls : walk(x) : Next
-                          End Sub
-                   walk(f)
-                   all.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                   all.OfType(Of Button).First(Function(b) b.Text.Contains("Save") OrElse b.Text.Contains("Open")).PerformClick()
-               End Sub
-    End Function
-
     Private Shared Function Scalar(sql As String) As Object
         Return DeltaLib.ExecuteScalarSQL(sql, MainMod.cnnGespre, Nothing)
     End Function
@@ -268,6 +253,9 @@ Public Class QuotesTests
         Dim dds As DataSet = d.DataDoc.DSDoc
         Assert.Equal("Rossi Srl", dds.Tables(0).Rows(0)("Denominazione"))
         Assert.Equal(3, dds.Tables(1).Rows.Count)
+        ' The quote names the new invoice and declaration, and keeps them when saved.
+        Assert.Empty(Run(Sub() q.tsbSave.PerformClick()))
+        Assert.Equal({" " & Now.Year & "-1", " " & Now.Year & "-1"}, {Scalar("SELECT RifFatture FROM Preventivi WHERE ID=" & q.IDDoc), Scalar("SELECT RifDichiarazioni FROM Preventivi WHERE ID=" & q.IDDoc)})
         CloseTabs()
     End Sub
 
