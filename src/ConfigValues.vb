@@ -43,7 +43,7 @@ Public Class ConfigValues
     End Property
     Public ReadOnly Property LogoAziendaDefault As String
         Get
-            Return Application.StartupPath & "\Data\LogoAzienda.png"
+            Return Path.Combine(Application.StartupPath, "DATA", "LogoAzienda.png")
         End Get
     End Property
     ''' <summary>
@@ -64,7 +64,7 @@ Public Class ConfigValues
     End Property
     Public Function ImgDir(FileName As String) As String
         ' The extension comes from the ImageType setting, ".Gif" when that setting is absent.
-        Return AddSlash(AppCfg.GetConfigString("ImageDir", "")) & FileName & AppCfg.GetConfigString("ImageType", ".Gif")
+        Return Path.Combine(AppCfg.GetConfigString("ImageDir", ""), FileName & AppCfg.GetConfigString("ImageType", ".Gif"))
     End Function
     Public Property ImageDir() As String
         Get

@@ -40,6 +40,26 @@ Public Class ListinoTests
         End Using
     End Function
 
+    ''' <summary>What the print preview shows after click, its question answered Yes.</summary>
+    Private Shared Function Printed(ByVal click As Action) As String
+        Dim shown As String = Nothing
+        Using t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                       If TypeOf f Is FPrintPreview Then
+                                           shown = CType(f, FPrintPreview).RV.Controls(0).Text
+                                           f.Close()
+                                       Else
+                                           f.DialogResult = DialogResult.Yes
+                                       End If
+                                   Next
+                               End Sub
+            t.Start()
+            click()
+        End Using
+        Return shown
+    End Function
+
     <Fact>
     Public Sub ListinoData_FiltersBySectorCategoryAndWords_RecalculatesPrice()
         TestEnv.UseSampleListino()
@@ -83,6 +103,50 @@ Public Class ListinoTests
         Assert.False(Aggiorna(Path.Combine(dir, "IR010002.MD_")))
         Assert.NotNull(New CercaCodice("RAC001").GetArticolo())
         Assert.False(File.Exists(Path.ChangeExtension(ListinoFile(), ".OLD")))
+    End Sub
+
+    <Fact>
+    Public Sub ConImmagini_TheArticlesImageInTheGrid_ThePreview_AndThePrints()
+        TestEnv.UseSampleListino()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dir)
+        Using bmp As New Bitmap(16, 16)
+            bmp.Save(Path.Combine(dir, "raccordo.jpg.Gif"), Imaging.ImageFormat.Gif)
+        End Using
+        MainMod.CfgValues.ImageDir = dir
+        MainMod.CfgValues.SetValueBoolean("ShowImages", True)
+        DeltaLib.ExecuteScalarSQL("INSERT INTO Azienda(Denominazione,Indirizzo,Citta,Provincia,CAP,CodiceFiscale,IVA) VALUES('Impianti Srl','Via Po 1','Torino','TO','10100','01234567890','01234567890')", MainMod.cnnGespre, Nothing)
+        MainMod.Azienda = New AziendaAnag
+        Dim main As frmMain = DI.My.MyProject.Forms.frmMain
+        main.Show()
+        Application.DoEvents()
+        main.ApriListinoToolStripMenuItem.PerformClick()
+        Dim l As frmListino = main.MdiChildren.OfType(Of frmListino)().Single()
+        Try
+            l.txtCerca.Text = "raccordo"
+            l.btnCerca.PerformClick()
+            Application.DoEvents()
+            Dim row As Func(Of String, Integer) = Function(c) l.dgv.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Codice").Value) = c).Index
+            Assert.IsAssignableFrom(Of Image)(l.dgv("Immagine", row("RAC001")).FormattedValue)
+            Assert.Null(l.dgv("Immagine", row("RAC002")).FormattedValue)
+
+            Dim cell As Rectangle = l.dgv.GetCellDisplayRectangle(l.dgv.Columns("Immagine").Index, row("RAC001"), False)
+            GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
+                .Invoke(l.dgv, {New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0)})
+            Assert.True(l.pcb.Visible)
+            Assert.NotNull(l.pcb.Image)
+
+            l.dgv.CurrentCell = l.dgv("Codice", row("RAC001"))
+            Assert.Matches("RAC001\t.*System.Byte\[\]", Printed(Sub() l.tsbStampaUno.PerformClick()))
+            Dim all As String = Printed(Sub() l.tsbStampaAll.PerformClick())
+            Assert.Contains("Listino1.rdlc", all)
+            Assert.Matches("RAC001\t.*System.Byte\[\]", all)
+            Assert.DoesNotMatch("RAC002\t.*System.Byte\[\]", all)
+        Finally
+            l.chkImg.Checked = False
+            l.Close()
+            MainMod.CfgValues.ImageDir = ""
+        End Try
     End Sub
 
 End Class
