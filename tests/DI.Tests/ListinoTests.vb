@@ -114,7 +114,6 @@ Public Class ListinoTests
             bmp.Save(Path.Combine(dir, "raccordo.jpg.Gif"), Imaging.ImageFormat.Gif)
         End Using
         MainMod.CfgValues.ImageDir = dir
-        MainMod.CfgValues.SetValueBoolean("ShowImages", True)
         DeltaLib.ExecuteScalarSQL("INSERT INTO Azienda(Denominazione,Indirizzo,Citta,Provincia,CAP,CodiceFiscale,IVA) VALUES('Impianti Srl','Via Po 1','Torino','TO','10100','01234567890','01234567890')", MainMod.cnnGespre, Nothing)
         MainMod.Azienda = New AziendaAnag
         Dim main As frmMain = DI.My.MyProject.Forms.frmMain
@@ -123,6 +122,7 @@ Public Class ListinoTests
         main.ApriListinoToolStripMenuItem.PerformClick()
         Dim l As frmListino = main.MdiChildren.OfType(Of frmListino)().Single()
         Try
+            l.chkImg.Checked = True
             l.txtCerca.Text = "raccordo"
             l.btnCerca.PerformClick()
             Application.DoEvents()

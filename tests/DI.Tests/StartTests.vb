@@ -131,6 +131,57 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Opzioni_LogoChosen_SavedInDATA_ShownAgain_NamedByThePrints()
+        Dim logo As String = Path.Combine(Application.StartupPath, "DATA", "LogoAzienda.png")
+        Dim chosen As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".bmp")
+        Using bmp As New Bitmap(20, 10)
+            bmp.Save(chosen, Imaging.ImageFormat.Bmp)
+        End Using
+        Dim f As frmMain = Main()
+        Try
+            Run(Sub() f.OpzioniToolStripMenuItem.PerformClick(), onDialog:=Sub(d)
+                                                                              Dim o As frmOpzioni = TryCast(d, frmOpzioni)
+                                                                              If o Is Nothing Then
+                                                                                  ' The file dialog: the picture's path typed into its name box, then Open.
+                                                                                  Dim all As New List(Of Control)
+                                                                                  Dim walk As Action(Of Control) = Sub(c)
+                                                                                                                       all.Add(c)
+                                                                                                                       For Each x As Control In c.Controls : walk(x) : Next
+                                                                                                                   End Sub
+                                                                                  walk(d)
+                                                                                  all.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = chosen
+                                                                                  all.OfType(Of Button).First(Function(b) b.Text.Contains("Open")).PerformClick()
+                                                                              Else
+                                                                                  o.TabControl1.SelectedTab = o.TabPage2
+                                                                                  o.btnSfogliaLogo.PerformClick()
+                                                                                  o.btnOK.PerformClick()
+                                                                              End If
+                                                                          End Sub)
+            Using img As Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(logo)))
+                Assert.Equal(Imaging.ImageFormat.Png.Guid, img.RawFormat.Guid)
+                Assert.Equal(20, img.Width)
+            End Using
+
+            Dim shown As Boolean = False
+            Run(Sub() f.OpzioniToolStripMenuItem.PerformClick(), onDialog:=Sub(d)
+                                                                              shown = CType(d, frmOpzioni).pcbLogo.Image IsNot Nothing
+                                                                              CType(d, frmOpzioni).btnCancel.PerformClick()
+                                                                          End Sub)
+            Assert.True(shown)
+
+            DeltaLib.ExecuteScalarSQL("INSERT INTO Azienda(Denominazione,Indirizzo,Citta,Provincia,CAP,CodiceFiscale,IVA) VALUES('Impianti Srl','Via Po 1','Torino','TO','10100','01234567890','01234567890')", MainMod.cnnGespre, Nothing)
+            MainMod.Azienda = New AziendaAnag
+            Using p As New FPrintPreview(New DataTable("Preventivi"), MainMod.CfgValues.RepDir("Preventivo1.rdlc"), MainMod.CfgValues.AzParameters)
+                p.Show()
+                Application.DoEvents()
+                Assert.Contains("AzLogo = file:///" & logo, p.RV.Controls(0).Text)
+            End Using
+        Finally
+            File.Delete(logo)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LaMiaAzienda_SavedFieldSurvivesARestart()
         Dim row As DataRow = New DSAzienda().Azienda.NewRow
         row("Denominazione") = "Rossi"
