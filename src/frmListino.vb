@@ -65,11 +65,11 @@ Public Class frmListino
     Me.DataGridViewDefault = dgv
     Dim myDataGridViewCellStyle As New DataGridViewCellStyle()
     ' Impostare le proprietà di stile a livello di codice.
-    myDataGridViewCellStyle.NullValue = Nothing
+    myDataGridViewCellStyle.NullValue = New Bitmap(1, 1)
     myDataGridViewCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-    ' A Nothing NullValue shows empty image cells as blank instead of the default missing-image
-    ' icon.
+    ' A blank NullValue shows empty image cells as blank instead of the default missing-image
+    ' icon (Mono paints its icon for any empty cell, so CellFormatting hands the blank one on).
     dgv.Columns("Immagine").DefaultCellStyle = myDataGridViewCellStyle
     ' Only the designer columns are shown when the dataset is bound.
     dgv.AutoGenerateColumns = False
@@ -427,6 +427,7 @@ Public Class frmListino
     Catch ex As Exception
       e.Value = Nothing
     End Try
+    If e.Value Is Nothing AndAlso e.ColumnIndex = Immagine.Index Then e.Value = Immagine.DefaultCellStyle.NullValue
 
   End Sub
 #End Region

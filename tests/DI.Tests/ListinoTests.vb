@@ -127,8 +127,13 @@ Public Class ListinoTests
             l.btnCerca.PerformClick()
             Application.DoEvents()
             Dim row As Func(Of String, Integer) = Function(c) l.dgv.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Codice").Value) = c).Index
-            Assert.IsAssignableFrom(Of Image)(l.dgv("Immagine", row("RAC001")).FormattedValue)
-            Assert.Null(l.dgv("Immagine", row("RAC002")).FormattedValue)
+            Assert.Equal(16, CType(l.dgv("Immagine", row("RAC001")).FormattedValue, Image).Width)
+            ' A row without an image shows none: its cell is drawn in one colour.
+            Using b As New Bitmap(l.dgv.Width, l.dgv.Height)
+                l.dgv.DrawToBitmap(b, New Rectangle(Point.Empty, b.Size))
+                Dim r As Rectangle = l.dgv.GetCellDisplayRectangle(l.Immagine.Index, row("RAC002"), True)
+                Assert.Single(Enumerable.Range(r.X + 2, r.Width - 4).SelectMany(Function(x) Enumerable.Range(r.Y + 2, r.Height - 4).Select(Function(y) b.GetPixel(x, y))).Distinct())
+            End Using
 
             Dim cell As Rectangle = l.dgv.GetCellDisplayRectangle(l.dgv.Columns("Immagine").Index, row("RAC001"), False)
             GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
