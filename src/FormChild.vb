@@ -22,6 +22,13 @@ Partial Public Class FormChild
         WaitCursor(False)
     End Sub
 
+    ''' <summary>
+    ''' For frmMain, when Mono brought this tab forward without raising Activated.
+    ''' </summary>
+    Friend Sub RaiseActivated()
+        OnActivated(EventArgs.Empty)
+    End Sub
+
     Private Sub FormChild_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub

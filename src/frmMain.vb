@@ -7,10 +7,16 @@ Imports MdiTabStrip.MdiTabStrip
 Public Class frmMain
 
     ''' <summary>
-    ''' Set by ChildForm_Closed when the last child closes, so the next MdiChildActivate leaves the
-    ''' status bar shown instead of recomputing from MdiChildren.
+    ''' Set by ChildForm_Closed when the last child closes while MdiChildren still counts it, so the
+    ''' MdiChildActivate that follows leaves the status bar shown instead of recomputing from MdiChildren.
     ''' </summary>
     Dim ChildClosing As Boolean = False
+
+    ''' <summary>
+    ''' The child whose Activated was raised last, so ActivateShownChild can tell a child brought
+    ''' forward without it.
+    ''' </summary>
+    Dim ChildActivated As Form
 
     Public Sub New()
         MyBase.New()
@@ -228,6 +234,7 @@ Public Class frmMain
 
         ChildForm.MdiParent = Me
         AddHandler ChildForm.Closed, AddressOf ChildForm_Closed
+        AddHandler ChildForm.Activated, Sub(s, e) ChildActivated = s
         ChildForm.Show()
     End Sub
 
@@ -238,6 +245,7 @@ Public Class frmMain
     ''' With children open the tab strip is shown, and with none the status bar is shown.
     ''' </summary>
     Private Sub frmMain_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
+        ActivateShownChild()
         If ChildClosing Then
             ChildClosing = False
         Else
@@ -253,14 +261,25 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' The closing form still counts in MdiChildren here, so a length of 1 means it was the last
-    ''' tab.
+    ''' Mono raises a child's Activated again only when no control of its own kept the focus, and
+    ''' brings the next tab forward after a close without MdiChildActivate: the child shown gets
+    ''' Activated here when it was not the last to get it.
+    ''' </summary>
+    Private Sub ActivateShownChild()
+        If Me.ActiveMdiChild IsNot Nothing AndAlso Me.ActiveMdiChild IsNot ChildActivated Then CType(Me.ActiveMdiChild, FormChild).RaiseActivated()
+    End Sub
+
+    ''' <summary>
+    ''' The closing form may still count in MdiChildren here (.NET) or be gone already (Mono), so
+    ''' it was the last tab when no other child is left.
     ''' </summary>
     Private Sub ChildForm_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Me.MdiChildren.Length = 1 Then 'Last Child Form
+        ActivateShownChild()
+        If Me.MdiChildren.All(Function(c) c Is sender) Then 'Last Child Form
             Me.Status.Visible = True
             Me.MDTS.Visible = False
-            Me.ChildClosing = True
+            ' Mono raises no MdiChildActivate after the last child, which it has already dropped.
+            Me.ChildClosing = Me.MdiChildren.Contains(sender)
         Else
             Me.Status.Visible = False
             Me.MDTS.Visible = True
@@ -579,6 +598,7 @@ Public Class frmMain
             toRet = CType(Activator.CreateInstance(frmClass), Form)
             toRet.MdiParent = Me
             AddHandler toRet.Closed, AddressOf ChildForm_Closed
+            AddHandler toRet.Activated, Sub(s, e) ChildActivated = s
             toRet.Show()
         Else
             ' A minimized MDI child would stay minimized after Activate.

@@ -184,6 +184,27 @@ Public Class QuotesTests
     End Function
 
     <Fact>
+    Public Sub TwoListTabs_EachSwitchBackToTheQuotes_ShowsTheQuoteSavedMeanwhile()
+        CloseTabs()
+        Menu("ListaPreventiviToolStripMenuItem")
+        Menu("ListaFattureToolStripMenuItem")
+        Dim l As frmPreventiviList = Docs(Of frmPreventiviList)().Single
+        For n As Integer = 1 To 2
+            Dim q As frmPreventivo = NewQuote("Rossi Srl")
+            Run(Sub() q.tsbSave.PerformClick())
+            ' A click on the first tab of the strip, the quotes' list.
+            Dim pt As New Point(Main.MDTS.Padding.Left + 8, Main.MDTS.Padding.Top + 8)
+            GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
+                .Invoke(Main.MDTS, {New MouseEventArgs(MouseButtons.Left, 1, pt.X, pt.Y, 0)})
+            Application.DoEvents()
+            Assert.Same(l, Main.ActiveMdiChild)
+            Assert.Equal(n, l.dgv.Rows.Count)
+            Menu("ListaFattureToolStripMenuItem")
+        Next
+        CloseTabs()
+    End Sub
+
+    <Fact>
     Public Sub Reopened_ChangedAndSaved_CloseAsks_CancelKeepsTheTab_YesSaves()
         CloseTabs()
         Dim q As frmPreventivo = NewQuote("Rossi Srl")
