@@ -326,14 +326,7 @@ Public Class InvoicesTests
 
     ''' <summary> Mono's file dialog: the file name typed in, then its Save / Open button. </summary>
     Private Shared Sub ChooseFile(ByVal d As Form, ByVal file As String)
-        Dim all As New List(Of Control)
-        Dim walk As Action(Of Control) = Sub(c)
-                                             all.Add(c)
-                                             For Each k As Control In c.Controls : walk(k) : Next
-                                         End Sub
-        walk(d)
-        all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-        all.OfType(Of Button).First(Function(b) b.Text.Contains("Save") OrElse b.Text.Contains("Open")).PerformClick()
+        TestEnv.FileName(file)(d)
     End Sub
 
     <Fact>

@@ -145,14 +145,7 @@ Public Class StartTests
                                                                               Dim o As frmOpzioni = TryCast(d, frmOpzioni)
                                                                               If o Is Nothing Then
                                                                                   ' The file dialog: the picture's path typed into its name box, then Open.
-                                                                                  Dim all As New List(Of Control)
-                                                                                  Dim walk As Action(Of Control) = Sub(c)
-                                                                                                                       all.Add(c)
-                                                                                                                       For Each x As Control In c.Controls : walk(x) : Next
-                                                                                                                   End Sub
-                                                                                  walk(d)
-                                                                                  all.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = chosen
-                                                                                  all.OfType(Of Button).First(Function(b) b.Text.Contains("Open")).PerformClick()
+                                                                                  TestEnv.FileName(chosen)(d)
                                                                               Else
                                                                                   o.TabControl1.SelectedTab = o.TabPage2
                                                                                   o.btnSfogliaLogo.PerformClick()
