@@ -49,10 +49,7 @@ Public Class DeclarationsTests
             p.CodiceTextBox.Text = CStr(v(0))
             p.DescrizioneTextBox.Text = CStr(v(1))
             p.dgbQta.AsDecimal = CDec(v(2))
-            ' Each field written to the row, as leaving it for the next one does.
-            For Each c As Control In {p.CodiceTextBox, p.DescrizioneTextBox, p.dgbQta}
-                For Each b As Binding In c.DataBindings : b.WriteValue() : Next
-            Next
+            Typed(p.CodiceTextBox, p.DescrizioneTextBox, p.dgbQta)
             p.btnOK.PerformClick()
         ElseIf AllControls(box).Any(Function(x) x.Text = "File name:") Then
             ' Mono's file dialog: the file name typed (its one editable combo), then Save / Open.
@@ -88,9 +85,7 @@ Public Class DeclarationsTests
     Private Shared Sub Enter(ByVal c As Control, ByVal value As Object)
         If TypeOf c Is CheckBox Then CType(c, CheckBox).Checked = CBool(value) Else c.Text = CStr(value)
         ' What the field's validation does when the user leaves it (Mono lacks ContainerControl.Validate).
-        For Each b As Binding In c.DataBindings
-            b.WriteValue()
-        Next
+        Typed(c)
     End Sub
 
     ''' <summary>A new declaration through the menu with the committente, the plant's data and three products.</summary>

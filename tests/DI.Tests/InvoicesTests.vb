@@ -59,11 +59,6 @@ Public Class InvoicesTests
         Return DeltaLib.ExecuteScalarSQL(sql, MainMod.cnnGespre, Nothing)
     End Function
 
-    ''' <summary> Writes a control's value into the document as leaving the field does. </summary>
-    Private Shared Sub Typed(ByVal c As Control)
-        For Each b As Binding In c.DataBindings : b.WriteValue() : Next
-    End Sub
-
     ''' <summary> Fatture > Nuova fattura, with the customer's name typed in. </summary>
     Private Function NewInvoice(ByVal cliente As String) As frmFattura
         Main.NuovaFatturaToolStripMenuItem.PerformClick()
@@ -88,7 +83,7 @@ Public Class InvoicesTests
                       r.dgbIVA.AsDecimal = iva
                   End If
                   r.dgbQta.AsDecimal = qta
-                  Typed(r.DescrizioneTextBox) : Typed(r.dgbQta) : Typed(r.dgbPrezzo) : Typed(r.dgbIVA)
+                  Typed(r.DescrizioneTextBox, r.dgbQta, r.dgbPrezzo, r.dgbIVA)
                   r.btnOK.PerformClick()
               End Sub
         f.tsbAddRiga.PerformClick()

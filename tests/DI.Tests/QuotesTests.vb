@@ -96,10 +96,7 @@ Public Class QuotesTests
                        r.dgbPrezzo.AsDecimal = prezzo
                    End If
                    r.dgbQta.AsDecimal = qta
-                   ' Each field written to the row, as leaving it for the next one does.
-                   For Each c As Control In {r.CodiceTextBox, r.DescrizioneTextBox, r.dgbPrezzo, r.dgbQta}
-                       For Each b As Binding In c.DataBindings : b.WriteValue() : Next
-                   Next
+                   Typed(r.CodiceTextBox, r.DescrizioneTextBox, r.dgbPrezzo, r.dgbQta)
                    r.btnOK.PerformClick()
                End Sub
     End Function

@@ -60,6 +60,13 @@ Friend Module TestEnv
         MakeSampleListino(file)
     End Sub
 
+    ''' <summary>Writes the controls' values into their rows, as leaving each field does.</summary>
+    Friend Sub Typed(ByVal ParamArray controls As Control())
+        For Each c As Control In controls
+            For Each b As Binding In c.DataBindings : b.WriteValue() : Next
+        Next
+    End Sub
+
     ''' <summary>The file dialog answered with a path typed into its name box.</summary>
     Friend Function FileName(path As String) As Action(Of Form)
         Return Sub(f)
