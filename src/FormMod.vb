@@ -70,9 +70,10 @@ Public Class FormMod
     Private Sub FormMod_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim bnd As Binding
 
-        ' A close by the user asks. A close by the dialog's buttons (reason None on .NET, a user
-        ' close under Mono, with DialogResult OK for Salva e Chiudi) is decided by DialogResult.
-        If e.CloseReason <> CloseReason.None AndAlso DialogResult <> Windows.Forms.DialogResult.OK Then
+        ' A close by the user asks. A close by the dialog's buttons is decided by DialogResult: on
+        ' .NET its reason is None; Mono reports it as a user close with the button's DialogResult
+        ' already set, and its X, unlike .NET's, leaves DialogResult None.
+        If e.CloseReason <> CloseReason.None AndAlso (DialogResult = Windows.Forms.DialogResult.None OrElse Type.GetType("Mono.Runtime") Is Nothing) Then
 
             ' Ending the edit pushes the focused control's pending value into drLocal, otherwise
             ' the last change would be missed by the comparison.

@@ -141,8 +141,10 @@ Public Class CustomersTests
     Public Sub ListaClienti_SavedWithoutDenominazione_IsRefusedWithTheFormsMessage()
         Dim fc As frmClienti = OpenClienti()
         Dim shown As New List(Of String)
+        ' Non Salvare then closes the editor with no question.
         WithDialogs(Sub() fc.tsbAdd.PerformClick(), Edit("  ", "Roma"), Answer(DialogResult.OK, shown),
-                    Edit(Nothing, Nothing, False), Answer(DialogResult.No, shown))
+                    Edit(Nothing, Nothing, False))
+        Assert.Single(shown)
         Assert.Equal("Inserire una Denominazione valida.", shown(0))
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Clienti"))
         Assert.Equal(0, MainMod.OCliente.DTClienti.Rows.Count)

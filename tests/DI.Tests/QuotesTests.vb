@@ -277,6 +277,30 @@ Public Class QuotesTests
         CloseTabs()
     End Sub
 
+    ''' <summary>The row dialog opened with Apri, its Q.tà changed from 3 to 9, then closed by act.</summary>
+    Private Shared Function ChangedRow(act As Action(Of frmPreventivoRiga)) As Action(Of Form)
+        Return Sub(f)
+                   Dim r As frmPreventivoRiga = CType(f, frmPreventivoRiga)
+                   r.dgbQta.Focus()
+                   r.dgbQta.AsDecimal = 9D
+                   act(r)
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub RowChanged_NonSalvareClosesWithoutAsking_XAsks()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Dim tubo As DataRow = q.DataDoc.DSDoc.Tables(1).Select("Codice='TUB010'")(0)
+        q.CMRighe.Position = 2
+        Assert.Equal({"frmPreventivoRiga"}, Run(Sub() q.tsbOpenRiga.PerformClick(), ChangedRow(Sub(r) r.btnCancel.PerformClick())))
+        Assert.Equal(3D, CDec(tubo("Qta")))
+        Dim said As List(Of String) = Run(Sub() q.tsbOpenRiga.PerformClick(), ChangedRow(Sub(r) r.Close()), No)
+        Assert.Contains("Vuoi salvare i dati di questa riga", said(1))
+        Assert.Equal(3D, CDec(tubo("Qta")))
+        CloseTabs()
+    End Sub
+
     <Fact>
     Public Sub MiddleRowDeleted_RowsNumbered1ToN_GiuMovesTheRowItLandsOn()
         CloseTabs()
