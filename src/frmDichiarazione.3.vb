@@ -135,7 +135,9 @@ Partial Public Class frmDichiarazione
                 ' Anticipa la vecchia riga
                 vecchia("idRiga") = iCurrentIdRiga
                 ' sale di una riga
-                CMRighe.Position = CMRighe.Position - 1
+                ' The moved row's own place in the view (ids run 1..n): Mono's CurrencyManager, unlike
+                ' .NET's, does not follow the current row as the sorted view moves it.
+                CMRighe.Position = CType(myRow("idRiga"), Integer) - 1
             End If
         End If
     End Sub
@@ -159,7 +161,7 @@ Partial Public Class frmDichiarazione
                 ' Anticipa la vecchia riga
                 [Next]("idRiga") = iCurrentIdRiga
                 ' Scende di una riga
-                CMRighe.Position = CMRighe.Position + 1
+                CMRighe.Position = CType(myRow("idRiga"), Integer) - 1
             End If
         End If
     End Sub

@@ -609,7 +609,9 @@ Public Class frmFattura
                 'Alzo di una riga l'Id nell'Id nella riga sopra
                 RigaSopra.Item("idRiga") = currentRigaId
                 '-----------------------------------------------
-                Me.CMRighe.Position -= 1
+                ' The moved row's own place in the view (ids run 1..n): Mono's CurrencyManager, unlike
+                ' .NET's, does not follow the current row as the sorted view moves it.
+                Me.CMRighe.Position = CInt(RigaAttuale.Item("idRiga")) - 1
             End If
         End If
     End Sub
@@ -637,7 +639,7 @@ Public Class frmFattura
                 'Abbasso di una riga l'Id nella riga sotto
                 RigaSotto.Item("idRiga") = currentRigaId
                 '-----------------------------------------------
-                Me.CMRighe.Position += 1
+                Me.CMRighe.Position = CInt(RigaAttuale.Item("idRiga")) - 1
             End If
         End If
     End Sub

@@ -496,7 +496,9 @@ Public Class frmPreventivo
                 dr1.Item("idRiga") = 0
                 dr.Item("idRiga") = id - 1
                 dr1.Item("idRiga") = id
-                CMRighe.Position -= 1
+                ' The moved row's own place in the view (ids run 1..n): Mono's CurrencyManager, unlike
+                ' .NET's, does not follow the current row as the sorted view moves it.
+                CMRighe.Position = CInt(dr.Item("idRiga")) - 1
             End If
         End If
     End Sub
@@ -514,7 +516,7 @@ Public Class frmPreventivo
                 dr1.Item("idRiga") = 0
                 dr.Item("idRiga") = id + 1
                 dr1.Item("idRiga") = id
-                CMRighe.Position += 1
+                CMRighe.Position = CInt(dr.Item("idRiga")) - 1
             End If
         End If
     End Sub

@@ -321,6 +321,23 @@ Public Class QuotesTests
     End Sub
 
     <Fact>
+    Public Sub LastRowUpTwice_MovesTwoPlaces_StaysTheCurrentRow()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Run(Sub() q.tsbAddRiga.PerformClick(), Riga("Cavo", 1D, 5D))
+        Dim righe As DataTable = q.DataDoc.DSDoc.Tables(1)
+        Dim order As Func(Of String()) = Function() righe.Select("", "idRiga").Select(Function(r) CStr(r("idRiga")) & CStr(r("Descrizione"))).ToArray
+        Dim tubo As String = CStr(righe.Select("Codice='TUB010'")(0)("Descrizione"))
+        q.dgv.CurrentCell = q.dgv.Rows(3).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        q.tsbRigaUp.PerformClick()
+        q.tsbRigaUp.PerformClick()
+        Assert.Equal({"1Posa", "2Cavo", "3Quadro", "4" & tubo}, order())
+        Assert.Equal("Cavo", q.CurrentRiga()("Descrizione"))
+        Assert.Equal(1, q.dgv.CurrentRow.Index)
+        CloseTabs()
+    End Sub
+
+    <Fact>
     Public Sub Rows_FromThePriceList_Moved_Deleted_HeaderVatApplied_ANewQuoteTakesTheNewestDefaults()
         CloseTabs()
         Dim q As frmPreventivo = NewQuote("Rossi Srl")
