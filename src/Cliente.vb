@@ -61,6 +61,9 @@ Public Class Cliente
         cmbCliente.DataSource = OCliente.DTClienti
 
         SetBind()
+        ' An empty box selects no customer, so that picking the first one is a change: Mono keeps
+        ' the first item selected after DataSource is set, also while the bound Text is empty.
+        If cmbCliente.Text = String.Empty Then cmbCliente.SelectedIndex = -1
     End Sub
 
     Protected Friend Sub SetBind()
@@ -101,6 +104,9 @@ Public Class Cliente
         ' Every field change rechecks the buttons and updates the mirrored label.
         AddHandler cmbCliente.LostFocus, AddressOf ClientiTextChanged
         AddHandler cmbCliente.TextChanged, AddressOf ClientiTextChanged
+        ' A pick from the list: Mono raises no TextChanged when the pick gives back the combo's
+        ' earlier text, as it does for the first customer picked into an empty box.
+        AddHandler cmbCliente.SelectionChangeCommitted, AddressOf ClientiTextChanged
         AddHandler CittaTextBox.TextChanged, AddressOf ClientiTextChanged
         AddHandler CAPTextBox.TextChanged, AddressOf ClientiTextChanged
         AddHandler IndirizzoTextBox.TextChanged, AddressOf ClientiTextChanged

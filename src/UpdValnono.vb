@@ -38,7 +38,7 @@ Public Class UpdValnono
             .CheckFileExists = True
             .ShowReadOnly = False
             .DefaultExt = ".MD_"
-            .Filter = "Aggiornamento listino ValnoNo-Melmetro (IR*.md_)|IR*.md_"
+            .Filter = "Aggiornamento listino ValnoNo-Melmetro (IR*.md_)|IR*.md_;IR*.MD_"
             .InitialDirectory = CfgValues.GetValueString("DirUpdValnono", "")
             .Title = "Apri aggiornamento listino  ValnoNo-Melmetro"
             .FileName = ""

@@ -215,4 +215,28 @@ Public Class CustomersTests
         Assert.Equal("Bari", MainMod.OCliente.DTClienti.Select("Denominazione='Verdi Snc'")(0)("Citta"))
     End Sub
 
+    ''' <summary>An entry of the combo's list clicked, where Mono's drop-down list takes the click.</summary>
+    Private Shared Sub Pick(ByVal c As ComboBox, ByVal index As Integer)
+        c.DroppedDown = True
+        Dim list As Object = GetType(ComboBox).GetField("listbox_ctrl", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(c)
+        Fire(list, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, index * c.ItemHeight + c.ItemHeight \ 2 + 1, 0))
+    End Sub
+
+    <Fact>
+    Public Sub NewQuote_FirstCustomerPickedFromTheCombo_IsLoadedIntoTheHeader()
+        Dim fc As frmClienti = OpenClienti()
+        WithDialogs(Sub() fc.tsbAdd.PerformClick(), Save("Alfa Impianti", "Roma"))
+        WithDialogs(Sub() fc.tsbAdd.PerformClick(), Save("Beta Servizi", "Milano"))
+        Main.PreventiviToolStripMenuItem1.PerformClick()
+        Application.DoEvents()
+        Dim fp As frmPreventivo = Main.MdiChildren.OfType(Of frmPreventivo)().Single()
+        fp.tsbClienti.PerformClick()
+        Application.DoEvents()
+        Dim c As Cliente = fp.ctrlCliente
+        Pick(c.cmbCliente, 0)
+        Assert.Equal("Alfa Impianti", c.cmbCliente.Text)
+        c.btnLoadCliente.PerformClick()
+        Assert.Equal({"Alfa Impianti", "Roma"}, {c.CurrentTesta("Denominazione"), c.CurrentTesta("Citta")})
+    End Sub
+
 End Class
