@@ -301,20 +301,26 @@ Public Class QuotesTests
         CloseTabs()
     End Sub
 
-    <Fact>
-    Public Sub MiddleRowDeleted_RowsNumbered1ToN_GiuMovesTheRowItLandsOn()
-        CloseTabs()
+    ''' <summary>NewQuote's three rows and a fourth, Cavo, with the grid's row n clicked; order() lists them as idRiga and Descrizione.</summary>
+    Private Shared Function FourRows(n As Integer, ByRef order As Func(Of String())) As frmPreventivo
         Dim q As frmPreventivo = NewQuote("Rossi Srl")
         Run(Sub() q.tsbAddRiga.PerformClick(), Riga("Cavo", 1D, 5D))
         Dim righe As DataTable = q.DataDoc.DSDoc.Tables(1)
-        Dim order As Func(Of String()) = Function() righe.Select("", "idRiga").Select(Function(r) CStr(r("idRiga")) & CStr(r("Descrizione"))).ToArray
+        order = Function() righe.Select("", "idRiga").Select(Function(r) CStr(r("idRiga")) & CStr(r("Descrizione"))).ToArray
+        q.dgv.CurrentCell = q.dgv.Rows(n).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        Return q
+    End Function
+
+    <Fact>
+    Public Sub MiddleRowDeleted_RowsNumbered1ToN_GiuMovesTheRowItLandsOn()
+        CloseTabs()
+        Dim order As Func(Of String()) = Nothing
         ' The second row clicked in the grid and deleted: the row below takes its place and its number.
-        q.dgv.CurrentCell = q.dgv.Rows(1).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        Dim q As frmPreventivo = FourRows(1, order)
         q.tsbDelRiga.PerformClick()
-        Dim tubo As String = CStr(righe.Select("Codice='TUB010'")(0)("Descrizione"))
-        Assert.Equal({"1Posa", "2" & tubo, "3Cavo"}, order())
+        Assert.Equal({"1Posa", "2Tubo multistrato 16 mm", "3Cavo"}, order())
         q.tsbRigaDown.PerformClick()
-        Assert.Equal({"1Posa", "2Cavo", "3" & tubo}, order())
+        Assert.Equal({"1Posa", "2Cavo", "3Tubo multistrato 16 mm"}, order())
         Run(Sub() q.tsbSave.PerformClick())
         Assert.Equal("1,2,3", Scalar("SELECT group_concat(idRiga) FROM (SELECT idRiga FROM RighePreventivi ORDER BY idRiga)"))
         CloseTabs()
@@ -323,15 +329,11 @@ Public Class QuotesTests
     <Fact>
     Public Sub LastRowUpTwice_MovesTwoPlaces_StaysTheCurrentRow()
         CloseTabs()
-        Dim q As frmPreventivo = NewQuote("Rossi Srl")
-        Run(Sub() q.tsbAddRiga.PerformClick(), Riga("Cavo", 1D, 5D))
-        Dim righe As DataTable = q.DataDoc.DSDoc.Tables(1)
-        Dim order As Func(Of String()) = Function() righe.Select("", "idRiga").Select(Function(r) CStr(r("idRiga")) & CStr(r("Descrizione"))).ToArray
-        Dim tubo As String = CStr(righe.Select("Codice='TUB010'")(0)("Descrizione"))
-        q.dgv.CurrentCell = q.dgv.Rows(3).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        Dim order As Func(Of String()) = Nothing
+        Dim q As frmPreventivo = FourRows(3, order)
         q.tsbRigaUp.PerformClick()
         q.tsbRigaUp.PerformClick()
-        Assert.Equal({"1Posa", "2Cavo", "3Quadro", "4" & tubo}, order())
+        Assert.Equal({"1Posa", "2Cavo", "3Quadro", "4Tubo multistrato 16 mm"}, order())
         Assert.Equal("Cavo", q.CurrentRiga()("Descrizione"))
         Assert.Equal(1, q.dgv.CurrentRow.Index)
         CloseTabs()
