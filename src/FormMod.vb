@@ -88,6 +88,9 @@ Public Class FormMod
                         If Not SaveData() Then
                             ' A failed save cancels the close so the dialog stays open.
                             e.Cancel = True
+                        Else
+                            ' Saved: the caller takes the dialog's result as OK, and adds a new row.
+                            DialogResult = Windows.Forms.DialogResult.OK
                         End If
                     Case Windows.Forms.DialogResult.No
                     Case Windows.Forms.DialogResult.Cancel

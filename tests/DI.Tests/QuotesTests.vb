@@ -84,8 +84,8 @@ Public Class QuotesTests
     Private Shared ReadOnly Ok As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.OK
     Private Shared ReadOnly Cancel As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
 
-    ''' <summary>The row dialog filled in as a user types it, then OK.</summary>
-    Private Shared Function Riga(desc As String, qta As Decimal, prezzo As Decimal, Optional codiceF5 As String = Nothing) As Action(Of Form)
+    ''' <summary>The row dialog filled in as a user types it, then OK (or its X).</summary>
+    Private Shared Function Riga(desc As String, qta As Decimal, prezzo As Decimal, Optional codiceF5 As String = Nothing, Optional byX As Boolean = False) As Action(Of Form)
         Return Sub(f)
                    Dim r As frmPreventivoRiga = CType(f, frmPreventivoRiga)
                    If codiceF5 IsNot Nothing Then
@@ -97,7 +97,7 @@ Public Class QuotesTests
                    End If
                    r.dgbQta.AsDecimal = qta
                    Typed(r.CodiceTextBox, r.DescrizioneTextBox, r.dgbPrezzo, r.dgbQta)
-                   r.btnOK.PerformClick()
+                   If byX Then r.Close() Else r.btnOK.PerformClick()
                End Sub
     End Function
 
@@ -298,6 +298,16 @@ Public Class QuotesTests
         Dim said As List(Of String) = Run(Sub() q.tsbOpenRiga.PerformClick(), ChangedRow(Sub(r) r.Close()), No)
         Assert.Contains("Vuoi salvare i dati di questa riga", said(1))
         Assert.Equal(3D, CDec(tubo("Qta")))
+        CloseTabs()
+    End Sub
+
+    <Fact>
+    Public Sub NewRowClosedByX_AnsweredYes_IsAdded()
+        CloseTabs()
+        Dim q As frmPreventivo = NewQuote("Rossi Srl")
+        Dim said As List(Of String) = Run(Sub() q.tsbAddRiga.PerformClick(), Riga("Cavo", 5D, 6.4D, byX:=True), Yes)
+        Assert.Contains("Vuoi salvare i dati di questa riga", said(1))
+        Assert.Equal(5D, CDec(q.DataDoc.DSDoc.Tables(1).Select("Descrizione='Cavo'").Single()("Qta")))
         CloseTabs()
     End Sub
 
