@@ -159,12 +159,10 @@ Public Class AppSettingsManager
         ' update the settings
         Dim de As DictionaryEntry
         For Each de In htItems
-            Dim xPath As String
             Dim xnItem As XmlNode
             Dim xaKey, xaValue As XmlAttribute
 
-            xPath = String.Format("//add[@key='{0}']", de.Key)
-            xnItem = xnSection.SelectSingleNode(xPath)
+            xnItem = FindAddNode(xnSection, de.Key.ToString)
             If xnItem Is Nothing Then
                 xnItem = xml.CreateElement("add")
                 xnSection.AppendChild(xnItem)
@@ -184,5 +182,15 @@ Public Class AppSettingsManager
         m_HasChanged = False
 
     End Sub
+
+    Private Shared Function FindAddNode(ByVal section As XmlNode, ByVal key As String) As XmlNode
+        For Each xnAdd As XmlNode In section.SelectNodes("add")
+            Dim xaAttr As XmlAttribute = xnAdd.Attributes("key")
+            If xaAttr IsNot Nothing AndAlso xaAttr.Value = key Then
+                Return xnAdd
+            End If
+        Next
+        Return Nothing
+    End Function
 
 End Class
