@@ -324,7 +324,7 @@ Partial Class AziendaForm
         'TrasportoLabel1
         '
         TrasportoLabel1.AutoSize = True
-        TrasportoLabel1.Location = New System.Drawing.Point(26, 383)
+        TrasportoLabel1.Location = New System.Drawing.Point(17, 280)
         TrasportoLabel1.Name = "TrasportoLabel"
         TrasportoLabel1.Size = New System.Drawing.Size(55, 13)
         TrasportoLabel1.TabIndex = 47
@@ -333,7 +333,7 @@ Partial Class AziendaForm
         'ImballoLabel
         '
         ImballoLabel.AutoSize = True
-        ImballoLabel.Location = New System.Drawing.Point(26, 409)
+        ImballoLabel.Location = New System.Drawing.Point(17, 306)
         ImballoLabel.Name = "ImballoLabel"
         ImballoLabel.Size = New System.Drawing.Size(43, 13)
         ImballoLabel.TabIndex = 49
@@ -342,7 +342,7 @@ Partial Class AziendaForm
         'PagamentoLabel
         '
         PagamentoLabel.AutoSize = True
-        PagamentoLabel.Location = New System.Drawing.Point(26, 435)
+        PagamentoLabel.Location = New System.Drawing.Point(17, 332)
         PagamentoLabel.Name = "PagamentoLabel"
         PagamentoLabel.Size = New System.Drawing.Size(64, 13)
         PagamentoLabel.TabIndex = 51
@@ -529,23 +529,23 @@ Partial Class AziendaForm
         '
         'TrasportoTextBox
         '
-        Me.TrasportoTextBox.Location = New System.Drawing.Point(158, 380)
+        Me.TrasportoTextBox.Location = New System.Drawing.Point(158, 277)
         Me.TrasportoTextBox.Name = "TrasportoTextBox"
-        Me.TrasportoTextBox.Size = New System.Drawing.Size(355, 20)
+        Me.TrasportoTextBox.Size = New System.Drawing.Size(309, 20)
         Me.TrasportoTextBox.TabIndex = 48
         '
         'ImballoTextBox
         '
-        Me.ImballoTextBox.Location = New System.Drawing.Point(158, 406)
+        Me.ImballoTextBox.Location = New System.Drawing.Point(158, 303)
         Me.ImballoTextBox.Name = "ImballoTextBox"
-        Me.ImballoTextBox.Size = New System.Drawing.Size(355, 20)
+        Me.ImballoTextBox.Size = New System.Drawing.Size(309, 20)
         Me.ImballoTextBox.TabIndex = 50
         '
         'PagamentoTextBox
         '
-        Me.PagamentoTextBox.Location = New System.Drawing.Point(158, 432)
+        Me.PagamentoTextBox.Location = New System.Drawing.Point(158, 329)
         Me.PagamentoTextBox.Name = "PagamentoTextBox"
-        Me.PagamentoTextBox.Size = New System.Drawing.Size(355, 20)
+        Me.PagamentoTextBox.Size = New System.Drawing.Size(309, 20)
         Me.PagamentoTextBox.TabIndex = 52
         '
         'TabControl1
