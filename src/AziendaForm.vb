@@ -17,7 +17,7 @@ Public Class AziendaForm
         SetMaxLength(Me)
         ' Marks the loaded row Unchanged after binding, so Update later writes it only if the user
         ' edits something.
-        drLocal.AcceptChanges()
+        If drLocal IsNot Nothing Then drLocal.AcceptChanges()
     End Sub
 
     Private Sub GetData()
@@ -97,8 +97,7 @@ Public Class AziendaForm
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Save()
-        Me.Close()
+        If Save() Then Me.Close()
     End Sub
 
     Private Function Save() As Boolean
@@ -108,7 +107,7 @@ Public Class AziendaForm
         cmd.Connection = MainMod.cnnGespre
         DeltaLib.WaitCursor(True)
         ' Ends the row's pending edit so its state becomes Modified before Update checks it.
-        drLocal.EndEdit()
+        If drLocal IsNot Nothing Then drLocal.EndEdit()
         Try
             cmd.CommandText = "SELECT * FROM Azienda"
             da.SelectCommand = cmd
