@@ -219,8 +219,8 @@ Public Class Cliente
                                Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question _
                                ) = DialogResult.Yes Then
 
-                ' The customer ID comes from the combo's ValueMember.
-                If OCliente.Update(CInt(cmbCliente.SelectedValue), CurrentTesta) Then
+                ' The customer ID comes from the list row that matches the typed name.
+                If OCliente.Update(CInt(CheckClienteNew().Item("ID")), CurrentTesta) Then
                     btnRefreshCliente.Enabled = False
                     btnLoadCliente.Enabled = False
                     RaiseEvent ClienteChanged()
@@ -293,6 +293,8 @@ Public Class Cliente
                 btnLoadCliente.Enabled = True
                 If Not AllClienteFieldEmpty() Then
                     btnRefreshCliente.Enabled = True
+                Else
+                    btnRefreshCliente.Enabled = False
                 End If
             Else
                 btnLoadCliente.Enabled = False
