@@ -99,7 +99,7 @@ Public Class ComboDropDown
     Private Sub ComboDropDown_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Validating
 
         Dim S As String = Me.Text.Trim
-        If SelectedIndex = -1 And ContainStringWithStart(S) = False Then
+        If SelectedIndex = -1 And ContainString(S) = False Then
             ' The data source is detached and reattached because an ArrayList raises no change
             ' notifications, so the control would not see the new or edited item.
             Me.DataSource = Nothing
@@ -113,6 +113,8 @@ Public Class ComboDropDown
                 cm.Description = S
             End If
             Me.DataSource = al
+            Me.DisplayMember = "Description"
+            Me.ValueMember = "Description"
             SelectedIndex = TotItems
         End If
 
