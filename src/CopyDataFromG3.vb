@@ -157,6 +157,8 @@ Public Class CopyDataFromG3
             If .ShowDialog() = DialogResult.OK Then
                 ' On Cancel the path stays as it was, and that earlier path is returned.
                 PathAndFileGespre3 = .FileName
+                PathAndFileGespre3LOG = Path.Combine(Path.GetDirectoryName(.FileName), _
+                    Path.GetFileNameWithoutExtension(.FileName) & "_log.LDF")
             End If
         End With
         Return PathAndFileGespre3
