@@ -80,8 +80,8 @@ Public Class CopyDataFromSQLEXPR
     End Function
 
     ''' <summary>
-    ''' False means either that the copy did not run because of the guard, or that an import step
-    ''' failed.
+    ''' False means that the copy did not run because of the guard. A failed import step rolls back
+    ''' the whole copy and passes its error on.
     ''' </summary>
     Public Function CopyData() As Boolean
         Dim result = False
@@ -91,16 +91,22 @@ Public Class CopyDataFromSQLEXPR
             ' of the four old tables has rows and none of the four new ones does. Line tables are
             ' not checked.
             If SQLEX_HasData() And SQLiteISEmpty() Then
+                SQLiteConnectionOpen(cnnGespre)
+                Dim tx = cnnGespre.BeginTransaction()
                 Try
                     result = ImportClienti()
                     ' The order is customers, quotes, invoices, declarations. Each step runs only
-                    ' if the previous one returned True, and nothing here undoes tables already
-                    ' imported when a later step fails.
+                    ' if the previous one returned True, and all steps share one transaction that
+                    ' is rolled back when a step fails.
                     If result Then result = ImportPreventivi()
                     If result Then result = ImportFatture()
                     If result Then result = ImportDichiarazioni()
+                    If result Then tx.Commit() Else tx.Rollback()
                 Catch ex As Exception
+                    tx.Rollback()
                     Throw ex
+                Finally
+                    SQLiteConnectionClose(cnnGespre)
                 End Try
             End If
         Catch ex As Exception
@@ -156,10 +162,9 @@ Public Class CopyDataFromSQLEXPR
             daSQLite.Update(dtDest)
             result = True
         Catch ex As Exception
-
+            Throw
         End Try
-        ' Any exception inside the Try gives False here and is not passed on, so CopyData only
-        ' sees False.
+        ' Any exception inside the Try is passed on to CopyData, which rolls back the whole copy.
         Return result
     End Function
 
@@ -254,7 +259,7 @@ Public Class CopyDataFromSQLEXPR
 
             result = True
         Catch ex As Exception
-
+            Throw
         End Try
         Return result
     End Function
@@ -344,7 +349,7 @@ Public Class CopyDataFromSQLEXPR
 
             result = True
         Catch ex As Exception
-
+            Throw
         End Try
         Return result
     End Function
@@ -434,7 +439,7 @@ Public Class CopyDataFromSQLEXPR
 
             result = True
         Catch ex As Exception
-
+            Throw
         End Try
         Return result
     End Function
