@@ -41,6 +41,9 @@ Public Class UpdateRelease
                 CreateRelease = 1
             Catch ex2 As Exception
                 GeneralMsg("Errore nel tentativo di creazione della tabella Release: " & ex2.Message)
+                SQLiteConnectionClose(cnnGespre)
+                SW.Close()
+                Exit Sub
             End Try
         End Try
         ' This covers an existing but empty Release table. Only the first row is ever read.
@@ -59,6 +62,7 @@ Public Class UpdateRelease
 
 
         SQLiteConnectionClose(cnnGespre)
+        SW.Close()
     End Sub
 
     ''' <summary>

@@ -11,7 +11,7 @@ Imports Microsoft.Reporting.WinForms
 Public Class ReportsTests
 
     Shared Sub New()
-        ' UpdateRelease keeps its log open, so the set-up runs once per test process.
+        ' The set-up runs once per test process.
         If MainMod.cnnGespre Is Nothing Then TestEnv.Start()
         If MainMod.Azienda.DataTable.Rows.Count > 0 Then Return
         Using cmd As New SQLiteCommand("INSERT INTO Azienda (Denominazione, Indirizzo, Citta, Provincia, CAP, CodiceFiscale, IVA) " &

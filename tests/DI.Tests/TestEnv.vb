@@ -27,13 +27,8 @@ Friend Module TestEnv
         MainMod.cnnListino = Activator.CreateInstance(oledb)
         MainMod.cnnListino.ConnectionString = MainMod.CfgValues.GetValueString("ListinoConnection", "")
         MainMod.OCliente = Nothing
-        ' UpdateRelease leaves its log file open (the program makes one per run): the open one is
-        ' unlinked before and after, so this set-up and the frmMain_Shown that follows it each make
-        ' their own without a sharing violation, whatever the collector has done.
-        File.Delete(Path.Combine(Application.StartupPath, "UpdateDB.log"))
         Dim release As New UpdateRelease
         release.CheckDB()
-        File.Delete(Path.Combine(Application.StartupPath, "UpdateDB.log"))
         MainMod.Azienda = New AziendaAnag
         Return dst
     End Function
