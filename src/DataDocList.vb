@@ -87,6 +87,7 @@ Friend MustInherit Class DataDocList
             Return True
         Catch ex As Exception
             If DeltaLib.Assigned(Tr) Then Tr.Rollback()
+            cnnGespre.Close()
             GeneralMsg("Si è verificato un errore durante il processo di eliminazione." & vbCrLf & ex.Message)
             Return False
         End Try
