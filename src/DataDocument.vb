@@ -57,8 +57,8 @@ MustInherit Class DataDocument
         Try
             Return CInt(DeltaLib.ExecuteScalarSQL(sql, cnnGespre, 0)) + 1
         Catch ex As Exception
-            ' Any query failure gives 1, the first number of a year.
-            Return 1
+            ' A query failure is passed to the caller.
+            Throw
         End Try
 
     End Function
