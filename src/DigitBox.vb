@@ -12,10 +12,17 @@ Public Class DigitBox
     Private blnSelectAll As Boolean = False
     Private DotComma(1) As Char
     ''' <summary>
-    ''' A copy of the current culture's number format that ignores the user's own overrides. The
-    ''' parsing and length checks below use its currency separators, not its number separators.
+    ''' A copy of the current culture's number format, including the user's own overrides. Its
+    ''' currency separators are set to the number separators used by parsing and formatting.
     ''' </summary>
-    Private nfi As NumberFormatInfo = New CultureInfo(CultureInfo.CurrentCulture.ToString, False).NumberFormat
+    Private nfi As NumberFormatInfo = CreateFormatInfo()
+
+    Private Shared Function CreateFormatInfo() As NumberFormatInfo
+        Dim info As NumberFormatInfo = CType(CultureInfo.CurrentCulture.NumberFormat.Clone(), NumberFormatInfo)
+        info.CurrencyDecimalSeparator = info.NumberDecimalSeparator
+        info.CurrencyGroupSeparator = info.NumberGroupSeparator
+        Return info
+    End Function
 
     Public Sub New()
         MyBase.New()
@@ -183,6 +190,7 @@ Public Class DigitBox
         ' decision made in OnKeyDown is carried here through KeyDownHandled and applied to
         ' KeyPress, which is where the character actually goes in.
         e.Handled = KeyDownHandled
+        MyBase.OnKeyPress(e)
 
     End Sub
 
@@ -196,6 +204,7 @@ Public Class DigitBox
         If e.Modifiers = Keys.Shift Then
             e.Handled = True
             KeyDownHandled = True
+            MyBase.OnKeyDown(e)
             Exit Sub
         End If
 
@@ -308,6 +317,7 @@ Public Class DigitBox
                 KeyDownHandled = True
 
         End Select
+        MyBase.OnKeyDown(e)
 
     End Sub
 #End Region
@@ -317,6 +327,7 @@ Public Class DigitBox
         ' Formatting happens only on validation, so the text stays raw while the user edits.
         ' Writing MyBase.Text skips the design-time checks in the Text setter.
         MyBase.Text = FormatNumber(Text)
+        MyBase.OnValidated(e)
 
     End Sub
 
@@ -351,7 +362,10 @@ Public Class DigitBox
         Get
             'Non faccio il controllo sull'intervallo se il minimo e il massimo sono settati a zero
             If MinValue = 0 And MaxValue = 0 Then Return False
-            ' AsDecimal parses Text, and Decimal.Parse throws on text that is not numeric.
+            ' AsDecimal parses Text, and Decimal.Parse throws on text that is not numeric, so such
+            ' text is reported as out of range first.
+            Dim ParsedValue As Decimal
+            If Text <> String.Empty AndAlso Not Decimal.TryParse(Text.Replace(nfi.CurrencyGroupSeparator, String.Empty), ParsedValue) Then Return True
             If AsDecimal < MinValue Or AsDecimal > MaxValue Then Return True
             Return False
         End Get
@@ -416,10 +430,11 @@ Public Class DigitBox
                 CurrentValue = Text.Replace(nfi.CurrencyGroupSeparator, String.Empty)
                 ' Decimals are truncated, not rounded: "1234,9" gives 1234. Convert.ToInt32 throws
                 ' OverflowException outside the Int32 range.
-                If CurrentValue.IndexOf(nfi.CurrencyDecimalSeparator) > 0 Then
+                If CurrentValue.IndexOf(nfi.CurrencyDecimalSeparator) > -1 Then
                     'Decimali inseriti.. tronco!
                     CurrentValue = CurrentValue.Substring(0, CurrentValue.IndexOf(nfi.CurrencyDecimalSeparator))
                 End If
+                If CurrentValue = String.Empty Then Return 0
                 Return Convert.ToInt32(CurrentValue)
             End If
             ' Nothing converts to 0, so empty text reads as 0.
@@ -521,6 +536,7 @@ Public Class DigitBox
         SelectionStart = Pos
         ' Cleared so that the next click selects all the text again.
         blnSelectAll = False
+        MyBase.OnKeyUp(e)
 
     End Sub
 
@@ -531,6 +547,7 @@ Public Class DigitBox
         ' Calls the base SelectAll, which leaves blnSelectAll False, so a following click selects
         ' all once more.
         If SelectionOnFocus Then MyBase.SelectAll()
+        MyBase.OnGotFocus(e)
     End Sub
 
     Protected Overrides Sub OnClick(ByVal e As System.EventArgs)
@@ -569,6 +586,7 @@ Public Class DigitBox
     Protected Overrides Sub InitLayout()
         ' Runs when the control joins a parent. It keeps the designer's ForeColor to restore for
         ' non-negative values.
+        MyBase.InitLayout()
         mUserForeColor = Me.ForeColor
     End Sub
 End Class
