@@ -11,6 +11,7 @@ Public Class ExcelTool
             ' Creating the COM object throws when Excel cannot be started. That exception is
             ' turned into a message and a False result.
             Dim xlApp As New Microsoft.Office.Interop.Excel.Application
+            xlApp.Quit()
             Return True
         Catch ex As Exception
             DeltaLib.GeneralMsg("Per utilizzare questa funzione è necessario avere Microsoft Excel installato sul computer.")
@@ -19,8 +20,9 @@ Public Class ExcelTool
 
     End Function
     Private Sub OpenDataTable(ByVal DT As DataTable)
-        ' The culture stays en-US on this thread after the export. Later culture-dependent parsing
-        ' on this thread, such as DigitBox's, uses it too.
+        ' The culture is en-US on this thread during the export and is restored afterwards, so later
+        ' culture-dependent parsing on this thread, such as DigitBox's, uses the original one.
+        Dim oldCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.CreateSpecificCulture("en-US")
 
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
@@ -51,6 +53,7 @@ Public Class ExcelTool
             .ActiveWorkbook.Activate()
 
         End With
+        Threading.Thread.CurrentThread.CurrentCulture = oldCulture
     End Sub
 
 End Class

@@ -20,6 +20,11 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
+        ''' <summary>Closes every workbook; nothing else runs to be ended.</summary>
+        Public Sub Quit()
+            Workbooks.Items.Clear()
+        End Sub
+
         Public Property Visible As Boolean
             Get
                 Return m_Visible
