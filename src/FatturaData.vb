@@ -46,91 +46,94 @@ Friend Class FatturaData
                     ' saved row.
                     LastCmd.CommandText = "SELECT NotaFatt,NoteInterne ,ScontoTotale1 ,ScontoTotale2 ,RicaricoTotale1 ,RicaricoTotale2 ,ScontoRiga1 ,ScontoRiga2 ,RicaricoRiga1 ,RicaricoRiga2 ,PercIVARiga FROM Fatture ORDER BY Anno DESC, Numero DESC LIMIT 1" 'Recupera gli ultimi dati inseriti 
                     SQLiteConnectionOpen(lastCnn)
-                    r = LastCmd.ExecuteReader()
-                    ' An empty Fatture table falls back to the same blank defaults as the no-copy
-                    ' branch.
-                    If r.HasRows Then
-                        r.Read()
+                    Try
+                        r = LastCmd.ExecuteReader()
+                        ' An empty Fatture table falls back to the same blank defaults as the no-copy
+                        ' branch.
+                        If r.HasRows Then
+                            r.Read()
 
-                        ' Only the notes, discounts, markups and VAT percentage are carried over
-                        ' from the last invoice. The year, number and dates are new, and the type
-                        ' is always "F".
-                        DTTesta.AddFattureRow(Now.Year _
-                                            , NextNumDoc(Now.Year) _
-                                            , Now.Date _
-                                            , "F" _
-                                            , r.GetString(r.GetOrdinal("NotaFatt")) _
-                                            , Now.Date _
-                                            , r.GetString(r.GetOrdinal("NoteInterne")) _
-                                            , r.GetDecimal(r.GetOrdinal("ScontoTotale1")) _
-                                            , r.GetDecimal(r.GetOrdinal("ScontoTotale2")) _
-                                            , r.GetDecimal(r.GetOrdinal("RicaricoTotale1")) _
-                                            , r.GetDecimal(r.GetOrdinal("RicaricoTotale2")) _
-                                            , r.GetDecimal(r.GetOrdinal("ScontoRiga1")) _
-                                            , r.GetDecimal(r.GetOrdinal("ScontoRiga2")) _
-                                            , r.GetDecimal(r.GetOrdinal("RicaricoRiga1")) _
-                                            , r.GetDecimal(r.GetOrdinal("RicaricoRiga2")) _
-                                            , r.GetDecimal(r.GetOrdinal("PercIVARiga")) _
-                                            , False _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , Decimal.Zero _
-                                            , Decimal.Zero _
-                                            )
-                    Else
-                        DTTesta.AddFattureRow(Now.Year _
-                                            , NextNumDoc(Now.Year) _
-                                            , Now.Date _
-                                            , "F" _
-                                            , String.Empty _
-                                            , Now.Date _
-                                            , String.Empty _
-                                            , Decimal.Zero _
-                                            , Decimal.Zero _
-                                            , Decimal.Zero _
-                                            , Decimal.Zero _
-                                            , Decimal.Zero _
-                                            , Decimal.Zero _
-                                            , Decimal.Zero _
-                                            , Decimal.Zero _
-                                            , Decimal.Zero _
-                                            , False _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , String.Empty _
-                                            , Decimal.Zero _
-                                            , Decimal.Zero _
-                                            )
-                    End If
-                    r.Close()
-                    SQLiteConnectionClose(lastCnn)
+                            ' Only the notes, discounts, markups and VAT percentage are carried over
+                            ' from the last invoice. The year, number and dates are new, and the type
+                            ' is always "F".
+                            DTTesta.AddFattureRow(Now.Year _
+                                                , NextNumDoc(Now.Year) _
+                                                , Now.Date _
+                                                , "F" _
+                                                , r.GetString(r.GetOrdinal("NotaFatt")) _
+                                                , Now.Date _
+                                                , r.GetString(r.GetOrdinal("NoteInterne")) _
+                                                , r.GetDecimal(r.GetOrdinal("ScontoTotale1")) _
+                                                , r.GetDecimal(r.GetOrdinal("ScontoTotale2")) _
+                                                , r.GetDecimal(r.GetOrdinal("RicaricoTotale1")) _
+                                                , r.GetDecimal(r.GetOrdinal("RicaricoTotale2")) _
+                                                , r.GetDecimal(r.GetOrdinal("ScontoRiga1")) _
+                                                , r.GetDecimal(r.GetOrdinal("ScontoRiga2")) _
+                                                , r.GetDecimal(r.GetOrdinal("RicaricoRiga1")) _
+                                                , r.GetDecimal(r.GetOrdinal("RicaricoRiga2")) _
+                                                , r.GetDecimal(r.GetOrdinal("PercIVARiga")) _
+                                                , False _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , Decimal.Zero _
+                                                , Decimal.Zero _
+                                                )
+                        Else
+                            DTTesta.AddFattureRow(Now.Year _
+                                                , NextNumDoc(Now.Year) _
+                                                , Now.Date _
+                                                , "F" _
+                                                , String.Empty _
+                                                , Now.Date _
+                                                , String.Empty _
+                                                , Decimal.Zero _
+                                                , Decimal.Zero _
+                                                , Decimal.Zero _
+                                                , Decimal.Zero _
+                                                , Decimal.Zero _
+                                                , Decimal.Zero _
+                                                , Decimal.Zero _
+                                                , Decimal.Zero _
+                                                , Decimal.Zero _
+                                                , False _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , String.Empty _
+                                                , Decimal.Zero _
+                                                , Decimal.Zero _
+                                                )
+                        End If
+                    Finally
+                        If r IsNot Nothing Then r.Close()
+                        SQLiteConnectionClose(lastCnn)
+                    End Try
                 Else
                     ' ************* Nuovo Documento senza copia dati dall'ultimo inserito *************
 
@@ -243,7 +246,7 @@ Friend Class FatturaData
         RifDoc = RTest.Item("Anno").ToString & "-" & RTest.Item("Numero").ToString
         ' The reference is appended, with a leading space, only when it is not already listed.
         ' This keeps a repeated copy from adding it twice.
-        If Not RP.Item("RifFatture").ToString.Contains(RifDoc) Then
+        If Not (" " & RP.Item("RifFatture").ToString & " ").Contains(" " & RifDoc & " ") Then
             RP.Item("RifFatture") = RP.Item("RifFatture").ToString & " " & RifDoc
         End If
 
@@ -302,7 +305,7 @@ Friend Class FatturaData
         Dim cnt As Integer
         Dim RifDoc As String = ""
         RifDoc = RTest.Item("Anno").ToString & "-" & RTest.Item("Numero").ToString
-        If Not RD.Item("RifFatture").ToString.Contains(RifDoc) Then
+        If Not (" " & RD.Item("RifFatture").ToString & " ").Contains(" " & RifDoc & " ") Then
             RD.Item("RifFatture") = RD.Item("RifFatture").ToString & " " & RifDoc
         End If
 
@@ -435,9 +438,11 @@ Friend Class FatturaData
                     End If
                 Next
                 ' Drops the comma after the last placeholder and closes the IN list.
-                cmd.CommandText = cmd.CommandText.Substring(0, cmd.CommandText.Length - 1) & ")"
-                da.SelectCommand = cmd
-                da.Fill(dt)
+                If cmd.Parameters.Count > 0 Then
+                    cmd.CommandText = cmd.CommandText.Substring(0, cmd.CommandText.Length - 1) & ")"
+                    da.SelectCommand = cmd
+                    da.Fill(dt)
+                End If
             End If
         Catch ex As Exception
             GeneralMsg("Errore recupero dati. FatturaData.GetPrezziNew: " & vbCrLf & ex.Message)

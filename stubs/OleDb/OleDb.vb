@@ -168,6 +168,12 @@ Namespace Global.System.Data.OleDb
         Public Sub AddWithValue(parameterName As String, value As Object)
             Values.Add(value)
         End Sub
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return Values.Count
+            End Get
+        End Property
     End Class
 
     Public NotInheritable Class OleDbDataAdapter
