@@ -95,6 +95,7 @@ Public MustInherit Class FormAbstract
                 With DirectCast(control, TabControl)
                     ' DrawItem is raised only in an owner-draw mode.
                     .DrawMode = TabDrawMode.OwnerDrawFixed
+                    RemoveHandler .DrawItem, AddressOf TabControlDrawItem
                     AddHandler .DrawItem, AddressOf TabControlDrawItem
                 End With
             Case TypeOf control Is ToolStrip
@@ -175,6 +176,7 @@ Public MustInherit Class FormAbstract
 
         drawBrush.Dispose()
         textBrush.Dispose()
+        sf.Dispose()
 
     End Sub
 End Class
