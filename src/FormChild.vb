@@ -111,7 +111,7 @@ Partial Public Class FormChild
             DbgSearchString = DbgSearchString & e.KeyChar
 
             For I As Integer = 0 To grid.Rows.Count - 1
-                Dim s As String = grid(DbgColSelected, I).Value.ToString().Trim()
+                Dim s As String = Convert.ToString(grid(DbgColSelected, I).Value).Trim()
                 If s.Length >= DbgSearchString.Length Then
                     If String.Compare(DbgSearchString, s.Substring(0, DbgSearchString.Length), True) = 0 Then
                         grid.CurrentCell = grid(DbgColSelected, I)
