@@ -110,7 +110,8 @@ Partial Public Class FormDoc
                 Dim txt As TextBox = DirectCast(c, TextBox)
                 Dim tb As DataTable = TryCast(cb.DataSource, DataTable)
                 If tb IsNot Nothing Then
-                    txt.MaxLength = tb.Columns(cb.BindingMemberInfo.BindingField).MaxLength
+                    Dim ml As Integer = tb.Columns(cb.BindingMemberInfo.BindingField).MaxLength
+                    If ml >= 0 Then txt.MaxLength = ml
                 End If
             End If
         ElseIf TypeOf c Is ComboBox Then
@@ -215,12 +216,12 @@ Partial Public Class FormDoc
     End Function
 
     ''' <summary>
-    ''' IDDoc -1 means a new document. Fattura is feminine, so it takes "Nuova". The caption reads
-    ''' "Numero-Anno".
+    ''' IDDoc -1 means a new document. Fattura and Dichiarazione are feminine, so they take "Nuova".
+    ''' The caption reads "Numero-Anno".
     ''' </summary>
     Protected Friend Sub ChangeCaption(ByVal Anno As String, ByVal Numero As String)
         If IDDoc = -1 Then
-            If ChildType = ChildTypes.Fattura Then
+            If ChildType = ChildTypes.Fattura OrElse ChildType = ChildTypes.Dichiarazione Then
                 Me.Text = String.Format("Nuova " & Me.DocName & " {0}-{1}", Numero, Anno)
             Else
                 Me.Text = String.Format("Nuovo " & Me.DocName & " {0}-{1}", Numero, Anno)
