@@ -39,6 +39,9 @@ Public Class ListinoData
         Cerca = Cerca.Replace("'", "''")
 
         MultiFind = Cerca.Split(New [Char]() {" "c, ","c}, StringSplitOptions.RemoveEmptyEntries)
+        If MultiFind.Length = 0 Then
+            GoTo nocerca
+        End If
 
         Fld = " Articoli.Descrizione Like "
         If CfgValues.GetValueInt("FindTutte", 0) = 1 Then
