@@ -17,6 +17,7 @@ Public Class ReportCheck
                     End If
             End Select
         Loop
+        reader.Close()
     End Sub
 
     ''' <summary>
@@ -38,8 +39,8 @@ Public Class ReportCheck
         Dim iterator As XPathNodeIterator
 
         Dim navigation As XPathNavigator = rdlDocument.CreateNavigator
-        navigation.MoveToChild("Report/PageHeader", repNS)
-        Dim AreaItems As XPathNavigator = navigation.Select("ReportItems").Current
+        If Not (navigation.MoveToChild("Report", repNS) AndAlso navigation.MoveToChild("PageHeader", repNS) AndAlso navigation.MoveToChild("ReportItems", repNS)) Then Return False
+        Dim AreaItems As XPathNavigator = navigation
         iterator = AreaItems.SelectDescendants(XPathNodeType.Element, False)
         While iterator.MoveNext()
             If iterator.Current.Name = "Textbox" Then
@@ -49,7 +50,7 @@ Public Class ReportCheck
                 Dim TBName As String = AziendaItems.GetAttribute("Name", "").ToLower
                 Select Case TBName
                     Case "azdenominazione"
-                        TBCounter = TBCounter + 1
+                        If (TBCounter And 1) <> 0 Then Return False Else TBCounter = TBCounter Or 1
                         ' With matchSelf True, the Textbox itself and its text nodes are visited
                         ' too. Their names match no case in chkProp, so they pass.
                         iterator2 = AziendaItems.SelectDescendants(XPathNodeType.All, True)
@@ -68,7 +69,7 @@ Public Class ReportCheck
                             End If
                         End While
                     Case "azindirizzo"
-                        TBCounter = TBCounter + 1
+                        If (TBCounter And 2) <> 0 Then Return False Else TBCounter = TBCounter Or 2
                         iterator2 = AziendaItems.SelectDescendants(XPathNodeType.All, True)
                         While iterator2.MoveNext
                             If iterator2.Current.Name.ToLower = "value" Then
@@ -82,7 +83,7 @@ Public Class ReportCheck
                             End If
                         End While
                     Case "azcitta"
-                        TBCounter = TBCounter + 1
+                        If (TBCounter And 4) <> 0 Then Return False Else TBCounter = TBCounter Or 4
                         iterator2 = AziendaItems.SelectDescendants(XPathNodeType.All, True)
                         While iterator2.MoveNext
                             If iterator2.Current.Name.ToLower = "value" Then
@@ -98,9 +99,9 @@ Public Class ReportCheck
                 End Select
             End If
         End While
-        ' Each match adds one, so a missing textbox gives 2 and a duplicated one gives 4, and both
-        ' fail.
-        If TBCounter = 3 Then Return True Else Return False
+        ' Each match sets its own bit and a repeated one fails above, so a missing textbox gives
+        ' less than 7 and fails.
+        If TBCounter = 7 Then Return True Else Return False
     End Function
 
     ''' <summary>
@@ -110,20 +111,20 @@ Public Class ReportCheck
     Private Function chkProp(ByVal PropName As String, ByVal Value As String) As Boolean
         Select Case PropName.ToLower
             Case "width"
-                ' The first two characters are read as a whole number, e.g. "12cm" gives 12, and
+                ' The leading number is read, e.g. "12cm" gives 12, and
                 ' at least 8 is required.
-                If CType(Value.Substring(0, 2), Integer) < 8 Then
+                If Val(Value) < 8 Then
                     Return False
                 End If
             Case "height"
-                ' The first three characters are read with the dot turned into a comma, e.g.
-                ' "0.4cm" gives 0,4 and fails the 0.5 minimum.
-                If CType(Value.Substring(0, 3).Replace(".", ","), Double) < 0.5 Then
+                ' The leading number is read with the dot as decimal separator, e.g.
+                ' "0.4cm" gives 0.4 and fails the 0.5 minimum.
+                If Val(Value) < 0.5 Then
                     Return False
                 End If
             Case "fontsize"
                 ' E.g. "12pt" gives 12; at least 10 is required.
-                If CType(Value.Substring(0, 2), Integer) < 10 Then
+                If Val(Value) < 10 Then
                     Return False
                 End If
             Case "backgroundcolor"
@@ -147,8 +148,8 @@ Public Class ReportCheck
                     Return False
                 End If
             Case "paddingleft", "paddingbottom", "paddingright", "paddingtop"
-                ' Only the first character is read, e.g. "2pt" passes and "3pt" fails.
-                If CType(Value.Substring(0, 1), Integer) > 2 Then
+                ' The leading number is read, e.g. "2pt" passes and "3pt" fails.
+                If Val(Value) > 2 Then
                     'Messaggio al cliente, Padding non deve essere superiore a 2
                     Return False
                 End If
