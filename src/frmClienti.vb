@@ -72,6 +72,9 @@ Public Class frmClienti
         Catch ex As Exception
             GeneralMsg(ex.Message)
         End Try
+        f.Dispose()
+
+        WaitCursor(False)
     End Sub
 
     Protected Friend Overrides Sub OpenRow()
@@ -87,6 +90,7 @@ Public Class frmClienti
                             CType(CType(BindingSourceCli.Current, DataRowView).Row, DSClienti.ClientiRow))
             Dim Pos As Integer = BindingSourceCli.Position
             f.ShowDialog()
+            f.Dispose()
             OCliente.Update()
             BindingSourceCli.Position = Pos
         End If
@@ -119,8 +123,8 @@ Public Class frmClienti
     End Sub
 
     Private Sub tsbStampaAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbStampaAll.Click
+        Dim PrintDS As New DataSet
         Try
-            Dim PrintDS As New DataSet
 
             PrintDS.DataSetName = "DSClienti"
             ' A DataTable can belong to only one DataSet, so the live client table is attached
@@ -133,11 +137,11 @@ Public Class frmClienti
 
             Dim frm As New FPrintPreview(PrintDS, CfgValues.RepDir("Clienti.rdlc"), "Clienti")
             frm.ShowDialog()
-
-            PrintDS.Tables.Clear()
-            PrintDS = Nothing
         Catch ex As Exception
             GeneralMsg(ex.Message)
+        Finally
+            PrintDS.Tables.Clear()
+            PrintDS = Nothing
         End Try
     End Sub
 
