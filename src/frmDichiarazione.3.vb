@@ -27,6 +27,8 @@ Partial Public Class frmDichiarazione
         Catch ex As Exception
             GeneralMsg(ex.Message)
         End Try
+        RowDetail.Dispose()
+        WaitCursor(False)
 
     End Sub
 
@@ -40,6 +42,7 @@ Partial Public Class frmDichiarazione
             ' to the edited row.
             Dim myPosition As Integer = CMRighe.Position
             RowDetail.ShowDialog()
+            RowDetail.Dispose()
             CMRighe.Position = myPosition
         End If
         WaitCursor(False)
@@ -79,10 +82,13 @@ Partial Public Class frmDichiarazione
                 CurrentRiga().Delete()
             Catch exArgEx As ArgumentOutOfRangeException
                 GeneralMsg(exArgEx.Message)
+                Exit Sub
             Catch exNotSupp As NotSupportedException
                 GeneralMsg(exNotSupp.Message)
+                Exit Sub
             Catch exInvOp As InvalidOperationException
                 GeneralMsg(exInvOp.Message)
+                Exit Sub
             End Try
 
             ' A row is left at the deleted one's position only when it slid into its place, so
@@ -191,8 +197,8 @@ Partial Public Class frmDichiarazione
             dtProdotti = dvProdotti.ToTable(False, "Codice", "Descrizione", "Testo", "UM", "Qta")
             Dim XL As New ExcelTool(dtProdotti)
             XL = Nothing
-            WaitCursor(False)
         End If
+        WaitCursor(False)
     End Sub
 
     Private Sub Dichiarazione1CheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dichiarazione1CheckBox.CheckedChanged
