@@ -287,17 +287,18 @@ Public Class frmFattura
                 'Must be first.......
                 Try
                     ' These casts run in order inside one Try. If one fails, for example on
-                    ' DBNull, the fields after it keep their defaults and no error is shown. A
-                    ' zero markup or discount in the price list falls back to the form's default
-                    ' row percentages.
+                    ' DBNull, the fields after it keep their defaults and the error is shown. A
+                    ' zero or null markup or discount in the price list falls back to the form's
+                    ' default row percentages.
                     drFattRow.PercIVA = CType(CurrRowListino.Item("PercIVA"), Decimal)
                     'Nel caso di valori nulli, uso quelli fissi della Riga
-                    drFattRow.Ricarico1 = If(CType(CurrRowListino.Item("Ricarico1"), Decimal) = 0, Me.prcRicaricoRiga.Percentuale1, CType(CurrRowListino.Item("Ricarico1"), Decimal))
-                    drFattRow.Ricarico2 = If(CType(CurrRowListino.Item("Ricarico2"), Decimal) = 0, Me.prcRicaricoRiga.Percentuale2, CType(CurrRowListino.Item("Ricarico2"), Decimal))
-                    drFattRow.Sconto1 = If(CType(CurrRowListino.Item("Sconto1"), Decimal) = 0, Me.prcScontoRiga.Percentuale1, CType(CurrRowListino.Item("Sconto1"), Decimal))
-                    drFattRow.Sconto2 = If(CType(CurrRowListino.Item("Sconto2"), Decimal) = 0, Me.prcScontoRiga.Percentuale2, CType(CurrRowListino.Item("Sconto2"), Decimal))
+                    drFattRow.Ricarico1 = If(IsDBNull(CurrRowListino.Item("Ricarico1")) OrElse CType(CurrRowListino.Item("Ricarico1"), Decimal) = 0, Me.prcRicaricoRiga.Percentuale1, CType(CurrRowListino.Item("Ricarico1"), Decimal))
+                    drFattRow.Ricarico2 = If(IsDBNull(CurrRowListino.Item("Ricarico2")) OrElse CType(CurrRowListino.Item("Ricarico2"), Decimal) = 0, Me.prcRicaricoRiga.Percentuale2, CType(CurrRowListino.Item("Ricarico2"), Decimal))
+                    drFattRow.Sconto1 = If(IsDBNull(CurrRowListino.Item("Sconto1")) OrElse CType(CurrRowListino.Item("Sconto1"), Decimal) = 0, Me.prcScontoRiga.Percentuale1, CType(CurrRowListino.Item("Sconto1"), Decimal))
+                    drFattRow.Sconto2 = If(IsDBNull(CurrRowListino.Item("Sconto2")) OrElse CType(CurrRowListino.Item("Sconto2"), Decimal) = 0, Me.prcScontoRiga.Percentuale2, CType(CurrRowListino.Item("Sconto2"), Decimal))
                     drFattRow.Prezzo = CType(CurrRowListino.Item("Prezzo"), Decimal)
-                Catch
+                Catch ex As Exception
+                    DeltaLib.GeneralMsg(ex.Message)
                 End Try
                 '-----------------------------------------------------
                 'Mapping dei valori
@@ -467,6 +468,8 @@ Public Class frmFattura
         Catch ex As Exception
             DeltaLib.GeneralMsg(ex.Message)
         End Try
+        Rigaform.Dispose()
+        DeltaLib.WaitCursor(False)
 
     End Sub
 
@@ -484,6 +487,7 @@ Public Class frmFattura
             Dim Rigaform As New frmFatturaRiga(Me.DS.FattureRig, Me.CurrentRiga)
             pos = Me.CMRighe.Position
             Rigaform.ShowDialog()
+            Rigaform.Dispose()
             ' The saved position is restored after the dialog, because edits can re-sort the view.
             Me.CMRighe.Position = pos
             '
@@ -1042,7 +1046,7 @@ Public Class frmFattura
 
     Private Sub tsbEsporta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEsporta.Click
         If MessageBox.Show("Prima di esportare è necessario salvare i dati. Vuoi proseguire salvando i dati?", "Esportazione documento", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
-            Me.SaveData()
+            If Not Me.SaveData() Then Return
             '
             Dim fn As String = MainMod.GetImportExportFileName(FileActions.Export, ChildTypes.Fattura)
             ' An empty file name skips the export.
