@@ -54,6 +54,7 @@ Public Class frmListino
 
     End If
     Me.stlMsg.Text = Me.StatusMsg
+    WaitCursor(False)
   End Sub
 #End Region
 
@@ -214,7 +215,9 @@ Public Class frmListino
             Try
               ' Tag holds the resolved path that CellFormatting stored, so the full-size file is
               ' reloaded here. A missing or unreadable file leaves the preview hidden.
+              Dim oldImg As Image = pcb.Image
               pcb.Image = Image.FromFile(dgv("Immagine", dgv.HitTest(e.X, e.Y).RowIndex).Tag.ToString)
+              If oldImg IsNot Nothing Then oldImg.Dispose()
               pcb.Visible = True
             Catch fe As FileNotFoundException
             Catch ex As Exception
@@ -247,7 +250,11 @@ Public Class frmListino
     ' printed row carries no image.
     If dgv("Immagine", dgv.CurrentRow.Index).Tag IsNot Nothing Then
       imgFile = dgv("Immagine", dgv.CurrentRow.Index).Tag.ToString
-      If File.Exists(imgFile) Then img = ImageToByte(Image.FromFile(imgFile))
+      If File.Exists(imgFile) Then
+        Using srcImg As Image = Image.FromFile(imgFile)
+          img = ImageToByte(srcImg)
+        End Using
+      End If
     End If
     ' Arguments follow the column order of the Listino table. The printed row always gets quantity
     ' 1 and is unselected.
@@ -296,8 +303,12 @@ Public Class frmListino
               Dim imgFile As String = CfgValues.ImgDir(dr.Immagine.ToString)
               If File.Exists(imgFile) Then
                 ' 72x72 thumbnails keep the report data small.
-                dr.Foto = ImageToByte(Image.FromFile(imgFile).GetThumbnailImage(72, 72, myCallBack, _
-                                               New IntPtr()))
+                Using fullImg As Image = Image.FromFile(imgFile)
+                  Using thumbImg As Image = fullImg.GetThumbnailImage(72, 72, myCallBack, _
+                                               New IntPtr())
+                    dr.Foto = ImageToByte(thumbImg)
+                  End Using
+                End Using
               Else
                 dr.Foto = Nothing
               End If
