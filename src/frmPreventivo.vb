@@ -395,6 +395,8 @@ Public Class frmPreventivo
         Catch ex As Exception
             GeneralMsg(ex.Message)
         End Try
+        frm.Dispose()
+        WaitCursor(False)
     End Sub
 
     Protected Friend Overrides Sub OpenRow()
@@ -409,6 +411,7 @@ Public Class frmPreventivo
             ' the current position.
             Dim x As Integer = CMRighe.Position
             f.ShowDialog()
+            f.Dispose()
             CMRighe.Position = x
             DisplayInfo()
         End If
@@ -752,6 +755,7 @@ Public Class frmPreventivo
 
         If CMRighe.Count = 0 Then
             GeneralMsg("Non ci sono righe da esportare.")
+            WaitCursor(False)
             Exit Sub
         End If
 
@@ -791,6 +795,7 @@ Public Class frmPreventivo
 
             rep = New FPrintPreview(dt, MainMod.CfgValues.RepDir(ReportName), MainMod.CfgValues.AzParameters)
             rep.ShowDialog()
+            rep.Dispose()
         Catch ex As Exception
             GeneralMsg(ex.Message)
         End Try
@@ -817,6 +822,7 @@ Public Class frmPreventivo
 
                 rep = New FPrintPreview(dt, MainMod.CfgValues.RepDir(ReportName), MainMod.CfgValues.AzParameters)
                 rep.ShowDialog()
+                rep.Dispose()
             Catch ex As Exception
                 GeneralMsg(ex.Message)
             End Try
@@ -974,15 +980,15 @@ Public Class frmPreventivo
         Dim r As DialogResult = MessageBox.Show("Prima di esportare è necessario salvare i dati. Vuoi proseguire salvando i dati?", "Esportazione documento", MessageBoxButtons.YesNo)
 
         If r = Windows.Forms.DialogResult.Yes Then
-            SaveData()
+            If Not SaveData() Then Exit Sub
             Dim fname As String = GetImportExportFileName(1, ChildTypes.Preventivo)
             If fname <> "" Then
                 Try
                     DS.WriteXml(fname)
+                    MessageBox.Show("Esportazione terminata con successo.")
                 Catch ex As Exception
                     MessageBox.Show(String.Format("Errore durante l'esportazione del file.{0}{1}", vbCrLf, ex.Message))
                 End Try
-                MessageBox.Show("Esportazione terminata con successo.")
             End If
         End If
     End Sub
@@ -1003,10 +1009,10 @@ Public Class frmPreventivo
                     ' index 0 is deleted so the imported header remains.
                     DS.Preventivi.Rows(0).Delete()
                     DisplayInfo()
+                    MessageBox.Show("Importazione terminata con successo.")
                 Catch ex As Exception
                     MessageBox.Show(String.Format("Errore durante l'importazione del file.{0}{1}", vbCrLf, ex.Message))
                 End Try
-                MessageBox.Show("Importazione terminata con successo.")
             End If
         End If
     End Sub
