@@ -137,6 +137,7 @@ Public Class frmClienti
 
             Dim frm As New FPrintPreview(PrintDS, CfgValues.RepDir("Clienti.rdlc"), "Clienti")
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             GeneralMsg(ex.Message)
         Finally
@@ -158,6 +159,7 @@ Public Class frmClienti
 
             Dim frm As New FPrintPreview(PrintDS, CfgValues.RepDir("Cliente.rdlc"), "Clienti")
             frm.ShowDialog()
+            frm.Dispose()
         End If
     End Sub
 

@@ -249,6 +249,7 @@ Partial Public Class frmDichiarazione
             Dim FP As New FPrintPreview(ListDs, CfgValues.RepDir(ReportName), CfgValues.AzParameters)
 
             FP.ShowDialog()
+            FP.Dispose()
         Catch ex As Exception
             GeneralMsg(ex.Message)
         End Try
@@ -427,7 +428,7 @@ Partial Public Class frmDichiarazione
         If MessageBox.Show("Prima di esportare è necessario salvare i dati. Vuoi proseguire salvando i dati?", "Esportazione documento", MessageBoxButtons.YesNo) = DialogResult.Yes Then
             ' The data is saved first so the XML holds what is stored, not only what is on screen.
             ' WriteXml writes the whole dataset, header and products together.
-            SaveData()
+            If Not SaveData() Then Exit Sub
             ' 1 is passed for export and 0 for import.
             Dim iFile As String = GetImportExportFileName(1, ChildTypes.Dichiarazione)
             If iFile <> "" Then

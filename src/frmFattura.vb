@@ -546,10 +546,13 @@ Public Class frmFattura
                 Me.CurrentRiga.Delete()
             Catch ex As ArgumentOutOfRangeException
                 DeltaLib.GeneralMsg(ex.Message)
+                Exit Sub
             Catch ex As NotSupportedException
                 DeltaLib.GeneralMsg(ex.Message)
+                Exit Sub
             Catch ex As InvalidOperationException
                 DeltaLib.GeneralMsg(ex.Message)
+                Exit Sub
             End Try
             '
             If CurrPosition < Me.CMRighe.Count Then
@@ -917,6 +920,7 @@ Public Class frmFattura
                     '
                     Dim frm As FPrintPreview = New FPrintPreview(lst, MainMod.CfgValues.RepDir(ReportName), FtPrms)
                     frm.ShowDialog()
+                    frm.Dispose()
                 End If
 
             Catch ex As System.Exception

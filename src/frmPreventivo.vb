@@ -453,10 +453,13 @@ Public Class frmPreventivo
                 CurrentRiga.Delete()
             Catch ex As ArgumentOutOfRangeException
                 GeneralMsg(ex.Message)
+                Exit Sub
             Catch ex As NotSupportedException
                 GeneralMsg(ex.Message)
+                Exit Sub
             Catch ex As InvalidOperationException
                 GeneralMsg(ex.Message)
+                Exit Sub
             End Try
 
             'Effettua il decremento dell'ID e risistema la posizione (a row took the deleted one's place)
