@@ -213,6 +213,15 @@ Public Class CustomersTests
         WithDialogs(Sub() c.btnRefreshCliente.PerformClick(), Answer(DialogResult.Yes))
         Assert.Equal("Bari", Scalar("SELECT Citta FROM Clienti WHERE Denominazione='Verdi Snc'"))
         Assert.Equal("Bari", MainMod.OCliente.DTClienti.Select("Denominazione='Verdi Snc'")(0)("Citta"))
+
+        ' The name typed with a trailing space is the listed customer, and that one is updated.
+        TypeName(c, "Rossi Srl ")
+        TypeIn(c.CittaTextBox, "Lecce")
+        c.btnRefreshCliente.Focus()
+        Assert.Equal("MOD", c.btnRefreshCliente.Tag)
+        WithDialogs(Sub() c.btnRefreshCliente.PerformClick(), Answer(DialogResult.Yes))
+        Assert.Equal("Lecce", Scalar("SELECT Citta FROM Clienti WHERE Denominazione LIKE 'Rossi Srl%'"))
+        Assert.Equal("Bari", Scalar("SELECT Citta FROM Clienti WHERE Denominazione='Verdi Snc'"))
     End Sub
 
     ''' <summary>An entry of the combo's list clicked, where Mono's drop-down list takes the click.</summary>
