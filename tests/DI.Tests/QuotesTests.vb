@@ -448,6 +448,12 @@ Public Class QuotesTests
         Assert.Empty(Run(Sub() n.tsbSave.PerformClick()))
         Assert.Equal(2L, Scalar("SELECT Numero FROM Preventivi WHERE ID=" & n.IDDoc))
         Assert.Equal(6L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
+
+        ' A quote that cannot be saved, with no customer, is not exported: no file is asked for.
+        Menu("PreventiviToolStripMenuItem1")
+        Dim unsaved As frmPreventivo = CType(Main.ActiveMdiChild, frmPreventivo)
+        said = Run(Sub() unsaved.tsbEsporta.PerformClick(), Yes, Ok)
+        Assert.Equal("Inserire o selezionare un nome di cliente valido.", said.Last)
         CloseTabs()
     End Sub
 
