@@ -147,6 +147,11 @@ Public Class ListinoTests
             Assert.Contains("Listino1.rdlc", all)
             Assert.Matches("RAC001\t.*System.Byte\[\]", all)
             Assert.DoesNotMatch("RAC002\t.*System.Byte\[\]", all)
+
+            ' Only spaces and commas filter nothing, as an empty search does.
+            l.txtCerca.Text = " , "
+            Printed(Sub() l.btnCerca.PerformClick())
+            Assert.Equal(5, l.dgv.Rows.Count)
         Finally
             l.chkImg.Checked = False
             l.Close()
