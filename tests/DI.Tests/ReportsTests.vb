@@ -32,11 +32,13 @@ Public Class ReportsTests
         Assert.True(New ReportCheck().ValidHeaderAzienda(Name))
     End Sub
 
-    ''' <summary>A header whose company name is no longer bound to its parameter, or is missing, refuses printing.</summary>
+    ''' <summary>A header whose company name is no longer bound to its parameter, or is missing, or too narrow or padded, refuses printing.</summary>
     <Theory>
     <InlineData("=Parameters(""AzDenominazione"").Value", "=""Altra ditta""")>
     <InlineData("<Textbox Name=""AzCitta"">", "<Textbox Name=""Citta2"">")>
     <InlineData("<Textbox Name=""AzIndirizzo"">", "<Textbox Name=""AzIndirizzo""><Style><Color>Red</Color></Style>")>
+    <InlineData("<Textbox Name=""AzIndirizzo"">", "<Textbox Name=""AzIndirizzo""><Width>5cm</Width>")>
+    <InlineData("<Textbox Name=""AzIndirizzo"">", "<Textbox Name=""AzIndirizzo""><Style><PaddingLeft>10pt</PaddingLeft></Style>")>
     Public Sub AlteredHeaderIsRefused(ByVal Original As String, ByVal Altered As String)
         Dim file As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports", "Altered.rdlc")
         Dim rdl As String = IO.File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports", "Fattura1.rdlc"))
