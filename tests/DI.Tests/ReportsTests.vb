@@ -5,8 +5,8 @@ Imports Microsoft.Reporting.WinForms
 
 ''' <summary>
 ''' Printing: the shipped report files pass the company-header check, the preview hands a quote's
-''' rows and the company parameters to the viewer, a missing report is reported, and the Excel
-''' export writes the headers above the rows.
+''' rows and the company parameters to the viewer, a missing report is reported, the Excel
+''' export writes the headers above the rows, and the company dialog shows the terms it prints.
 ''' </summary>
 Public Class ReportsTests
 
@@ -110,6 +110,16 @@ Public Class ReportsTests
         End Try
         Dim tsv As String = console.ToString.Trim
         Assert.Equal({"Codice" & vbTab & "Qta", "A1" & vbTab & "2", "B2" & vbTab & "5"}, IO.File.ReadAllLines(tsv))
+    End Sub
+
+    ''' <summary>The company dialog's second tab shows the shipping, packing and payment terms whole.</summary>
+    <Fact>
+    Public Sub AziendaForm_SecondTab_ShowsTheTermsWhole()
+        Using f As New AziendaForm
+            For Each t As TextBox In {f.TrasportoTextBox, f.ImballoTextBox, f.PagamentoTextBox}
+                Assert.True(f.TabPage2.ClientRectangle.Contains(t.Bounds), t.Name)
+            Next
+        End Using
     End Sub
 
 End Class
