@@ -142,7 +142,7 @@ Public Class FPrintPreview
         End If
         Me.RV.RefreshReport()
     End Sub
-    Private Sub ToolStripSplitButton1_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.ButtonClick
+    Private Sub tsbClose_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbClose.ButtonClick
         Me.Close()
     End Sub
     Private Sub SubreportProcessing(ByVal sender As Object, ByVal e As SubreportProcessingEventArgs)

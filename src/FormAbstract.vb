@@ -116,7 +116,7 @@ Public MustInherit Class FormAbstract
         Next
     End Sub
 
-    Private Sub FormDialogAbstract_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormAbstract_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Falls back to theme 1 when "AppColor" is not configured.
         ColorManager.SetRenderer(CType(MainMod.CfgValues.GetValueInt("AppColor", 1), AvailableColors))
         Recolor(Me)

@@ -121,7 +121,7 @@ Public Class FormDocList
 #End Region
 #Region "Funzioni su DataGrid"
     ''' <summary> Gli anni cambiano con le aperture ed inserimenti </summary>
-    Private Sub frmDocList_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FormDocList_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' The grid is unbound while its table is replaced in Refill.
         DataGridViewDefault.DataSource = Nothing
         If Not Loaded Then

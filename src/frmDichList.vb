@@ -36,13 +36,13 @@ Public Class frmDichList
 
     End Sub
 
-    Private Sub frmPreventiviList_RowsChanged() Handles Me.RowsChanged
+    Private Sub frmDichList_RowsChanged() Handles Me.RowsChanged
 
         stlMsg.Text = StatusMsg
 
     End Sub
 
-    Private Sub frmPreventiviList_RefillStart() Handles Me.RefillStart
+    Private Sub frmDichList_RefillStart() Handles Me.RefillStart
 
         stlMsg.Text = "Caricamento lista " & DocsName & "..."
 

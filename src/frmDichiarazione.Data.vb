@@ -252,7 +252,7 @@ Partial Public Class frmDichiarazione
         End If
     End Sub
 
-    Private Sub frmPreventivo_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmDichiarazione_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Loaded = True
     End Sub
 

@@ -255,7 +255,7 @@ Partial Public Class frmDichiarazione
         End Try
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDichiarazione_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Nasconde il tabcontrol
         TabCtrl.Left = TStripGeneral.Width - 25
         SelectTabPage(tpImpianto, tsbImpianto)

@@ -1031,7 +1031,7 @@ Public Class frmPreventivo
     Private Sub btnStampaListaSenzaPrezzi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStampaListaSenzaPrezzi.Click
         PrintLista("PrevLista2.rdlc")
     End Sub
-    Private Sub tsbPrintPreventivo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbStampa.Click
+    Private Sub tsbStampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbStampa.Click
         SelectTabPage(tpStampa, tsbStampa)
     End Sub
 #End Region

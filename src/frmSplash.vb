@@ -52,7 +52,7 @@ Public Class frmSplash
         Me.Close()
     End Sub
 
-    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pcbLogoAziendaListino.Click
+    Private Sub pcbLogoAziendaListino_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pcbLogoAziendaListino.Click
         Me.Close()
     End Sub
 
