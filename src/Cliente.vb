@@ -350,35 +350,35 @@ Public Class Cliente
     ''' "MOD". The click handler branches on this tag.
     ''' </summary>
     Private Sub SetRefreshButtonCli(ByVal NewCli As Boolean)
-        Dim AddRecord As String
-        Dim Add1 As String
-        Dim UpdateRecord As String
-        Dim Update1 As String
+        Dim RefreshText As String
+        Dim RefreshTip As String
+        Dim LoadText As String
+        Dim LoadTip As String
 
         If NewCli Then
-            AddRecord = "Aggiungi il nuovo cliente alla lista clienti"
-            Add1 = "Aggiungi il nuovo cliente alla lista dei tuoi clienti"
+            RefreshText = "Aggiungi il nuovo cliente alla lista clienti"
+            RefreshTip = "Aggiungi il nuovo cliente alla lista dei tuoi clienti"
             btnRefreshCliente.Image = My.Resources.Add
             btnRefreshCliente.Tag = "NEW"
 
-            UpdateRecord = "Svuota i dati cliente"
-            Update1 = "Azzera i campi relativi al cliente solo in questa finestra"
+            LoadText = "Svuota i dati cliente"
+            LoadTip = "Azzera i campi relativi al cliente solo in questa finestra"
             btnLoadCliente.Image = My.Resources.Svuota
         Else
-            AddRecord = "Aggiorna i dati nella lista clienti"
-            Add1 = "Aggiorna i dati presenti nella lista dei tuoi clienti, con quelli impostati in questa finestra"
+            RefreshText = "Aggiorna i dati nella lista clienti"
+            RefreshTip = "Aggiorna i dati presenti nella lista dei tuoi clienti, con quelli impostati in questa finestra"
             btnRefreshCliente.Image = My.Resources.Refresh
             btnRefreshCliente.Tag = "MOD"
 
-            UpdateRecord = "Carica i dati cliente"
-            Update1 = "Carica i dati cliente copiandoli dalla lista dei tuoi clienti"
+            LoadText = "Carica i dati cliente"
+            LoadTip = "Carica i dati cliente copiandoli dalla lista dei tuoi clienti"
             btnLoadCliente.Image = My.Resources.Load
         End If
-        btnRefreshCliente.Text = AddRecord
-        TTip.SetToolTip(btnRefreshCliente, Add1)
+        btnRefreshCliente.Text = RefreshText
+        TTip.SetToolTip(btnRefreshCliente, RefreshTip)
 
-        btnLoadCliente.Text = UpdateRecord
-        TTip.SetToolTip(btnLoadCliente, Update1)
+        btnLoadCliente.Text = LoadText
+        TTip.SetToolTip(btnLoadCliente, LoadTip)
     End Sub
 
 #End Region

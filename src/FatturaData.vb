@@ -350,7 +350,7 @@ Friend Class FatturaData
     ''' </summary>
     Friend Overrides Function Update() As Boolean
         Dim cmd As New SQLiteCommand
-        Dim acmd As New SQLiteDataAdapter
+        Dim daTesta As New SQLiteDataAdapter
         Dim daRig As New SQLiteDataAdapter
 
         cmd.CommandType = CommandType.Text
@@ -361,14 +361,14 @@ Friend Class FatturaData
             Try
 
                 cmd.CommandText = "SELECT * FROM Fatture"
-                acmd.SelectCommand = cmd
+                daTesta.SelectCommand = cmd
 
                 ' The update command is built by the command builder, and the insert command comes
                 ' from GetInsertCommandSQLite. No delete command is set for headers.
-                Dim cb As New SQLiteCommandBuilder(acmd)
-                acmd.UpdateCommand = cb.GetUpdateCommand
-                acmd.InsertCommand = GetInsertCommandSQLite(acmd, cnnGespre)
-                acmd.Update(DTTesta)
+                Dim cb As New SQLiteCommandBuilder(daTesta)
+                daTesta.UpdateCommand = cb.GetUpdateCommand
+                daTesta.InsertCommand = GetInsertCommandSQLite(daTesta, cnnGespre)
+                daTesta.Update(DTTesta)
 
                 cmd.CommandText = "SELECT * FROM FattureRig"
                 daRig.SelectCommand = cmd

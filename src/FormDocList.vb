@@ -157,7 +157,7 @@ Public Class FormDocList
     ''' A Mode of 0 takes the year from the combo; any other value is passed on as the year.
     ''' </summary>
     Private Sub Refill(Optional ByVal Mode As Integer = 0)
-        Dim IDAEliminare As Integer = 0
+        Dim IDSelezionato As Integer = 0
         Dim NewDefaultAnno As Integer = 0
         Dim ds As DataSet
         RaiseEvent RefillStart()
@@ -172,7 +172,7 @@ Public Class FormDocList
         ' The selected ID is saved before the table is replaced so the same document stays
         ' selected afterwards.
         If Not (DT Is Nothing) AndAlso DT.Rows.Count > 0 AndAlso BS.Current IsNot Nothing Then
-            IDAEliminare = CurrentID()
+            IDSelezionato = CurrentID()
         End If
         ds = DDL.Refill(NewDefaultAnno) ' fa refil solo se è necessario...
 
@@ -183,7 +183,7 @@ Public Class FormDocList
         DataGridViewDefault.DataSource = BS
 
         ' When the ID is not in the new list, Find returns -1.
-        BS.Position = BS.Find("ID", IDAEliminare)
+        BS.Position = BS.Find("ID", IDSelezionato)
 
         DTAnni = ds.Tables("Anni")
         BSAnni.DataSource = DTAnni

@@ -139,8 +139,8 @@ Partial Friend Class PreventivoData
 
         Me.CopyCliente(FatRow, ToRow)
 
-        For Each RigaDich As DSFattura.FattureRigRow In DsF.FattureRig
-            If RigaDich.RowState <> DataRowState.Deleted Then
+        For Each RigaFatt As DSFattura.FattureRigRow In DsF.FattureRig
+            If RigaFatt.RowState <> DataRowState.Deleted Then
                 ' Line numbers start at 1 and count only non-deleted source lines, so they stay
                 ' consecutive.
                 IdRiga += 1
@@ -152,19 +152,19 @@ Partial Friend Class PreventivoData
                 ' -1 matches the ID given to a new or duplicated header.
                 TmpRowRE.idPreventivo = -1
 
-                TmpRowRE.Codice = RigaDich("Codice").ToString
-                TmpRowRE.Descrizione = RigaDich("Descrizione").ToString
-                TmpRowRE.Testo = RigaDich("Testo").ToString
-                TmpRowRE.UM = RigaDich("UM").ToString
-                TmpRowRE.Qta = CDec(RigaDich("Qta"))
-                TmpRowRE.Prezzo = CDec(RigaDich("Prezzo"))
-                TmpRowRE.Ricarico1 = CDec(RigaDich("Ricarico1"))
-                TmpRowRE.Ricarico2 = CDec(RigaDich("Ricarico2"))
-                TmpRowRE.Sconto1 = CDec(RigaDich("Sconto1"))
-                TmpRowRE.Sconto2 = CDec(RigaDich("Sconto2"))
-                TmpRowRE.Totale = CDec(RigaDich("Totale"))
-                TmpRowRE.PercIVA = CDec(RigaDich("PercIVA"))
-                TmpRowRE.TotaleIvato = CDec(RigaDich("TotaleIvato"))
+                TmpRowRE.Codice = RigaFatt("Codice").ToString
+                TmpRowRE.Descrizione = RigaFatt("Descrizione").ToString
+                TmpRowRE.Testo = RigaFatt("Testo").ToString
+                TmpRowRE.UM = RigaFatt("UM").ToString
+                TmpRowRE.Qta = CDec(RigaFatt("Qta"))
+                TmpRowRE.Prezzo = CDec(RigaFatt("Prezzo"))
+                TmpRowRE.Ricarico1 = CDec(RigaFatt("Ricarico1"))
+                TmpRowRE.Ricarico2 = CDec(RigaFatt("Ricarico2"))
+                TmpRowRE.Sconto1 = CDec(RigaFatt("Sconto1"))
+                TmpRowRE.Sconto2 = CDec(RigaFatt("Sconto2"))
+                TmpRowRE.Totale = CDec(RigaFatt("Totale"))
+                TmpRowRE.PercIVA = CDec(RigaFatt("PercIVA"))
+                TmpRowRE.TotaleIvato = CDec(RigaFatt("TotaleIvato"))
                 DS.RighePreventivi.AddRighePreventiviRow(TmpRowRE)
 
             End If

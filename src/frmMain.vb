@@ -683,17 +683,17 @@ Public Class frmMain
     ''' </summary>
     Private Sub frmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         'COPIATURA DATI DA GESPRE3
-        Dim ArrInfo As New CopyDataFromG3
-        If ArrInfo.CheckExistGespre3 Then
-            If ArrInfo.CopyData Then
+        Dim CopyG3 As New CopyDataFromG3
+        If CopyG3.CheckExistGespre3 Then
+            If CopyG3.CopyData Then
                 GeneralMsg("Dati copiati con successo.")
             Else
                 GeneralMsg("I dati NON sono stati copiati: problemi di importazione.")
             End If
         End If
         ' Close runs whether or not old data was found or copied.
-        ArrInfo.Close()
-        ArrInfo = Nothing
+        CopyG3.Close()
+        CopyG3 = Nothing
         'COPIATURA DATI DA GESPRE3
 
         'AGGIORNAMENTO RELEASE DB
@@ -708,19 +708,19 @@ Public Class frmMain
     End Sub
 
     Private Sub ImportaDatiDaGespre3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportaDatiDaGespre3ToolStripMenuItem.Click
-        Dim ArrInfo As New CopyDataFromG3
+        Dim CopyG3 As New CopyDataFromG3
         ' The import only runs into an empty archive. An empty file name from GetG3FileName stops
         ' it without a message.
-        If Not ArrInfo.Gespre4ISEmpty Then
+        If Not CopyG3.Gespre4ISEmpty Then
             GeneralMsg("Per importare i dati da Gespre 3 è necessario che Gespre 4 non abbia nessun dato in archivio. Per procedere, cancellare prima tutti i clienti,preventivi,fatture e dichiarazioni in Gespre 4.")
         Else
-            If ArrInfo.GetG3FileName <> "" Then
-                If ArrInfo.CopyData Then
+            If CopyG3.GetG3FileName <> "" Then
+                If CopyG3.CopyData Then
                     GeneralMsg("Dati copiati con successo.")
                 End If
             End If
         End If
-        ArrInfo.Close()
-        ArrInfo = Nothing
+        CopyG3.Close()
+        CopyG3 = Nothing
     End Sub
 End Class
