@@ -117,8 +117,8 @@ Public MustInherit Class FormAbstract
     End Sub
 
     Private Sub FormAbstract_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Falls back to theme 1 when "AppColor" is not configured.
-        ColorManager.SetRenderer(CType(MainMod.CfgValues.GetValueInt("AppColor", 1), AvailableColors))
+        ' Falls back to the System theme when "AppColor" is not configured.
+        ColorManager.SetRenderer(CType(MainMod.CfgValues.GetValueInt("AppColor", AvailableColors.System), AvailableColors))
         Recolor(Me)
 
         'aggiunte per eventuali sottoclassi che hanno bisogno di colorare cose specifiche, QUI PER ADESSO c'è MechForm in Cards

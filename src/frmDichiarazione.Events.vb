@@ -429,8 +429,7 @@ Partial Public Class frmDichiarazione
             ' The data is saved first so the XML holds what is stored, not only what is on screen.
             ' WriteXml writes the whole dataset, header and products together.
             If Not SaveData() Then Exit Sub
-            ' 1 is passed for export and 0 for import.
-            Dim iFile As String = GetImportExportFileName(1, ChildTypes.Dichiarazione)
+            Dim iFile As String = GetImportExportFileName(FileActions.Export, ChildTypes.Dichiarazione)
             If iFile <> "" Then
                 Try
                     DS.WriteXml(iFile)
@@ -445,7 +444,7 @@ Partial Public Class frmDichiarazione
 
     Private Sub tsbImporta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbImporta.Click
         If MessageBox.Show("L'importazione sostituirà tutti i dati di questo documento con i dati importati. Vuoi proseguire?", "Importazione documento", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-            Dim iFile As String = GetImportExportFileName(0, ChildTypes.Dichiarazione)
+            Dim iFile As String = GetImportExportFileName(FileActions.Import, ChildTypes.Dichiarazione)
             If iFile <> "" Then
                 Try
                     Dim settings As New XmlReaderSettings()

@@ -41,9 +41,9 @@ Public Class frmOpzioni
         ' Same key inverted, so exactly one of the two options starts checked.
         Me.rbPrevOnNewDocEmpty.Checked = Not CfgValues.GetValueBoolean("OnNewDocCopy", True)
 
-        ' Falls back to 1 when no colour is stored. Setting Checked below fires SceltaColore, so
+        ' Falls back to System when no colour is stored. Setting Checked below fires SceltaColore, so
         ' windows are recoloured while loading.
-        AppColor = CType(CfgValues.GetValueInt("AppColor", 1), AvailableColors)
+        AppColor = CType(CfgValues.GetValueInt("AppColor", AvailableColors.System), AvailableColors)
         Select Case AppColor
             Case AvailableColors.Aqua
                 Me.rbAqua.Checked = True
@@ -158,7 +158,7 @@ Public Class frmOpzioni
     ''' every window with it.
     ''' </summary>
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
-        AppColor = CType(CfgValues.GetValueInt("AppColor", 1), AvailableColors)
+        AppColor = CType(CfgValues.GetValueInt("AppColor", AvailableColors.System), AvailableColors)
         RecolorAll()
     End Sub
 

@@ -984,7 +984,7 @@ Public Class frmPreventivo
 
         If r = Windows.Forms.DialogResult.Yes Then
             If Not SaveData() Then Exit Sub
-            Dim fname As String = GetImportExportFileName(1, ChildTypes.Preventivo)
+            Dim fname As String = GetImportExportFileName(FileActions.Export, ChildTypes.Preventivo)
             If fname <> "" Then
                 Try
                     DS.WriteXml(fname)
@@ -998,7 +998,7 @@ Public Class frmPreventivo
     Private Sub tsbImporta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbImporta.Click
         Dim r As DialogResult = MessageBox.Show("L'importazione sostituirà tutti i dati di questo documento con i dati importati. Vuoi proseguire?", "Importazione documento", MessageBoxButtons.YesNo)
         If r = Windows.Forms.DialogResult.Yes Then
-            Dim fname As String = GetImportExportFileName(0, ChildTypes.Preventivo)
+            Dim fname As String = GetImportExportFileName(FileActions.Import, ChildTypes.Preventivo)
             If fname <> "" Then
                 Try
                     ' The XML file may not declare a DTD or load external resources.
