@@ -70,7 +70,6 @@ Friend MustInherit Class DataDocList
 
     Friend Function Delete(ByVal IDPrev As Integer) As Boolean
 
-        Dim Command As String
         Dim Cmd As New SQLiteCommand
         Dim Tr As SQLiteTransaction = Nothing
         Try
@@ -79,8 +78,7 @@ Friend MustInherit Class DataDocList
             cnnGespre.Open()
             Tr = cnnGespre.BeginTransaction(IsolationLevel.ReadCommitted)
             Cmd.Transaction = Tr
-            Command = String.Format(SQLDelete, IDPrev.ToString)
-            Cmd.CommandText = Command
+            Cmd.CommandText = String.Format(SQLDelete, IDPrev.ToString)
             Cmd.ExecuteNonQuery()
             Tr.Commit()
             cnnGespre.Close()
@@ -105,7 +103,6 @@ Friend MustInherit Class DataDocList
     Friend ReadOnly Property HasChanges() As Boolean
         Get
             Dim DTModifiche As Data.DataTable
-            DTModifiche = New Data.DataTable
             DTModifiche = DT.GetChanges
             If DTModifiche Is Nothing Then Return False
             Return True

@@ -40,8 +40,7 @@ Public Class ReportCheck
 
         Dim navigation As XPathNavigator = rdlDocument.CreateNavigator
         If Not (navigation.MoveToChild("Report", repNS) AndAlso navigation.MoveToChild("PageHeader", repNS) AndAlso navigation.MoveToChild("ReportItems", repNS)) Then Return False
-        Dim AreaItems As XPathNavigator = navigation
-        iterator = AreaItems.SelectDescendants(XPathNodeType.Element, False)
+        iterator = navigation.SelectDescendants(XPathNodeType.Element, False)
         While iterator.MoveNext()
             If iterator.Current.Name = "Textbox" Then
                 Dim iterator2 As XPathNodeIterator

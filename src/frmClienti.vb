@@ -87,7 +87,7 @@ Public Class frmClienti
         Else
             f = New frmClientiMod( _
                             OCliente.DTClienti, _
-                            CType(CType(BindingSourceCli.Current, DataRowView).Row, DSClienti.ClientiRow))
+                            CType(BindingSourceCli.Current, DataRowView).Row)
             Dim Pos As Integer = BindingSourceCli.Position
             f.ShowDialog()
             f.Dispose()
@@ -155,7 +155,7 @@ Public Class frmClienti
             PrintDS.Tables(0).TableName = "Clienti"
             ' ImportRow copies the selected row into a separate table, so the report sees only
             ' this client and the grid's table is not touched.
-            PrintDS.Tables(0).ImportRow(CType(CType(BindingSourceCli.Current, DataRowView).Row, DSClienti.ClientiRow))
+            PrintDS.Tables(0).ImportRow(CType(BindingSourceCli.Current, DataRowView).Row)
 
             Dim frm As New FPrintPreview(PrintDS, CfgValues.RepDir("Cliente.rdlc"), "Clienti")
             frm.ShowDialog()
