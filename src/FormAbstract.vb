@@ -43,10 +43,6 @@ Public MustInherit Class FormAbstract
         Dim BAct As BaseApplicationColorTable
         BAct = ColorManager.GetColorTable
 
-        Dim oTextBoxBase As TextBoxBase = TryCast(control, TextBoxBase)
-        Dim oTreeView As TreeView = TryCast(control, TreeView)
-        Dim oListControl As ListControl = TryCast(control, ListControl)
-        Dim oGroup As GroupBox = TryCast(control, GroupBox)
 
 
         'Colorazione dei controlli specifici

@@ -117,10 +117,10 @@ Partial Public Class FormDoc
         ElseIf TypeOf c Is ComboBox Then
             Dim cb As Binding = c.DataBindings("SelectedValue")
             If cb IsNot Nothing Then
-                Dim txt As ComboBox = DirectCast(c, ComboBox)
+                Dim cmb As ComboBox = DirectCast(c, ComboBox)
                 Dim tb As DataTable = TryCast(cb.DataSource, DataTable)
                 If tb IsNot Nothing Then
-                    txt.MaxLength = tb.Columns(cb.BindingMemberInfo.BindingField).MaxLength
+                    cmb.MaxLength = tb.Columns(cb.BindingMemberInfo.BindingField).MaxLength
                 End If
             End If
         ElseIf c.Controls.Count > 0 Then

@@ -27,7 +27,6 @@ Public Class ReportCheck
     ''' </summary>
     Friend Function ValidHeaderAzienda(ByVal FileReportName As String) As Boolean
         Dim repNS As String = "http://schemas.microsoft.com/sqlserver/reporting/2005/01/reportdefinition"
-        Dim loc As String = ""
         Dim TBCounter As Integer = 0
 
         Dim rdlSettings As New XmlReaderSettings

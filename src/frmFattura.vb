@@ -890,9 +890,9 @@ Public Class frmFattura
 #Region " Print "
 
     Private Sub PrintFattura(ByVal ReportName As String)
-        Dim RV As New ReportCheck
+        Dim Check As New ReportCheck
         '
-        If RV.ValidHeaderAzienda(ReportName) Then
+        If Check.ValidHeaderAzienda(ReportName) Then
             Try
                 If Me.CMRighe.Count = 0 Then
                     DeltaLib.GeneralMsg("Non ci sono righe da stampare.")

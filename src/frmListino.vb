@@ -28,7 +28,6 @@ Public Class frmListino
 #Region "Trova"
   Private Sub GoTrova()
     WaitCursor(True)
-    Dim sql As String = ""
 
     stlMsg.Text = "Caricamento voci di listino..."
     dgv.DataSource = Nothing
