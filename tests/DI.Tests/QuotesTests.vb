@@ -259,6 +259,8 @@ Public Class QuotesTests
         Assert.Equal(2L, Scalar("SELECT Numero FROM Preventivi WHERE ID=" & copy.IDDoc))
         Assert.Equal(6L, Scalar("SELECT COUNT(*) FROM RighePreventivi"))
 
+        ' An invoice 12 made from it before does not hide the new invoice 1.
+        q.DataDoc.DSDoc.Tables(0).Rows(0)("RifFatture") = " " & Now.Year & "-12"
         Assert.Contains("nuova fattura", Run(Sub() q.ComeFatturaToolStripMenuItem.PerformClick(), Yes).Single)
         Dim f As frmFattura = Docs(Of frmFattura)().Single
         Dim fds As DataSet = f.DataDoc.DSDoc
@@ -273,7 +275,7 @@ Public Class QuotesTests
         Assert.Equal(3, dds.Tables(1).Rows.Count)
         ' The quote names the new invoice and declaration, and keeps them when saved.
         Assert.Empty(Run(Sub() q.tsbSave.PerformClick()))
-        Assert.Equal({" " & Now.Year & "-1", " " & Now.Year & "-1"}, {Scalar("SELECT RifFatture FROM Preventivi WHERE ID=" & q.IDDoc), Scalar("SELECT RifDichiarazioni FROM Preventivi WHERE ID=" & q.IDDoc)})
+        Assert.Equal({" " & Now.Year & "-12 " & Now.Year & "-1", " " & Now.Year & "-1"}, {Scalar("SELECT RifFatture FROM Preventivi WHERE ID=" & q.IDDoc), Scalar("SELECT RifDichiarazioni FROM Preventivi WHERE ID=" & q.IDDoc)})
         CloseTabs()
     End Sub
 
