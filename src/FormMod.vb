@@ -50,7 +50,8 @@ Public Class FormMod
                 Dim bind As Binding = ctrl.DataBindings.Item("Text")   'get binding
                 If bind IsNot Nothing Then   'update binding if it exists
                     Dim t As TextBox = ctrl
-                    If DT.Columns(bind.BindingMemberInfo.BindingField).MaxLength >= 0 Then t.MaxLength = DT.Columns(bind.BindingMemberInfo.BindingField).MaxLength
+                    Dim ml As Integer = DT.Columns(bind.BindingMemberInfo.BindingField).MaxLength
+                    If ml >= 0 Then t.MaxLength = ml
                 End If
             ElseIf TypeOf ctrl Is ComboBox Then
                 Dim bind As Binding = ctrl.DataBindings.Item("Text")   'get binding
