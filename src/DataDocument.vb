@@ -54,18 +54,22 @@ MustInherit Class DataDocument
                                         "WHERE Anno ={0})  AND Anno = {0} ORDER BY Numero LIMIT 1", _
                                         Anno.ToString, DTMain.TableName)
 
-        Try
-            Return CInt(DeltaLib.ExecuteScalarSQL(sql, cnnGespre, 0)) + 1
-        Catch ex As Exception
-            ' A query failure is passed to the caller.
-            Throw
-        End Try
+        ' A query failure is passed to the caller.
+        Return CInt(DeltaLib.ExecuteScalarSQL(sql, cnnGespre, 0)) + 1
 
     End Function
 
 #End Region
 
 #Region "CopyCliente"
+
+    ''' <summary>
+    ''' True when the space-separated references in Refs hold Ref itself, so "2026-1" is not taken as
+    ''' listed when only "2026-12" is.
+    ''' </summary>
+    Protected Friend Shared Function ListsRef(ByVal Refs As Object, ByVal Ref As String) As Boolean
+        Return (" " & Refs.ToString & " ").Contains(" " & Ref & " ")
+    End Function
 
     Protected Friend Sub CopyCliente(ByVal DrSource As DataRow, ByVal drDest As DataRow)
 

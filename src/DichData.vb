@@ -94,7 +94,7 @@ Friend Class DichData
         Dim MyRef As String = ""
         ' The reference has the form Anno-Numero, e.g. Anno 3 and Numero 12 give "3-12".
         MyRef = DrD.Item("Anno").ToString & "-" & DrD.Item("Numero").ToString
-        If Not (" " & DrP.Item("RifDichiarazioni").ToString & " ").Contains(" " & MyRef & " ") Then
+        If Not ListsRef(DrP.Item("RifDichiarazioni"), MyRef) Then
             DrP.Item("RifDichiarazioni") = DrP.Item("RifDichiarazioni").ToString & " " & MyRef
         End If
         ' The quote reference overwrites the field, and the invoice references are taken over from
@@ -134,7 +134,7 @@ Friend Class DichData
         Dim NRig As Integer
         Dim MyRef As String = ""
         MyRef = DrD.Item("Anno").ToString & "-" & DrD.Item("Numero").ToString
-        If Not (" " & DrF.Item("RifDichiarazioni").ToString & " ").Contains(" " & MyRef & " ") Then
+        If Not ListsRef(DrF.Item("RifDichiarazioni"), MyRef) Then
             DrF.Item("RifDichiarazioni") = DrF.Item("RifDichiarazioni").ToString & " " & MyRef
         End If
         DrD.Item("RifFatture") = DrF.Item("Anno").ToString & "-" & DrF.Item("Numero").ToString

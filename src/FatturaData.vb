@@ -246,7 +246,7 @@ Friend Class FatturaData
         RifDoc = RTest.Item("Anno").ToString & "-" & RTest.Item("Numero").ToString
         ' The reference is appended, with a leading space, only when it is not already listed.
         ' This keeps a repeated copy from adding it twice.
-        If Not (" " & RP.Item("RifFatture").ToString & " ").Contains(" " & RifDoc & " ") Then
+        If Not ListsRef(RP.Item("RifFatture"), RifDoc) Then
             RP.Item("RifFatture") = RP.Item("RifFatture").ToString & " " & RifDoc
         End If
 
@@ -305,7 +305,7 @@ Friend Class FatturaData
         Dim cnt As Integer
         Dim RifDoc As String = ""
         RifDoc = RTest.Item("Anno").ToString & "-" & RTest.Item("Numero").ToString
-        If Not (" " & RD.Item("RifFatture").ToString & " ").Contains(" " & RifDoc & " ") Then
+        If Not ListsRef(RD.Item("RifFatture"), RifDoc) Then
             RD.Item("RifFatture") = RD.Item("RifFatture").ToString & " " & RifDoc
         End If
 

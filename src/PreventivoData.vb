@@ -116,7 +116,7 @@ Partial Friend Class PreventivoData
         TmpRiferimento = ToRow("Anno").ToString & "-" & ToRow("Numero").ToString
         ' The quote reference is appended to the invoice only once. This changes DsF, which the
         ' caller must save for it to persist.
-        If Not (" " & FatRow("RifPreventivi").ToString & " ").Contains(" " & TmpRiferimento & " ") Then
+        If Not ListsRef(FatRow("RifPreventivi"), TmpRiferimento) Then
             FatRow("RifPreventivi") = FatRow("RifPreventivi").ToString & " " & TmpRiferimento
         End If
 
@@ -184,7 +184,7 @@ Partial Friend Class PreventivoData
         Dim TmpRiferimento As String = ""
 
         TmpRiferimento = ToRow("Anno").ToString & "-" & ToRow("Numero").ToString
-        If Not (" " & DichRow("RifPreventivi").ToString & " ").Contains(" " & TmpRiferimento & " ") Then
+        If Not ListsRef(DichRow("RifPreventivi"), TmpRiferimento) Then
             DichRow("RifPreventivi") = DichRow("RifPreventivi").ToString & " " & TmpRiferimento
         End If
 
