@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+﻿Imports System.Data.OleDb
 Imports System.Object
 
 Namespace My
@@ -69,7 +69,7 @@ Namespace My
 
 			GespreConnectionString = CfgValues.GetValueString("GespreConnection", "")
 			' A legacy setting naming GESPRE.MDF triggers a one-time copy into SQLite; rewriting
-			' the setting below makes later starts skip this block.
+			' the setting once the copy has run makes later starts skip this block.
 			If GespreConnectionString.IndexOf("GESPRE.MDF", StringComparison.OrdinalIgnoreCase) >= 0 Then
 				'GespreConnectionString contiene GESPRE.MDF => versione SQL SERVER Express LocalDB
 				'Il programma va aggiornato automaticamente alla versione SQLite
@@ -79,18 +79,18 @@ Namespace My
 					e.Cancel = True
 					Exit Sub
 				Else
-					Dim cp As New CopyDataFromSQLEXPR(SQLEXPRConnectionString)
 					Try
+						Dim cp As New CopyDataFromSQLEXPR(SQLEXPRConnectionString)
 						cp.CopyData()
+						CfgValues.SetValueString("GespreConnection", GespreConnectionString)
 					Catch ex As Exception
 						' The splash screen is hidden first so it cannot cover the message.
 						HideSplashScreen()
-						' A failed copy only shows a message; the setting is still switched, so
-						' the copy is never retried.
+						' A failed copy only shows a message; the setting keeps the old archive, so
+						' the next start tries the copy again.
 						GeneralMsg("Impossibile eseguire l'operazione di copia dei dati dalla versione precedente dell'archivio SQLEXPRESS di Gespre Lite:" & vbNewLine & ex.Message)
 					End Try
 				End If
-				CfgValues.SetValueString("GespreConnection", GespreConnectionString)
 			End If
 
 			If OpenSQLiteDatabase(GespreConnectionString) = False Then

@@ -252,4 +252,22 @@ Public Class StartTests
         Assert.Equal(DI.My.Resources.Idem.GespreURL, File.ReadAllText(log).Trim())
     End Sub
 
+    <Fact>
+    Public Sub Start_OldArchiveNotCopied_SaysSo_TriesAgainNextStart()
+        Dim legacy As String = "Data Source=(LocalDB)\MSSQLLocalDB;AttachDbFilename=|DataDirectory|\GESPRE.MDF;Integrated Security=True"
+        MainMod.CfgValues.SetValueString("GespreConnection", legacy)
+        Try
+            Dim args As New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New List(Of String)))
+            Dim startup As MethodInfo = GetType(DI.My.MyApplication).GetMethod("MyApplication_Startup", BindingFlags.NonPublic Or BindingFlags.Instance)
+            ' The activation dialog that follows is left with Esci.
+            Dim texts As List(Of String) = Run(Sub() startup.Invoke(New DI.My.MyApplication(), {Nothing, args}),
+                                               onDialog:=Sub(d) d.DialogResult = DialogResult.Cancel)
+            Assert.StartsWith("Impossibile eseguire l'operazione di copia", texts.Single())
+            Assert.True(args.Cancel)
+            Assert.Equal(legacy, New ConfigValues().GetValueString("GespreConnection"))
+        Finally
+            MainMod.CfgValues.SetValueString("GespreConnection", "Data Source=|DataDirectory|\Gespre.db")
+        End Try
+    End Sub
+
 End Class
