@@ -95,7 +95,6 @@ Public Class frmOpzioni
         CfgValues.SetValueBoolean("FindUna", Me.rbAlmenoUna.Checked)
         CfgValues.SetValueBoolean("FindParte", Me.rbParoleParte.Checked)
         CfgValues.SetValueBoolean("FindParola", Me.rbParoleIntere.Checked)
-        CfgValues.SetValueString("ImageDir", Me.txtImagePath.Text.Trim)
 
         CfgValues.SetValueBoolean("OnNewDocCopy", Me.rbPrevOnNewDocCopy.Checked)
         ' Saves the colour last chosen in SceltaColore, which is already showing on screen.
@@ -202,14 +201,15 @@ Public Class frmOpzioni
             .Filter = "Immagine (*.BMP;*.JPG;*.GIF;*.PNG)|*.BMP;*.JPG;*.GIF;*.PNG|All files (*.*)|*.*"
 
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Me.LogoAzienda = .FileName
                 Try
                     ' Image.FromFile keeps the chosen file locked until the image is disposed,
-                    ' which is why DuplicaLogo disposes it before writing.
-                    pcbLogo.Image = Image.FromFile(LogoAzienda)
+                    ' which is why DuplicaLogo disposes it before writing. A file that is not a
+                    ' picture leaves LogoAzienda as it was, so OK keeps the stored logo.
+                    pcbLogo.Image = Image.FromFile(.FileName)
+                    Me.LogoAzienda = .FileName
                     LogoExistent = True
                 Catch ex As Exception
-
+                    DeltaLib.GeneralMsg("Impossibile impostare l'immagine selezionata come intestazione delle stampe. (" & ex.Message & ")")
                 End Try
             End If
         End With

@@ -113,6 +113,13 @@ Public Class StartTests
             Assert.Equal(CInt(AvailableColors.Azure), restarted.GetValueInt("AppColor"))
             Assert.True(restarted.GetValueBoolean("FindIniziano"))
             Assert.Equal(Path.GetTempPath(), restarted.ImageDir)
+            ' A folder that does not exist is only warned of: the stored one stays.
+            Run(Sub() f.OpzioniToolStripMenuItem.PerformClick(), onDialog:=Sub(d)
+                                                                              Dim o As frmOpzioni = CType(d, frmOpzioni)
+                                                                              o.txtImagePath.Text = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
+                                                                              o.btnOK.PerformClick()
+                                                                          End Sub)
+            Assert.Equal(Path.GetTempPath(), New ConfigValues().ImageDir)
 
             Run(Sub() f.OpzioniToolStripMenuItem.PerformClick(), onDialog:=Sub(d)
                                                                               Dim o As frmOpzioni = CType(d, frmOpzioni)
@@ -139,23 +146,28 @@ Public Class StartTests
         Using bmp As New Bitmap(20, 10)
             bmp.Save(chosen, Imaging.ImageFormat.Bmp)
         End Using
+        Dim notImage As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N") & ".bmp")
+        File.WriteAllText(notImage, "testo")
         Dim f As frmMain = Main()
         Try
-            Run(Sub() f.OpzioniToolStripMenuItem.PerformClick(), onDialog:=Sub(d)
-                                                                              Dim o As frmOpzioni = TryCast(d, frmOpzioni)
-                                                                              If o Is Nothing Then
-                                                                                  ' The file dialog: the picture's path typed into its name box, then Open.
-                                                                                  TestEnv.FileName(chosen)(d)
-                                                                              Else
-                                                                                  o.TabControl1.SelectedTab = o.TabPage2
-                                                                                  o.btnSfogliaLogo.PerformClick()
-                                                                                  o.btnOK.PerformClick()
-                                                                              End If
-                                                                          End Sub)
-            Using img As Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(logo)))
-                Assert.Equal(Imaging.ImageFormat.Png.Guid, img.RawFormat.Guid)
-                Assert.Equal(20, img.Width)
-            End Using
+            For Each picked As String In {chosen, notImage}
+                Run(Sub() f.OpzioniToolStripMenuItem.PerformClick(), onDialog:=Sub(d)
+                                                                                  Dim o As frmOpzioni = TryCast(d, frmOpzioni)
+                                                                                  If o Is Nothing Then
+                                                                                      ' The file dialog: the picture's path typed into its name box, then Open.
+                                                                                      TestEnv.FileName(picked)(d)
+                                                                                  Else
+                                                                                      o.TabControl1.SelectedTab = o.TabPage2
+                                                                                      o.btnSfogliaLogo.PerformClick()
+                                                                                      o.btnOK.PerformClick()
+                                                                                  End If
+                                                                              End Sub)
+                ' A file that is not a picture leaves the logo as it was.
+                Using img As Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(logo)))
+                    Assert.Equal(Imaging.ImageFormat.Png.Guid, img.RawFormat.Guid)
+                    Assert.Equal(20, img.Width)
+                End Using
+            Next
 
             Dim shown As Boolean = False
             Run(Sub() f.OpzioniToolStripMenuItem.PerformClick(), onDialog:=Sub(d)
