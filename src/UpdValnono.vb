@@ -186,7 +186,8 @@ Public Class UpdValnono
                 RestoreOldListino(NameFileOLD, NameFileMDB)
                 cnnListino.Open()
             Finally
-                File.Delete(NameFileOLD)
+                ' The old list is kept when it could not be put back.
+                If Updated Then File.Delete(NameFileOLD)
             End Try
         Else
             txtMsg.AppendText(ControlChars.NewLine & "Ripristino listino precedente...")
